@@ -1,0 +1,79 @@
+#Region "Using directives"
+Imports System
+Imports Eltelix.DorveTec.WebAPI
+
+#End Region
+
+Namespace AddForms.BusinessProcess
+	''' <summary>
+	''' Shared entry point for the group file export add form. It holds the form's spec ID and
+	''' builds and runs load requests for it.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+	Public NotInheritable Class BusinessProcessExportGroupFilesAddForm
+
+	    ' This class represents the business processes Add form and consists of methods,
+	    ' constants, enumerations, and members used to work with it. All of the
+	    ' implementation items in this class are static as there is no need to have an
+	    ' instance of this class.
+	
+	    Private Shared ReadOnly _specId As System.Guid
+
+	    ' The Shared constructor sets the value for the specID, which is later
+	    ' reported back through a property.
+	    Shared Sub New()
+	        ' Fixed at type initialization and returned unchanged by SpecId.
+	        _specId = New Guid("dae3251a-65ae-409b-8ce2-de5cd2f4e84c")
+	    End Sub
+
+	    ''' <summary>
+	    ''' Reports the ID of the business process in this Add form.
+	    ''' </summary>
+	    Public Shared ReadOnly Property SpecId() As Guid
+	        Get
+	            Return _specId
+	        End Get
+	    End Property
+
+	    Private Sub New()
+	        ' NOTE: This is a class of static members only so followed the standard pattern
+	        ' of using a private default constructor. This also prevents the compiler from
+	        ' implicitly creating a default constructor.
+	    End Sub
+
+
+	    ' BEGIN: Methods on class that create or retrieve form data
+
+	    ''' <summary>
+	    ''' Creates a request to load the data for the data form.
+	    ''' </summary>
+	    ''' <returns>Fully formed request object.</returns>
+	    Public Shared Function CreateLoadRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest
+	        Return DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+	    End Function
+
+	    ''' <summary>
+	    ''' Loads the data for the data form add form.
+	    ''' </summary>
+	    ''' <returns>Loaded data form data in a managed object.</returns>
+	    Public Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BusinessProcess.BusinessProcessExportGroupFilesAddFormData
+	        ' No context record is set; this form is loaded from the spec ID alone.
+	        Dim dlr As ServiceProxy.DataFormLoadRequest = CreateLoadRequest(provider)
+	        Return LoadData(provider, dlr)
+	    End Function
+
+	    ''' <summary>
+	    ''' Loads the data for the Add form data.
+	    ''' </summary>
+	    ''' <param name="request">Request filled in as appropriate.</param>
+	    ''' <returns>Loaded data form data in a managed object.</returns>
+	    Public Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest) As BusinessProcessExportGroupFilesAddFormData
+	        ' Sends the request through the provider and maps the reply onto
+	        ' BusinessProcessExportGroupFilesAddFormData.
+	        Return DataFormServices.GetFormData(Of BusinessProcessExportGroupFilesAddFormData)(provider, request)
+	    End Function
+
+	    ' End: Methods on class that create or retrieve form data
+	End Class
+
+End Namespace

@@ -1,0 +1,170 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace DataLists.DataList
+
+  ''' <summary>
+  ''' Provides the Spec ID and methods to load the DataList.
+  ''' </summary>
+  <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+  Public NotInheritable Class DataListDashboardReferencesList
+
+    ''' <summary>
+    ''' Never instantiated
+    ''' </summary>
+    Private Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' The Spec Id for the DataList
+    ''' </summary>
+    Private Shared ReadOnly _specId As System.Guid = New Guid("f18eaa69-3d2d-4abf-ab11-5d42fa983b4d")
+    ''' <summary>
+    ''' This fixed identifier selects the dashboard references list on the server. Changing it
+    ''' points every request and column check at another list.
+    ''' </summary>
+    Public Shared ReadOnly Property SpecId As System.Guid
+      Get
+        Return _specId
+      End Get
+    End Property
+
+    ''' <summary>
+    ''' Delegate used to construct row instances.
+    ''' </summary>
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of DataListDashboardReferencesListRow) = AddressOf CreateListRow
+    ''' <summary>
+    ''' The shared factory delegate uses this to build one typed row from each row's string values.
+    ''' </summary>
+    Private Shared Function CreateListRow(ByVal rowValues As String()) As DataListDashboardReferencesListRow
+      Return New DataListDashboardReferencesListRow(rowValues)
+    End Function
+
+    ''' <summary>
+    ''' Creates a DataListLoadRequest for this DataList.
+    ''' </summary>
+    Public Shared Function CreateRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest
+      Return Eltelix.DorveTec.WebAPI.DataListServices.CreateDataListLoadRequest(provider, SpecId)
+    End Function
+
+    ''' <summary>
+    ''' Gets the rows for this DataList.
+    ''' </summary>
+    Public Shared Function GetRows(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordID As String) As DataListDashboardReferencesListRow()
+      ' Null and empty record IDs throw here, before any request exists. An ID of only spaces is
+      ' passed through.
+      If System.String.IsNullOrEmpty(recordID) Then
+        Throw New ArgumentException("recordID is required for this datalist.", "recordID")
+      End If
+      Dim requestCritiera As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest = CreateRequest(provider)
+      ' The context record scopes the list. The request overload skips this check.
+      requestCritiera.ContextRecordID = recordID
+
+      Return GetRows(provider, requestCritiera)
+    End Function
+
+    ''' <summary>
+    ''' Gets the rows for this DataList.
+    ''' </summary>
+    Public Shared Function GetRows(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest) As DataListDashboardReferencesListRow()
+      ' The request is used as given, and ContextRecordID is not checked here.
+      Return Eltelix.DorveTec.WebAPI.DataListServices.GetListRows(Of DataListDashboardReferencesListRow)(provider, _rowFactoryDelegate, request)
+    End Function
+
+  End Class
+
+  ''' <summary>
+  ''' Describes a row returned by the DataList.
+  ''' </summary>
+  <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+  <System.Serializable()> _
+  Public NotInheritable Class DataListDashboardReferencesListRow
+
+    ''' <summary>
+    ''' The parameterless constructor leaves ID as Guid.Empty and the three strings as Nothing.
+    ''' </summary>
+    Private _ID As System.Guid
+
+    ''' <summary>
+    ''' Underlying member for Property <see cref="ID"/>.
+    ''' </summary>
+    Public Property ID As System.Guid
+      Get
+        Return _ID
+      End Get
+      Set(ByVal value As System.Guid)
+        _ID = value
+      End Set
+    End Property
+
+    Private _NAME As System.String
+
+    ''' <summary>
+    ''' Underlying member for Property <see cref="NAME"/>.
+    ''' </summary>
+    Public Property NAME As System.String
+      Get
+        Return _NAME
+      End Get
+      Set(ByVal value As System.String)
+        _NAME = value
+      End Set
+    End Property
+
+    Private _DESCRIPTION As System.String
+
+    ''' <summary>
+    ''' Underlying member for Property <see cref="DESCRIPTION"/>.
+    ''' </summary>
+    Public Property DESCRIPTION As System.String
+      Get
+        Return _DESCRIPTION
+      End Get
+      Set(ByVal value As System.String)
+        _DESCRIPTION = value
+      End Set
+    End Property
+
+    Private _RECORDTYPE As System.String
+
+    ''' <summary>
+    ''' Underlying member for Property <see cref="RECORDTYPE"/>.
+    ''' </summary>
+    Public Property RECORDTYPE As System.String
+      Get
+        Return _RECORDTYPE
+      End Get
+      Set(ByVal value As System.String)
+        _RECORDTYPE = value
+      End Set
+    End Property
+
+    ''' <summary>
+    ''' Default Constructor
+    ''' </summary>
+    Public Sub New()
+    End Sub
+
+    Friend Sub New(ByVal dataListRowValues As String())
+
+      ' Indices 0 through 3 are read, four values. The constant holds the highest index, 3, not
+      ' the count.
+      Const ColumnCount As Int32 = 3
+
+      Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(ColumnCount, dataListRowValues, DataListDashboardReferencesList.SpecId)
+
+      ' Order is fixed: ID, NAME, DESCRIPTION, RECORDTYPE. Only ID is converted. The rest are
+      ' copied as sent.
+      _ID = DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _NAME = dataListRowValues(1)
+      _DESCRIPTION = dataListRowValues(2)
+      _RECORDTYPE = dataListRowValues(3)
+
+    End Sub
+
+  End Class
+
+End Namespace

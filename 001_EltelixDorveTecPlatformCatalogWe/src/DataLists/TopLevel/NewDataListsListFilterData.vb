@@ -1,0 +1,74 @@
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace DataLists.TopLevel
+	''' <summary>
+	''' Defines filter fields of data list NewDataListsList.
+	''' </summary>
+	<Serializable(), System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+	Public NotInheritable Class NewDataListsListFilterData
+
+		''' <summary>
+		''' SHOWCODE supports the following values: All, Last_30_Days, Last_60_Days, Last_90_Days, Last_6_Months, Last_Year, Last_5_Years.
+		''' </summary>
+		Public Enum SHOWCODEVALUES
+			''' <summary>
+			''' This enum is its own type, separate from the identical enums in the other filter
+			''' classes.
+			''' </summary>
+			All = 0
+			Last_30_Days = 1
+			Last_60_Days = 2
+			Last_90_Days = 3
+			Last_6_Months = 4
+			Last_Year = 5
+			Last_5_Years = 6
+		End Enum
+
+		''' <summary>
+		''' Property field SHOWCODE value associated with top level data list NewDataListsList.
+		''' </summary>
+		Public Property SHOWCODE As SHOWCODEVALUES = SHOWCODEVALUES.Last_30_Days
+		''' <summary>
+		''' Property field RECORDTYPEID value associated with top level data list NewDataListsList.
+		''' </summary>
+		Public Property RECORDTYPEID As System.Nullable(Of System.Guid)
+		''' <summary>
+		''' Property field INCLUDEALLPRODUCTS value associated with top level data list NewDataListsList.
+		''' </summary>
+		Public Property INCLUDEALLPRODUCTS As System.Nullable(Of Boolean)
+		''' <summary>
+		''' Property field DATAWINDOWOPEN value associated with top level data list NewDataListsList.
+		''' </summary>
+		Public Property DATAWINDOWOPEN As System.Nullable(Of Date)
+		''' <summary>
+		''' Property field DATAWINDOWCLOSE value associated with top level data list NewDataListsList.
+		''' </summary>
+		Public Property DATAWINDOWCLOSE As System.Nullable(Of Date)
+
+		''' <summary>
+		''' Builds the request parameters from the fields that hold values.
+		''' </summary>
+		Friend Function BuildDataFormItemForFilter() As Eltelix.DorveTec.XmlTypes.DataForms.DataFormItem
+			Dim filterItem As New Eltelix.DorveTec.XmlTypes.DataForms.DataFormItem
+			Dim obj As Object = Nothing
+			' SHOWCODE cannot be Nothing, so a window is always sent. It defaults to Last_30_Days.
+			obj = SHOWCODE
+			filterItem.SetValueIfNotNull("SHOWCODE", obj)
+			' RECORDTYPEID and the other nullable fields box to Nothing when unset and are then
+			' skipped.
+			obj = RECORDTYPEID
+			filterItem.SetValueIfNotNull("RECORDTYPEID", obj)
+			obj = INCLUDEALLPRODUCTS
+			filterItem.SetValueIfNotNull("INCLUDEALLPRODUCTS", obj)
+			obj = DATAWINDOWOPEN
+			filterItem.SetValueIfNotNull("DATAWINDOWOPEN", obj)
+			obj = DATAWINDOWCLOSE
+			filterItem.SetValueIfNotNull("DATAWINDOWCLOSE", obj)
+			' An empty item is turned into Nothing.
+			If filterItem.Values Is Nothing OrElse filterItem.Values.Count = 0 Then
+				Return Nothing
+			End If
+			Return filterItem
+		End Function
+	End Class
+End Namespace

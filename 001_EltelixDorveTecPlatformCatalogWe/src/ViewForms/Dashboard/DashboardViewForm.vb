@@ -1,0 +1,79 @@
+Option Explicit On
+Option Infer Off
+Option Strict On
+
+Imports Eltelix.DorveTec.WebAPI.ServiceProxy
+
+Namespace ViewForms.Dashboard
+    ''' <summary>      
+    ''' Represents a sample view form (Form and FormItem spec types not included with this release).  Values that are displayed or can be edited on a 
+    ''' form are stored on the form item during runtime.  Each value is stored in a DataFormFieldValue.  Each DataFormFieldValue contains either a value 
+    ''' or a reference to another FormItem. The DataFormFieldValue contains type information about the value it holds or the FormItem it refers to.  
+    ''' This includes a TypeID, the SpecFullName, and the FormatCode (editor).  Once a value has been saved or committed on a form, the form item is  
+    ''' then stored in the FormItemCache as a versioned DataFormItem.   
+    '''   
+    ''' Only one property of a DataFormFieldValue should have a value - the other properties should have null inserted into them.  Whenever an existing 
+    ''' DataFormFieldValue is edited, the property that had data should be set to null, and DataFormFieldValue code relies on this behavior.  One goal was
+    ''' to store each piece of data only once and not duplicate properties of different types.  If you are going to edit a DataFormFieldValue, you must
+    ''' set the previous data to null before reusing the field.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("SyneTro", "2010.7.1.0")> _
+    Public NotInheritable Class DashboardViewForm
+
+        ''' <summary>
+        ''' This is the fixed server ID of the dashboard view form, and every request built by this
+        ''' class is created for it.
+        ''' </summary>
+        Private Shared ReadOnly _specId As Guid = New Guid("{1bd950ab-85e0-42b9-a1e4-daec4362c064}")
+        ''' <summary>
+        ''' The class is never instantiated; callers use its shared members.
+        ''' </summary>
+        Private Sub New()
+        End Sub
+
+        Public Shared ReadOnly Property SpecId() As Guid
+            Get
+                Return _specId
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Create a request to load this view form.
+        ''' </summary>
+        ''' <param name="provider">A provider object used to create the request.</param>
+        Public Shared Function CreateRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As DataFormLoadRequest
+            ' Set RecordID and any parameters on this request, then pass it to LoadData(provider,
+            ' request).
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+        End Function
+
+        ''' <summary>
+        ''' Creates and loads a view form object loaded with data from the server.  This method does not load values with the 
+        ''' exception that is by default thrown by the server.  If the form being loaded uses controller operations that have
+        ''' parameters with explicit value binding, it is necessary to use a CreateRequest to send a value in the parameters
+        ''' collection of the request and the CreateRequest(DashboardViewFormLoadRequest request) method to load the data.
+        ''' </summary> 
+        ''' <param name="provider">The provider containing the web service proxy and session token used to call the web service.</param>
+        ''' <param name="recordId">The string representation of a guid identifying a specific record using the form.</param>
+        Public Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As DashboardViewFormData
+            ' The record ID is checked before any request is built, and it is set on the request
+            ' only after this call returns.
+            Eltelix.DorveTec.WebAPI.DataFormServices.ValidateRecordId(recordId)
+            Dim request As DataFormLoadRequest = CreateRequest(provider)
+            request.RecordID = recordId
+            Return LoadData(provider, request)
+        End Function
+
+        ''' <summary>
+        ''' Creates and loads a view form object loaded with data from the server.
+        ''' </summary>
+        ''' <param name="provider">The provider containing the web service proxy and session token used to call the web service.</param>
+        ''' <param name="request">A data form load request created by the DashboardViewForm.CreateRequest.</param>
+        Public Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As DataFormLoadRequest) As DashboardViewFormData
+            ' The request should come from CreateRequest, so it names the same form ID that
+            ' DashboardViewFormData reports.
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.GetFormData(Of DashboardViewFormData)(provider, request)
+        End Function
+    End Class
+
+End Namespace

@@ -1,0 +1,75 @@
+Option Explicit On
+Option Strict On
+
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.WebAPI.ServiceProxy
+
+Namespace ViewForms.SimpleDataList
+
+    '''<summary>
+    ''' A class to load data for a data form.
+    '''</summary>
+    ''' <remarks>
+    ''' This data form's specification RECORD ID is "3ba9bc61-d346-4257-8aed-5ea1fbfcee3b"
+    ''' This code may be regenerated... do not modify.
+    ''' </remarks>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class SimpleDataListPageExpressionViewForm
+
+        ''' <summary>
+        ''' This form specification's id. Every request from CreateRequest uses it, and
+        ''' SimpleDataListPageExpressionViewFormData.DataFormInstanceID returns the same value.
+        ''' </summary>
+        Private Shared ReadOnly _specId As New System.Guid("3ba9bc61-d346-4257-8aed-5ea1fbfcee3b")
+
+        'Constructor marked private to prevent this static class from being instantiated.
+        Private Sub New()
+            MyBase.New()
+        End Sub
+
+        Public Shared ReadOnly Property SpecId As System.Guid
+            Get
+                Return _specId
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Creates a request for DataFormLoad
+        ''' </summary>
+        ''' <param name="provider">This is the web service provider.</param>
+        Public Shared Function CreateRequest(ByVal provider As DorveTecWebServiceProvider) As DataFormLoadRequest
+            ' A new request is built on each call. Callers may fill in further fields before
+            ' passing it to the request overload of LoadData.
+            Return DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+        End Function
+
+        ''' <summary>
+        ''' Loads data for a data related to the specified record form using the record id in a new DataFormLoadRequest.
+        ''' </summary>
+        ''' <param name="provider">This is the web service provider.</param>
+        ''' <param name="recordId">This is the record id to be base the form load on.</param>
+        ''' <returns>The form data.</returns>
+        Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As SimpleDataListPageExpressionViewFormData
+            ' Validation runs first, so an id that fails it stops before a request exists.
+            DataFormServices.ValidateRecordId(recordId)
+            Dim loadRequest As DataFormLoadRequest = CreateRequest(provider)
+            loadRequest.RecordID = recordId
+            Return LoadData(provider, loadRequest)
+        End Function
+
+
+        ''' <summary>
+        ''' Loads data for a data form.
+        ''' </summary>
+        ''' <param name="provider">This is the web service provider.</param>
+        ''' <param name="request">DataFormLoadRequest used for loading data for a data form.</param>
+        ''' <returns>The form data.</returns>
+        Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal request As DataFormLoadRequest) As SimpleDataListPageExpressionViewFormData
+            ' Nothing is added to the request here, so the caller of this overload is responsible
+            ' for RecordID.
+            Return DataFormServices.GetFormData(Of SimpleDataListPageExpressionViewFormData)(provider, request)
+        End Function
+
+    End Class
+
+End Namespace

@@ -1,0 +1,4 @@
+Namespace AddForms.Constituent
+Partial Public NotInheritable Class ConstituentBatchRowCommitAddForm3Save
+End Class
+End Namespace

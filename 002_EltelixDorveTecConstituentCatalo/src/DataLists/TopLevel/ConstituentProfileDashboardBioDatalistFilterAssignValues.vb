@@ -1,0 +1,42 @@
+Option Strict On
+
+Imports Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel
+Imports System.CodeDom.Compiler
+Imports System.Activities
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+
+Namespace DataLists.TopLevel
+
+    ' Define Assign activity, which will allow people to pass custom values...
+    <ActivityToolboxInfoAttribute( _
+    GetType(ActivityToolboxInfoAttribute), _
+    "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
+    "ConstituentProfileDashboardBioDatalist (Filter Assign Values)" _
+    )> _
+    <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class ConstituentProfileDashboardBioDatalistFilterAssignValues
+        Inherits DataListFilterAssignValues(Of ConstituentProfileDashboardBioDatalistFilterData)
+
+        Public Property CONSTITUENTID As InArgument(Of Nullable(Of Guid))
+
+        Public Property ISVISIBLE As InArgument(Of Nullable(Of Boolean))
+
+        ''' <summary>
+        ''' A field is written only when its argument has a bound expression. An unbound argument
+        ''' leaves the value already in fd untouched.
+        ''' </summary>
+        Protected Overrides Sub AssignValuesToFilterData(ByVal context As CodeActivityContext, ByVal fd As ConstituentProfileDashboardBioDatalistFilterData)
+            Dim arg As Activity
+            ' A bound expression that evaluates to Nothing still overwrites the field, clearing
+            ' it.
+            arg = Me.CONSTITUENTID.Expression
+            If (Not (arg) Is Nothing) Then fd.CONSTITUENTID = Me.CONSTITUENTID.Get(context)
+            ' Checked on its own, so either field can be set without the other.
+            arg = Me.ISVISIBLE.Expression
+            If (Not (arg) Is Nothing) Then fd.ISVISIBLE = Me.ISVISIBLE.Get(context)
+        End Sub
+
+    End Class
+
+
+End Namespace

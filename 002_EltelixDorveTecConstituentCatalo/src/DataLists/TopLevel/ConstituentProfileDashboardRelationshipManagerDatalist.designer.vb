@@ -1,0 +1,80 @@
+#If (Not _MyType = "Console") Then
+Option Strict Off
+Option Explicit On
+
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+Imports System.Activities
+Imports Eltelix.DorveTec.WebAPI
+Imports System
+Imports Eltelix.DorveTec
+Imports Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel
+
+Namespace DataLists.TopLevel
+    
+    '''<summary>
+    '''Activity for ConstituentProfileDashboardRelationshipManagerDataListLoad.
+    '''</summary>
+    <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0"),  _
+     ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", "ConstituentProfileDashboardRelationshipManagerDataList (Load)"),  _
+     Global.System.ComponentModel.Designer(GetType(DataListLoadDesigner))>  _
+    Public NotInheritable Class ConstituentProfileDashboardRelationshipManagerDataListLoad
+        Inherits DataListLoad(Of ConstituentProfileDashboardRelationshipManagerDataListRow)
+        
+        Public Property FilterData() As InArgument(Of ConstituentProfileDashboardRelationshipManagerDataListFilterData)
+        
+        Protected Overrides Function GetDataListRows(ByVal provider As DorveTecWebServiceProvider, ByVal activityContext As CodeActivityContext) As ConstituentProfileDashboardRelationshipManagerDataListRow()
+            ' Get the filter data structure.
+            Dim fd = Me.FilterData.Get(activityContext)
+            Return ConstituentProfileDashboardRelationshipManagerDataList.GetRows(provider, fd)
+        End Function
+        
+        Public Overrides ReadOnly Property CatalogSpecName() As String
+            Get
+                Return "Constituent Profile Dashboard Relationship Manager Data List"
+            End Get
+        End Property
+        
+        Public Overrides ReadOnly Property CatalogSpecDescription() As String
+            Get
+                Return "Constituent profile dashboard relationship manager list"
+            End Get
+        End Property
+        
+        Public Overrides ReadOnly Property CatalogSpecContextRecordType() As String
+            Get
+                Return ""
+            End Get
+        End Property
+
+	End Class
+
+    '''<summary>
+    '''Activity for ConstituentProfileDashboardRelationshipManagerDataListFilterAssignValues.
+    '''</summary>
+    <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0"),  _
+     ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "ConstituentProfileDashboardRelationshipManagerDataList (Filter Assign Values)")>  _
+    Public NotInheritable Class ConstituentProfileDashboardRelationshipManagerDataListFilterAssignValues
+        Inherits DataListFilterAssignValues(Of ConstituentProfileDashboardRelationshipManagerDataListFilterData)
+
+        Public Property CONSTITUENTID() As InArgument(Of Global.System.Nullable(Of Global.System.Guid))
+        Public Property ISVISIBLE() As InArgument(Of Global.System.Nullable(Of Global.System.Boolean))
+        
+        Protected Overrides Sub AssignValuesToFilterData(ByVal context As CodeActivityContext, ByVal fd As ConstituentProfileDashboardRelationshipManagerDataListFilterData)
+
+            Dim a As Global.System.Activities.Activity = CONSTITUENTID.Expression
+            If a IsNot Nothing Then
+                fd.CONSTITUENTID = CONSTITUENTID.Get(context)
+            End If
+
+            a = ISVISIBLE.Expression
+            If a IsNot Nothing Then
+                fd.ISVISIBLE = ISVISIBLE.Get(context)
+            End If
+
+        End Sub
+        
+        
+    End Class
+
+End Namespace
+#End If

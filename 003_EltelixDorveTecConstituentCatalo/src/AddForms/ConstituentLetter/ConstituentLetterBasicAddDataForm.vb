@@ -1,0 +1,41 @@
+#If Not WEBGLUE Then
+Option Strict On
+
+Imports Eltelix.DorveTec
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace AddForms.ConstituentLetter
+	''' <summary>
+	''' Static entry point for loading the basic constituent letter add form, returning
+	''' ConstituentLetterBasicAddDataFormData; no instances can be created.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+	Public NotInheritable Class ConstituentLetterBasicAddDataForm
+		Private Sub New()
+			MyBase.New()
+		End Sub
+
+		Private Shared ReadOnly _specId As Guid
+		Public Shared ReadOnly Property SpecId() As Guid
+			Get
+				Return _specId
+			End Get
+		End Property
+		Public Shared Function CreateLoadRequest(ByVal provider As DorveTecWebServiceProvider) As ServiceProxy.DataFormLoadRequest
+			Return DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+		End Function
+		''' <summary>
+		''' Builds a request for this form's spec, attaches the context record ID, and hands off to
+		''' the request overload.
+		''' </summary>
+		Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As ConstituentLetterBasicAddDataFormData
+			Dim request As ServiceProxy.DataFormLoadRequest = ConstituentLetterBasicAddDataForm.CreateLoadRequest(provider)
+			request.ContextRecordID = contextRecordId
+			Return LoadData(provider, request)
+		End Function
+		Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal request As ServiceProxy.DataFormLoadRequest) As ConstituentLetterBasicAddDataFormData
+			Return DataFormServices.GetFormData(Of ConstituentLetterBasicAddDataFormData)(provider, request)
+		End Function
+	End Class
+End Namespace
+#End If

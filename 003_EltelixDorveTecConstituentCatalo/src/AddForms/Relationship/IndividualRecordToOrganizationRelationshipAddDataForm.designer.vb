@@ -1,0 +1,42 @@
+Option Strict Off
+Option Explicit On
+
+
+Imports System.ComponentModel
+Imports Eltelix.DorveTec.XmlTypes.DataForms
+Imports Eltelix.DorveTec.WebAPI.ServiceProxy
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace AddForms.Relationship
+<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+Public NotInheritable Class IndividualRecordToOrganizationRelationshipAddDataForm
+    Private Shared ReadOnly _specId As System.Guid = New Guid("f2b84bc1-6905-4c6b-83d3-66a49f04e7ab")
+
+    Private Sub New()
+        ' prevent instantiation
+    End Sub
+
+    Public Shared ReadOnly Property SpecId As Guid
+        Get
+            Return _specId
+        End Get
+    End Property
+
+    Public Shared Function CreateLoadRequest(ByVal provider As DorveTecWebServiceProvider) As DataFormLoadRequest
+        Return DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+    End Function
+
+    Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As IndividualRecordToOrganizationRelationshipAddDataFormData
+        Dim request As DataFormLoadRequest = CreateLoadRequest(provider)
+        request.ContextRecordID = contextRecordId
+        Return LoadData(provider, request)
+    End Function
+
+    Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal request As DataFormLoadRequest) As IndividualRecordToOrganizationRelationshipAddDataFormData
+        Return DataFormServices.GetFormData(Of IndividualRecordToOrganizationRelationshipAddDataFormData)(provider, request)
+    End Function
+
+End Class
+
+
+End Namespace

@@ -1,0 +1,133 @@
+Imports System
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace CodeTables
+
+''' <summary>
+''' Shared wrappers over CodeTableServices for the Interaction Media Link Type code table. Add,
+''' Update and Delete name the table by CodeTableId, while GetDescription, GetId and GetList name it
+''' by DBTableName, so both must match.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")>
+Public NotInheritable Class InteractionMediaLinkType
+
+#Region " Types "
+#End Region
+
+    Private Shared _codeTableId As System.Guid
+
+    ''' <summary>
+    ''' Private so no instance can be created; every member is Shared.
+    ''' </summary>
+    Private Sub New()
+
+    End Sub
+
+    Public Shared ReadOnly Property CodeTableId() As System.Guid
+        Get
+            Return _codeTableId
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Display name only; no call in this class passes it to the service.
+    ''' </summary>
+    Public Shared ReadOnly Property CodeTableName() As String
+        Get
+            Return "Interaction Media Link Type"
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property DBTableName() As String
+        Get
+            Return "INTERACTIONMEDIALINKTYPECODE"
+        End Get
+    End Property
+
+    Public Shared Function Add(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal description As String _
+    ) As Guid
+        Return CodeTableServices.Add(provider, CodeTableId, description)
+    End Function
+
+    Public Shared Function Add(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal description As String, _
+        ByVal active As Boolean _
+    ) As Guid
+        Return CodeTableServices.Add(provider, CodeTableId, description, active)
+    End Function
+
+    Public Shared Function Add(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal description As String, _
+        ByVal active As Boolean, _
+        ByVal sequence As System.Nullable(Of Integer) _
+    ) As Guid
+        Return CodeTableServices.Add(provider, CodeTableId, description, active, sequence)
+    End Function
+
+    ''' <summary>
+    ''' Takes the entry id rather than the description; look the id up with GetId when only the text
+    ''' is known.
+    ''' </summary>
+    Public Shared Sub Delete(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal entryId As Guid _
+    )
+        CodeTableServices.Delete(provider, CodeTableId, entryId)
+    End Sub
+
+    Public Shared Function GetDescription(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal entryId As Guid _
+    ) As String
+        Return CodeTableServices.GetDescription(provider, DBTableName, entryId)
+    End Function
+
+    Public Shared Function GetId(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal description As String _
+    ) As Guid
+        Return CodeTableServices.GetID(provider, DBTableName, description)
+    End Function
+
+    Public Shared Sub Update(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal entryId As Guid, _
+        ByVal description As String _
+    )
+        CodeTableServices.Update(provider, CodeTableId, entryId, description)
+    End Sub
+
+    ''' <summary>
+    ''' Passing False for active is how an entry is deactivated here without deleting it.
+    ''' </summary>
+    Public Shared Sub Update(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal entryId As Guid, _
+        ByVal description As String, _
+        ByVal active As Boolean _
+    )
+        CodeTableServices.Update(provider, CodeTableId, entryId, description, active)
+    End Sub
+
+    Public Shared Sub Update(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal entryId As Guid, _
+        ByVal description As String, _
+        ByVal active As Boolean, _
+        ByVal sequence As System.Nullable(Of Integer) _
+    )
+        CodeTableServices.Update(provider, CodeTableId, entryId, description, active, sequence)
+    End Sub
+
+    ''' <summary>
+    ''' Inactive entries are omitted; use the overload taking CodeTableEntryIncludeOption to include
+    ''' them.
+    ''' </summary>
+    Public Shared Function GetList(ByVal provider As DorveTecWebServiceProvider) As CodeTableEntryItem()
+        Return CodeTableServices.GetList(provider, DBTableName, CodeTableEntryIncludeOption.ActiveOnly)
+    End Function
+
+    Public Shared Function GetList(ByVal provider As DorveTecWebServiceProvider, _
+        ByVal includeOption As CodeTableEntryIncludeOption _
+    ) As CodeTableEntryItem()
+        Return CodeTableServices.GetList(provider, DBTableName, includeOption)
+    End Function
+
+End Class
+
+End Namespace

@@ -1,0 +1,92 @@
+#Region " Imports "
+
+Imports Eltelix.DorveTec.XmlTypes
+Imports Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists
+
+#End Region
+
+Namespace DataLists.TopLevel
+
+''' <summary>
+''' Contains the fields used to create a DataList Filter
+''' </summary>
+<Serializable> _
+<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+Public NotInheritable Class ConstituentProfileDashboardGroupMemberGivingSummaryDatalistFilterData
+
+	''' <summary>
+	''' Each field is nullable. Leaving one unset keeps it out of the built filter item.
+	''' </summary>
+	Private _CONSTITUENTID AS Nullable(Of Guid)
+	''' <summary>
+	''' ID of the constituent that the givings should be filtered by.
+	''' </summary>
+	''' <value>The constituent id.</value>
+	Public Property CONSTITUENTID () As Nullable(Of Guid)
+		Get
+			Return _CONSTITUENTID
+		End Get
+		Set(value As Nullable(Of Guid))
+			_CONSTITUENTID = value
+		End Set
+	End Property
+	Private _ISVISIBLE AS Nullable(Of Boolean)
+	''' <summary>
+	''' Flag to remove from filter because user cannot see constituent visibility.
+	''' </summary>
+	''' <value>The is visible.</value>
+	Public Property ISVISIBLE () As Nullable(Of Boolean)
+		Get
+			Return _ISVISIBLE
+		End Get
+		Set(value As Nullable(Of Boolean))
+			_ISVISIBLE = value
+		End Set
+	End Property
+	Private _SELECTEDCURRENCYID AS Nullable(Of Guid)
+	''' <summary>
+	''' ID of the currency to display in the amount fields of this data list.
+	''' </summary>
+	''' <value>The selected currency id.</value>
+	Public Property SELECTEDCURRENCYID () As Nullable(Of Guid)
+		Get
+			Return _SELECTEDCURRENCYID
+		End Get
+		Set(value As Nullable(Of Guid))
+			_SELECTEDCURRENCYID = value
+		End Set
+	End Property
+	''' <summary>
+	''' Builds the data form item for filter.
+	''' </summary>
+	''' <returns>DataFormItem.</returns>
+	Friend Function BuildDataFormItemForFilter () As Eltelix.DorveTec.XmlTypes.DataForms.DataFormItem
+
+		Dim DataFormItemForFilter = New Eltelix.DorveTec.XmlTypes.DataForms.DataFormItem
+
+		Dim NullableValueToAdd as Object
+		'set nullable values
+		NullableValueToAdd = Nothing
+		' Assigning each Nullable to an Object boxes it, so an unset one arrives at
+		' SetValueIfNotNull as Nothing. The keys name the data list's parameters.
+		NullableValueToAdd = Me.CONSTITUENTID
+		DataFormItemForFilter.SetValueIfNotNull("CONSTITUENTID", NullableValueToAdd)
+		NullableValueToAdd = Me.ISVISIBLE
+		DataFormItemForFilter.SetValueIfNotNull("ISVISIBLE", NullableValueToAdd)
+		NullableValueToAdd = Me.SELECTEDCURRENCYID
+		DataFormItemForFilter.SetValueIfNotNull("SELECTEDCURRENCYID", NullableValueToAdd)
+
+		' If nothing was set, Nothing is returned rather than an empty item. The request then
+		' carries Nothing as its Parameters.
+		If DataFormItemForFilter.Values Is Nothing OrElse DataFormItemForFilter.Values.count = 0 Then
+			Return Nothing
+		Else
+			Return DataFormItemForFilter
+		End If
+
+
+	End Function
+
+End Class
+
+End Namespace

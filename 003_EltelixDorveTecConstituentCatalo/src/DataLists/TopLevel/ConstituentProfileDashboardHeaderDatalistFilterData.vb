@@ -1,0 +1,76 @@
+#Region "Imports statements"
+
+Option Strict On
+Option Explicit On
+
+Imports System.CodeDom.Compiler
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.WebAPI.ServiceProxy
+Imports Eltelix.DorveTec.XmlTypes.DataForms
+#End Region
+
+Namespace DataLists.TopLevel
+
+    ''' <summary>
+    ''' A filter class that can be used when querying or executing the
+    ''' ConstituentProfileDashboardHeaderDatalist data list.
+    ''' </summary>
+    <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
+    <Serializable()> _
+    Public NotInheritable Class ConstituentProfileDashboardHeaderDatalistFilterData
+
+        ''' <summary>
+        ''' Nullable so that an unset constituent is left out of the filter instead of being sent.
+        ''' This list takes no visibility filter.
+        ''' </summary>
+        Private _CONSTITUENTID As System.Nullable(Of System.Guid)
+
+        ''' <summary>
+        ''' The default constructor for this class.
+        ''' </summary>
+        <System.Diagnostics.DebuggerNonUserCode()> _
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        ''' <summary>
+        ''' CONSTITUENTID Property
+        ''' </summary>
+        Public Property CONSTITUENTID() As System.Nullable(Of System.Guid)
+            Get
+                Return _CONSTITUENTID
+            End Get
+            Set(value As System.Nullable(Of System.Guid))
+                _CONSTITUENTID = value
+            End Set
+        End Property
+
+
+        ''' <summary>
+        ''' Creates a DataFormItem object that contains the non-null
+        ''' properties of this instance. This method is primarily used to
+        ''' specify filtering criteria when calling data list services.
+        ''' </summary>
+        Friend Function BuildDataFormItemForFilter() As DataFormItem
+
+            Dim parameters As New DataFormItem()
+            Dim objectPropertyValue As Object = Nothing
+
+
+            ' A Nullable with no value boxes to Nothing, so SetValueIfNotNull skips it. The quoted
+            ' key is the name sent to the service.
+            objectPropertyValue = CONSTITUENTID : parameters.SetValueIfNotNull("CONSTITUENTID", objectPropertyValue)
+
+            ' With no constituent set this returns Nothing, so an empty filter object gives the
+            ' same request as passing no filter.
+            If parameters.Values Is Nothing OrElse parameters.Values.Count = 0 Then
+                Return Nothing
+            End If
+
+            Return parameters
+
+        End Function
+
+    End Class
+
+End Namespace

@@ -1,0 +1,106 @@
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.WebAPI.ServiceProxy
+
+Namespace RecordOperations.NameFormatField
+
+	''' <summary>
+	''' Has only shared members, so it is used through the class name and keeps no per-instance
+	''' state.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+	Public NotInheritable Class NameFormatFieldDelete
+	''' <summary>
+	''' The record operation spec ID for the NameFormatFieldDelete
+	''' record operation.
+	''' </summary>
+	Private Shared _specId As Guid
+		''' <summary>
+		''' Private, so no instance is ever created.
+		''' </summary>
+		Private Sub New ()
+			MyBase.New()
+		End Sub
+
+		''' <summary>
+		''' Both request builders read this one value, so the prompt and the executed operation
+		''' cannot drift apart.
+		''' </summary>
+		Public Shared ReadOnly Property SpecId() As Guid
+			Get
+				Return _specId
+			End Get
+		End Property
+		''' <summary>
+		''' Constructs a <Link ServiceProxy.RecordOperationPerformRequest> for this record
+		''' operation, supplying all required references.
+		''' </summary>
+		''' <param name="provider">The web service provider to use.</param>
+		''' <returns>A <Link ServiceProxy.RecordOperationPerformRequest> initialized for this
+		''' record operation.</returns>
+		Public Shared Function CreateRequest (ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationPerformRequest
+			' The request comes back without a record ID; callers must set ID before executing it.
+			Return RecordOpServices.CreateRecordOperationPerformRequest (provider, SpecId)
+		End Function
+
+		''' <summary>
+		''' Executes the NameFormatFieldDelete record operation against
+		''' the NameFormatField record specified by <paramref name="recordID"/>
+		''' using the supplied web service provider. This convenience
+		''' method constructs a <Link ServiceProxy.RecordOperationPerformRequest> using the
+		''' record operation spec id, record ID, and web service provider.
+		''' </summary>
+		''' <param name="provider">The web service provider to use.</param>
+		''' <param name="recordID"></param>
+		Public Shared Sub ExecuteOperation (ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, _
+		ByVal recordID As String)
+			Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationPerformRequest
+
+			request = CreateRequest (provider)
+			' Set after CreateRequest because each call returns a new request; the value is not
+			' checked here.
+			request.ID = recordID
+
+			' Hands off to the request overload so both entry points share one execution path.
+			ExecuteOperation (provider, request)
+		End Sub
+
+		''' <summary>
+		''' Executes the NameFormatFieldDelete record operation using
+		''' the supplied web service provider and record operation request.
+		''' It is expected that the <paramref name="request"/> is fully
+		''' configured.
+		''' </summary>
+		''' <remarks>
+		''' Must be initialized through a call to 
+		''' <see cref="NameFormatFieldDelete.CreateRequest"/>.
+		''' </remarks>
+		''' <param name="provider">The web service provider to use.</param>
+		''' <param name="request"></param>
+		Public Shared Sub ExecuteOperation (ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, _
+		ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationPerformRequest)
+			' No error handling; any failure from the service call reaches the caller unchanged.
+			RecordOpServices.ExecuteOperation (provider, request)
+		End Sub
+
+		''' <summary>
+		''' Requests the Prompt for the NameFormatFieldDelete record
+		''' operation, which is called to present a message to the UI before the record
+		''' operation is executed.
+		''' </summary>
+		''' <param name="provider">The web service provider to use.</param>
+		''' <param name="recordID"></param>
+		Public Shared Function GetPrompt (ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, _
+		ByVal recordID As String) As String
+			Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationGetPromptRequest
+
+			' Built as a separate prompt request type, not from CreateRequest.
+			request = RecordOpServices.CreateGetPromptRequest (provider, SpecId)
+			request.ID = recordID
+			' Only fetches the text; the operation still needs its own ExecuteOperation call.
+			Return RecordOpServices.GetPrompt (provider, request)
+		End Function
+
+	End Class
+	' Class NameFormatFieldDelete
+End Namespace
+' Namespace Eltelix.DorveTec.Constituent.Catalog.WebApiClient.RecordOperations.NameFormatField

@@ -1,0 +1,12 @@
+Option Strict Off
+Option Explicit On
+
+Namespace Kpi
+    
+    <System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="bb_dorvetec_kpi")>  _
+    Public Enum KpiInstanceHistoryType
+        SaveAllValues
+        SaveLastNValues
+    End Enum
+End Namespace

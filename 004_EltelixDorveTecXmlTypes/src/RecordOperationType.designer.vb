@@ -1,0 +1,11 @@
+Option Strict Off
+Option Explicit On
+
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.3038"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(Namespace:="bb_dorvetec_recordoperation")>  _
+Public Enum RecordOperationType
+    Delete
+    Update
+End Enum

@@ -1,0 +1,10 @@
+Option Strict Off
+Option Explicit On
+
+Namespace Roles
+    
+    Public Enum XmlSystemRoleBatchTypePermState
+        Deny
+        Grant
+    End Enum
+End Namespace

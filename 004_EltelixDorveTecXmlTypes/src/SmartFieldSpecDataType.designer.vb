@@ -1,0 +1,15 @@
+Option Strict Off
+Option Explicit On
+
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.3038"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(Namespace:="bb_dorvetec_smartfield")>  _
+Public Enum SmartFieldSpecDataType
+    [String]
+    [Integer]
+    [Date]
+    Money
+    [Boolean]
+    Record
+End Enum

@@ -1,0 +1,47 @@
+Imports System.Activities
+Imports System.ComponentModel
+Imports System.ComponentModel.Design
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+Imports Eltelix.DorveTec.WebAPI
+Namespace AddForms.Page
+''' <summary>
+''' Save step of the Page add form. It declares no arguments of its own and overrides only the spec
+''' metadata.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")>  _
+<Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "PageAddForm (Save)")>  _
+<ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSaveDesigner))>  _
+Public NotInheritable Class PageAddFormSave
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSave(Of Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.Page.PageAddFormData)
+    ''' <summary>
+    ''' These strings match those in PageAddFormLoad and PageAddForm, so all three steps describe
+    ''' the same spec.
+    ''' </summary>
+    Public Overrides ReadOnly Property CatalogSpecName() As String
+        Get
+            Return "Page Add Form"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property CatalogSpecDescription() As String
+        Get
+            Return "Adds a page to the system"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property CatalogSpecRecordType() As String
+        Get
+            Return "Page"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property CatalogSpecContextRecordType() As String
+        Get
+            Return ""
+        End Get
+    End Property
+
+End Class
+
+End Namespace

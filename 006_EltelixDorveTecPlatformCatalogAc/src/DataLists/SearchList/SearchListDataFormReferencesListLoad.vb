@@ -1,0 +1,49 @@
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.SearchList
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+
+Namespace DataLists.SearchList
+	''' <summary>
+	''' Workflow activity that loads, through the catalog web service, the rows for the data forms
+	''' that use one search list.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCode("SyneTro", "2010.7.1.0")> _
+	<ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", "SearchListDataFormReferencesList (Load)")> _
+	<System.ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoadDesigner))> _
+	Public NotInheritable Class SearchListDataFormReferencesListLoad
+		Inherits Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoad(Of SearchListDataFormReferencesListRow)
+
+
+		''' <summary>
+		''' Identifier of the search list whose data form references are listed.
+		''' </summary>
+		Public Property ContextRecordId As System.Activities.InArgument(Of String)
+
+
+		Protected Overrides Function GetDataListRows(provider As WebAPI.DorveTecWebServiceProvider, activityContext As System.Activities.CodeActivityContext) As SearchListDataFormReferencesListRow()
+			' Can only be read while the activity runs, through its context.
+			Dim _ContextRecordId As String = Me.ContextRecordId.Get((activityContext))
+			' Handed on unchanged. Nothing or an empty value is not rejected here.
+			Dim returnValue As SearchListDataFormReferencesListRow() = SearchListDataFormReferencesList.GetRows(provider, _ContextRecordId)
+			Return returnValue
+		End Function
+
+		Public Overrides ReadOnly Property CatalogSpecName As String
+			Get
+				Return "Search List Data Form References List"
+			End Get
+		End Property
+
+		Public Overrides ReadOnly Property CatalogSpecDescription As String
+			Get
+				Return "Displays information about the data forms that use the given search list."
+			End Get
+		End Property
+
+		Public Overrides ReadOnly Property CatalogSpecContextRecordType As String
+			Get
+				' Shared with the other search list loaders.
+				Return "Search List"
+			End Get
+		End Property
+	End Class
+End Namespace

@@ -1,0 +1,65 @@
+Imports System.Activities
+Imports System.Collections.Generic
+Imports System.ComponentModel
+Imports System.ComponentModel.Design
+Imports System.Linq.Expressions
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+Imports Eltelix.DorveTec.WebApi.Catalog
+
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace DataLists.TopLevel
+''' <summary>
+''' Returns a status list for the global change business process.
+''' </summary>
+<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
+                "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", _
+                "GlobalChangeProcessStatusList (Load)")> _
+<Designer(GetType(DataListLoadDesigner))> _
+<CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+Public NotInheritable Class GlobalChangeProcessStatusListLoad
+
+    Inherits DataListLoad(Of GlobalChangeProcessStatusListRow)
+
+    ''' <summary>
+    ''' The filter is passed to the web API unchanged. Fill it in the workflow with
+    ''' GlobalChangeProcessStatusListFilterAssignValues before this activity runs.
+    ''' </summary>
+    Public Property FilterData As InArgument(Of GlobalChangeProcessStatusListFilterData)
+
+    ''' <summary>
+    ''' Reads the filter when the activity executes and makes one call through provider. The
+    ''' returned rows are handed back with no paging or extra filtering.
+    ''' </summary>
+    Protected Overrides Function GetDataListRows(provider As DorveTecWebServiceProvider, activityContext As CodeActivityContext) As GlobalChangeProcessStatusListRow()
+    Dim filter As GlobalChangeProcessStatusListFilterData = Me.FilterData.Get(activityContext)
+    Return GlobalChangeProcessStatusList.GetRows(provider, filter)
+    End Function
+
+
+        Public Overrides ReadOnly Property CatalogSpecName As String
+            Get
+                Return "Global Change Process Status List"
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property CatalogSpecDescription As String
+            Get
+                ' This text repeats the class summary word for word, so keep the two in step.
+                Return "Returns a status list for the global change business process."
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Every list loaded in this folder returns the same empty string here.
+        ''' </summary>
+        Public Overrides ReadOnly Property CatalogSpecContextRecordType As String
+            Get
+                Return ""
+            End Get
+        End Property
+
+
+End Class
+End Namespace

@@ -1,0 +1,65 @@
+Option Strict Off
+Imports System
+Imports System.Linq.Expressions
+Imports System.Activities
+Imports System.Collections.Generic
+Imports Eltelix.DorveTec.WebAPI.Models
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+
+Namespace DataLists.TopLevel
+
+	<System.CodeDom.Compiler.GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
+	<ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", "NewKPIsList (Load)")> _
+	<System.ComponentModel.Designer(GetType(DataListLoadDesigner))> _
+	Public NotInheritable Class NewKPIsListLoad
+		Inherits DataListLoad(Of NewKPIsListRow)
+
+		Public Property FilterData() As InArgument(Of NewKPIsListFilterData)
+
+		Protected Overrides Function GetDataListRows(ByVal provider As DorveTecWebServiceProvider, ByVal activityContext As CodeActivityContext) As NewKPIsListRow()
+			Dim fd As NewKPIsListFilterData = Me.FilterData.Get(activityContext)
+
+			Return NewKPIsList.GetRows(provider, fd)
+		End Function
+
+		Public Overrides ReadOnly Property CatalogSpecName As String
+			Get
+				Return "New KPIs List"
+			End Get
+		End Property
+
+		Public Overrides ReadOnly Property CatalogSpecDescription As String
+			Get
+				Return "Displays newly added KPIs in the application catalog."
+			End Get
+		End Property
+
+		Public Overrides ReadOnly Property CatalogSpecContextRecordType As String
+			Get
+				Return ""
+			End Get
+		End Property
+	End Class
+
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+	<ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "NewKPIsList (Filter Assign Values)")> _
+	Public NotInheritable Class NewKPIsListFilterAssignValues
+		Inherits DataListFilterAssignValues(Of NewKPIsListFilterData)
+
+		Public Property SHOWCODE As InArgument(Of NewKPIsListFilterData.SHOWCODEVALUES)
+		Public Property CONTEXTRECORDTYPEID As InArgument(Of Nullable(Of Guid))
+		Public Property INCLUDEALLPRODUCTS As InArgument(Of Nullable(Of Boolean))
+		Public Property DATAWINDOWOPEN As InArgument(Of Nullable(Of DateTime))
+		Public Property DATAWINDOWCLOSE As InArgument(Of Nullable(Of DateTime))
+
+		Protected Overrides Sub AssignValuesToFilterData(ByVal context As CodeActivityContext, ByVal fd As NewKPIsListFilterData)
+			If SHOWCODE.Expression IsNot Nothing Then fd.SHOWCODE = SHOWCODE.Get(context)
+			If CONTEXTRECORDTYPEID.Expression IsNot Nothing Then fd.CONTEXTRECORDTYPEID = CONTEXTRECORDTYPEID.Get(context)
+			If INCLUDEALLPRODUCTS.Expression IsNot Nothing Then fd.INCLUDEALLPRODUCTS = INCLUDEALLPRODUCTS.Get(context)
+			If DATAWINDOWOPEN.Expression IsNot Nothing Then fd.DATAWINDOWOPEN = DATAWINDOWOPEN.Get(context)
+			If DATAWINDOWCLOSE.Expression IsNot Nothing Then fd.DATAWINDOWCLOSE = DATAWINDOWCLOSE.Get(context)
+		End Sub
+	End Class
+End Namespace

@@ -1,0 +1,61 @@
+Option Strict On
+Imports System
+Imports System.Activities
+Imports System.Activities.Validation
+Imports System.Collections.Generic
+Imports System.ComponentModel
+Imports System.ComponentModel.Design
+Imports System.Security
+Imports System.Security.Permissions
+Imports Eltelix.DorveTec.Workflow.Core
+
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+
+Namespace DataLists.TopLevel
+''' <summary>
+''' UserDefinedDataListListLoad catalog activity.
+''' </summary>
+<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", "UserDefinedDataListList (Load)")> _
+<Designer(GetType(DataListLoadDesigner))> _
+<CodeDom.Compiler.GeneratedCodeAttribute("SyneTro", "2010.7.1.0")> _
+Public NotInheritable Class UserDefinedDataListListLoad
+	Inherits Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoad(Of Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.UserDefinedDataListListRow)
+
+	''' <summary>Filter arguments for UserDefinedDataListListLoad</summary>
+	Public Property FilterData As InArgument(Of Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.UserDefinedDataListListFilterData)
+
+	''' <summary>Returns the data list rows for the filter.</summary>
+	''' <param name="activityContext">Activity's context.</param>
+	Protected Overrides Function GetDataListRows(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal activityContext As CodeActivityContext) As Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.UserDefinedDataListListRow()
+		' FilterData is read from the context each time the activity runs, so the rows reflect the
+		' value bound for this run, not one fixed at design time.
+		Dim valueFilterData As Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.UserDefinedDataListListFilterData = FilterData.Get(activityContext)
+		' The rows from the web service call are returned as is; nothing here filters, sorts or
+		' counts them.
+		Return Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.UserDefinedDataListList.GetRows(provider, valueFilterData)
+	End Function
+
+	''' <summary>Name of the catalog spec</summary>
+	Public overrides ReadOnly Property CatalogSpecName() As String
+		Get
+			Return "User-Defined Data List List"
+		End Get
+	end Property
+
+	''' <summary>Description of the catalog spec</summary>
+	Public overrides ReadOnly Property CatalogSpecDescription() As String
+		Get
+			Return "Provides a list of data lists that were created from an ad-hoc query."
+		End Get
+	end Property
+
+	''' <summary>Context record type of the catalog spec</summary>
+	Public overrides ReadOnly Property CatalogSpecContextRecordType() As String
+		Get
+			' Left empty because this list takes no record ID. Its rows depend only on the filter
+			' data.
+			Return ""
+		End Get
+	end Property
+End Class
+End Namespace

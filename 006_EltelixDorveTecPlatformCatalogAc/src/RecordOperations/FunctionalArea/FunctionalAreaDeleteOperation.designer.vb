@@ -1,0 +1,42 @@
+Option Strict On
+Option Explicit On
+
+
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.RecordOperations.FunctionalArea
+
+Namespace RecordOperations.FunctionalArea
+<System.CodeDom.Compiler.GeneratedCodeAttribute("SyneTro", "2010.7.1.0")> _
+<Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "FunctionalAreaDelete (Execute)")> _
+<System.ComponentModel.Designer(GetType(Workflow.CatalogActivities.RecordOperationDesigner))> _
+Public NotInheritable Class FunctionalAreaDeleteOperation
+    Inherits Workflow.CatalogActivities.RecordOperation
+
+    Private Shared _recordOperationId As Guid
+
+    ''' <inheritdocs/>
+    Protected Overrides Sub ExecuteRecordOperation(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider)
+        Dim id As String = RecordId.Get(context)
+
+        FunctionalAreaDelete.ExecuteOperation(provider, id)
+    End Sub
+
+    Public Overrides ReadOnly Property CatalogSpecName As String
+        Get
+            Return "Functional Area Delete"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property CatalogSpecDescription As String
+        Get
+            Return "Removes a functional area from the system"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property RecordOperationId() As System.Guid
+        Get
+            Return _recordOperationId
+        End Get
+    End Property
+
+End Class
+End Namespace

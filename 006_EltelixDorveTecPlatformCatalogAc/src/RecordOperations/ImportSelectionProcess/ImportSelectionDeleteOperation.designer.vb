@@ -1,0 +1,39 @@
+Option Strict On
+Option Explicit On
+
+
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.RecordOperations
+
+Namespace RecordOperations.ImportSelectionProcess
+<Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ImportSelectionDelete (Execute)")> _
+<System.CodeDom.Compiler.GeneratedCodeAttribute("SyneTro", "2010.7.1.0")> _
+<System.ComponentModel.Designer(GetType(Workflow.CatalogActivities.RecordOperationDesigner))> _
+Public NotInheritable Class ImportSelectionDeleteOperation
+    Inherits Workflow.CatalogActivities.RecordOperation
+
+    Private Shared _recordOperationId As Guid
+
+    Protected Overrides Sub ExecuteRecordOperation(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider)
+        Dim id = RecordId.Get(context)
+        Eltelix.DorveTec.Platform.Catalog.WebApiClient.RecordOperations.ImportSelectionProcess.ImportSelectionDelete.ExecuteOperation(provider, id)
+    End Sub
+
+    Public Overrides ReadOnly Property CatalogSpecName As String
+        Get
+            Return "Import Selection: Delete"
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property CatalogSpecDescription As String
+        Get
+            Return "Deletes an import selection process."
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property RecordOperationId As System.Guid
+        Get
+            Return _recordOperationId
+        End Get
+    End Property
+End Class
+End Namespace

@@ -1,0 +1,78 @@
+Option Strict On
+Option Explicit On
+
+Imports System.Activities
+Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient.ViewForms
+Imports Eltelix.DorveTec.Workflow.CatalogActivities
+Imports Eltelix.DorveTec.WebAPI
+
+Namespace ViewForms.AdHocQuery
+    ''' <summary>
+    ''' The ad-hoc query summary form load activity itself.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("SyneTro", "2010.4.02.0")> _
+    <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.viewdataformtemplatespecToolbox.png", "AdHocQuerySummaryView (Load)")> _
+    <System.ComponentModel.Designer(GetType(ViewFormLoadDesigner))> _
+    Public NotInheritable Class AdHocQuerySummaryViewLoad
+        ' Inherits from a generic form
+        Inherits ViewFormLoad(Of WebApiClient.ViewForms.AdHocQuery.AdHocQuerySummaryViewData)
+
+        ''' <summary>
+        ''' Loads the summary view data for one record. The return type must match the generic
+        ''' argument given to ViewFormLoad above.
+        ''' </summary>
+        Protected Overrides Function ExecuteDataFormLoad(
+            ByVal context As System.Activities.CodeActivityContext,
+            ByVal provider As DorveTecWebServiceProvider,
+            ByVal recordId As String
+        ) As WebApiClient.ViewForms.AdHocQuery.AdHocQuerySummaryViewData
+            ' The type here must stay the same as the ViewFormLoad type argument, or the override
+            ' no longer matches.
+            Dim results As WebApiClient.ViewForms.AdHocQuery.AdHocQuerySummaryViewData
+
+            ' Call the web service to get the data
+            results = WebApiClient.ViewForms.AdHocQuery.AdHocQuerySummaryView.LoadData(provider, recordId)
+
+            ' The result of LoadData is handed back unchanged, and recordId is passed through as
+            ' given.
+            Return results
+
+        End Function
+
+
+        ''' <summary>
+        ''' A message expressing this activity's name.
+        ''' </summary>
+        ''' <value>A message representing this activity's name.</value>
+        Public Overrides ReadOnly Property CatalogSpecName() As String
+            Get
+                ' Returned verbatim as the spec name. The toolbox label in the class attribute is
+                ' a separate string and does not follow changes here.
+                Return "Ad-hoc query summary view"
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' A message expressing this activity's description.
+        ''' </summary>
+        ''' <value>A message representing this activity's description.</value>
+        Public Overrides ReadOnly Property CatalogSpecDescription() As String
+            Get
+                Return "Displays summary information for an ad-hoc query instance"
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Represents the record type of this activity.
+        ''' </summary>
+        ''' <value>The record type of this activity.</value>
+        Public Overrides ReadOnly Property CatalogSpecRecordType() As String
+            Get
+                ' Both ad-hoc query forms in this namespace report this same record type.
+                Return "Ad-hoc Query"
+            End Get
+        End Property
+
+
+    End Class
+End Namespace

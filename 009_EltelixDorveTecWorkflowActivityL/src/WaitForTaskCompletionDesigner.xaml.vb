@@ -1,0 +1,11 @@
+Imports System.Activities.Presentation.Metadata
+
+Partial Public Class WaitForTaskCompletionDesigner
+
+    ''' <summary>
+    ''' Loads this designer's XAML layout; without the call the designer shows no content.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,10 @@
+''' <summary>
+''' An unassigned option is IncludeActiveAndInactive, the first member, value 0.
+''' </summary>
+Public Enum CodeTableEntryIncludeOption
+
+  IncludeActiveAndInactive
+
+  IncludeActiveOnly
+
+End Enum

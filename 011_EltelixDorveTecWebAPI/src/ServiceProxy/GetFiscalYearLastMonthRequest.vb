@@ -1,0 +1,15 @@
+Imports Eltelix.DorveTec.Server
+Imports System.Xml
+Imports System.Xml.Serialization
+
+Namespace ServiceProxy
+
+	''' <summary>
+	''' Carries no fields of its own; everything sent comes from the ServiceRequest base.
+	''' </summary>
+	<System.Diagnostics.DebuggerStepThrough(), System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.3038"), System.ComponentModel.DesignerCategoryAttribute("code"), System.SerializableAttribute(), System.Xml.Serialization.XmlTypeAttribute([Namespace]:="Eltelix.DorveTec.WebService.API.1")> _
+	Public Class GetFiscalYearLastMonthRequest
+		Inherits Eltelix.DorveTec.Server.ServiceRequest
+	End Class
+
+End Namespace

@@ -1,0 +1,20 @@
+Imports System.Xml
+Imports System.Xml.Serialization
+Imports Eltelix.DorveTec
+Imports Eltelix.DorveTec.Server
+Imports Eltelix.DorveTec.Shell
+Imports Eltelix.DorveTec.Shell.UI
+Imports Eltelix.DorveTec.XmlTypes
+
+Namespace ServiceProxy
+
+	''' <summary>
+	''' Gets the UI widgets that are available for a user.
+	''' </summary>
+	<System.Diagnostics.DebuggerStepThrough(), System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.3038"), System.ComponentModel.DesignerCategoryAttribute("code"), System.SerializableAttribute(), System.Xml.Serialization.XmlTypeAttribute([Namespace]:="Eltelix.DorveTec.WebService.API.1")> _
+	Public Class ShellGetUserAvailableUIWidgetsRequest
+		Inherits ServiceRequest
+
+	End Class
+
+End Namespace
