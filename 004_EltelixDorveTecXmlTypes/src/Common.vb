@@ -68,7 +68,7 @@ Module Common
 		End If
 	End Function
 
-	Friend Function CreateSchemaSet(ByVal schemaResources() As String) As XmlSchemaSet
+	Friend Function CreateSchemaSet(ByVal ParamArray schemaResources() As String) As XmlSchemaSet
 		Dim schemaSet As New XmlSchemaSet
 		Dim resourceStream As Stream
 		Dim schemaName As String

@@ -16,6 +16,6 @@ Public NotInheritable Class DataListOutputType
 	Public DefaultImageKey As String
 
 	Public Shared Function CreateFromXML(ByVal xml As String) As DataListOutputType
-		Return CreateFromXML(Of DataListOutputType)(xml)
+		Return Common.CreateFromXML(Of DataListOutputType)(xml)
 	End Function
 End Class

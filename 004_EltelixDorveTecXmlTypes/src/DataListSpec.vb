@@ -94,9 +94,9 @@ Public NotInheritable Class DataListSpec
 	''' </summary>
 	Public Shared Function CreateFromXML(ByVal xml As String, ByVal bValidate As Boolean) As DataListSpec
 		If bValidate = False Then
-			Return CreateFromXML(Of DataListSpec)(xml)
+			Return Common.CreateFromXML(Of DataListSpec)(xml)
 		Else
-			Dim sin As DataListSpec = CreateFromXML(Of DataListSpec)(xml, _schemaSet)
+			Dim sin As DataListSpec = Common.CreateFromXML(Of DataListSpec)(xml, _schemaSet)
 			Validate(sin)
 			Return sin
 		End If

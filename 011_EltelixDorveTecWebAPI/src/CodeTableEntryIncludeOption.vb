@@ -7,4 +7,12 @@ Public Enum CodeTableEntryIncludeOption
 
   IncludeActiveOnly
 
+  None = IncludeActiveAndInactive
+
+  [Default] = IncludeActiveAndInactive
+
+  ActiveOnly = IncludeActiveOnly
+
+  ExcludeInactive = IncludeActiveOnly
+
 End Enum

@@ -218,6 +218,11 @@ Public NotInheritable Class CodeTableServices
 
     End Sub
 
+    Public Shared Function GetList(ByVal provider As DorveTecWebServiceProvider, _
+                                    ByVal codeTableName As String) As CodeTableEntryItem()
+        Return GetList(provider, codeTableName, CodeTableEntryIncludeOption.Default)
+    End Function
+
     ''' <summary>
     ''' Returns the table's entries and never returns Nothing. When the reply has no Rows array, an
     ''' empty array comes back.

@@ -284,6 +284,16 @@ Public NotInheritable Class DataFormServices
 
     End Function
 
+    Private Shared ReadOnly _dataFormConverters As New Dictionary(Of Guid, Func(Of String, FormData))
+
+    Public Shared Sub RegisterDataFormConverter(ByVal dataFormInstanceID As Guid, ByVal converter As Func(Of String, FormData))
+        _dataFormConverters(dataFormInstanceID) = converter
+    End Sub
+
+    Public Shared Function ResolveDataFormId(ByVal dataFormId As String) As Guid
+        Return New Guid(dataFormId)
+    End Function
+
     ''' <summary>
     ''' Rejects both Nothing and the empty string.
     ''' </summary>

@@ -9,7 +9,7 @@ Namespace ServiceProxy
 	''' </summary>
 	<System.Diagnostics.DebuggerStepThrough(), System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.3038"), System.ComponentModel.DesignerCategoryAttribute("code"), System.SerializableAttribute(), System.Xml.Serialization.XmlTypeAttribute([Namespace]:="Eltelix.DorveTec.WebService.API.1")> _
 	Public Class GetFiscalYearLastMonthRequest
-		Inherits Eltelix.DorveTec.Server.ServiceRequest
+		Inherits ServiceRequest
 	End Class
 
 End Namespace

@@ -17,7 +17,7 @@ Namespace ServiceProxy
 		''' <summary>
 		''' SecurityContext for service client call.
 		''' </summary>
-		Public SecurityContext As Eltelix.DorveTec.Server.RequestSecurityContext
+		Public SecurityContext As RequestSecurityContext
 
 		''' <summary>
 		''' Value indicating wheater to skip searchlist localization or not.

@@ -17,9 +17,9 @@ Namespace ServiceProxy
 	Public Class SecurityUserGrantedFeatureRequest
 		Inherits ServiceRequest
 
-		Public SecurityContext As Eltelix.DorveTec.Server.RequestSecurityContext
+		Public SecurityContext As RequestSecurityContext
 
-		Public RecordContext As Eltelix.DorveTec.XmlTypes.RecordContext
+		Public RecordContext As RecordContext
 
 		''' <summary>
 		''' A request that omits FeatureType arrives as Form because the initializer runs before
@@ -27,7 +27,7 @@ Namespace ServiceProxy
 		''' is dropped whenever the value equals DefaultValue.
 		''' </summary>
 		<System.ComponentModel.DefaultValueAttribute(1), System.Xml.Serialization.XmlAttributeAttribute()> _
-		Public FeatureType As Eltelix.DorveTec.XmlTypes.SecurityFeatureType = Eltelix.DorveTec.XmlTypes.SecurityFeatureType.Form
+		Public FeatureType As SecurityFeatureType = SecurityFeatureType.Form
 
 		''' <summary>
 		''' Will be a form, menu, etc.
