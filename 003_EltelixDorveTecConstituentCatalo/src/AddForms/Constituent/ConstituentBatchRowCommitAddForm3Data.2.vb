@@ -101,7 +101,6 @@ Namespace AddForms.Constituent
         ''' FuzzyDate field here: DECEASEDDATE, SPOUSE_BIRTHDATE and the EDUCATIONALHISTORY start,
         ''' source, graduated and left dates. All of them therefore start alike.
         ''' </summary>
-        Private _BIRTHDATE As FuzzyDate = "00000000"
         Public Property BIRTHDATE() As FuzzyDate
             Get
                 Return _BIRTHDATE
@@ -116,7 +115,6 @@ Namespace AddForms.Constituent
         ''' never assigned carries Unknown. Changing this initializer changes what every new row
         ''' starts with.
         ''' </summary>
-        Private _GENDERCODE As GENDERCODEVALUES = GENDERCODEVALUES.Unknown
         Public Property GENDERCODE() As GENDERCODEVALUES
             Get
                 Return _GENDERCODE
@@ -158,7 +156,6 @@ Namespace AddForms.Constituent
         ''' this sent with no value must assign Nothing explicitly. NUMSUBSIDIARIES and both
         ''' PRIMARYBUSINESS counts follow the same rule.
         ''' </summary>
-        Private _NUMEMPLOYEES As System.Nullable(Of Integer) = 0
         Public Property NUMEMPLOYEES() As System.Nullable(Of Integer)
             Get
                 Return _NUMEMPLOYEES
@@ -168,7 +165,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _NUMSUBSIDIARIES As System.Nullable(Of Integer) = 0
         Public Property NUMSUBSIDIARIES() As System.Nullable(Of Integer)
             Get
                 Return _NUMSUBSIDIARIES
@@ -237,7 +233,6 @@ Namespace AddForms.Constituent
         ''' ADDRESS_OMITFROMVALIDATION, VALIDATEONLY, ISDECEASED, EDUCATIONALHISTORY_ISPRIMARYRECORD
         ''' and PRIMARYBUSINESS_ADDRESS_DONOTMAIL start the same way.
         ''' </summary>
-        Private _ADDRESS_DONOTMAIL As System.Nullable(Of Boolean) = False
         Public Property ADDRESS_DONOTMAIL() As System.Nullable(Of Boolean)
             Get
                 Return _ADDRESS_DONOTMAIL
@@ -256,7 +251,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _ADDRESS_OMITFROMVALIDATION As System.Nullable(Of Boolean) = False
         Public Property ADDRESS_OMITFROMVALIDATION() As System.Nullable(Of Boolean)
             Get
                 Return _ADDRESS_OMITFROMVALIDATION
@@ -342,7 +336,6 @@ Namespace AddForms.Constituent
         ''' The default is 0 with HasValue True, like the numeric counts. Assign Nothing to leave it
         ''' empty.
         ''' </summary>
-        Private _ADDRESS_CERTIFICATIONDATA As System.Nullable(Of Integer) = 0
         Public Property ADDRESS_CERTIFICATIONDATA() As System.Nullable(Of Integer)
             Get
                 Return _ADDRESS_CERTIFICATIONDATA
@@ -383,7 +376,6 @@ Namespace AddForms.Constituent
         ''' The default is False with HasValue True, so an instance that never sets this sends False
         ''' rather than no value.
         ''' </summary>
-        Private _VALIDATEONLY As System.Nullable(Of Boolean) = False
         Public Property VALIDATEONLY() As System.Nullable(Of Boolean)
             Get
                 Return _VALIDATEONLY
@@ -425,7 +417,6 @@ Namespace AddForms.Constituent
         ''' FuzzyDate fields use an eight-character one. The two types are distinct, so a value of
         ''' one cannot be stored in a property of the other without a conversion.
         ''' </summary>
-        Private _ADDRESS_STARTDATE As MonthDay = "0000"
         Public Property ADDRESS_STARTDATE() As MonthDay
             Get
                 Return _ADDRESS_STARTDATE
@@ -435,7 +426,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _ADDRESS_ENDDATE As MonthDay = "0000"
         Public Property ADDRESS_ENDDATE() As MonthDay
             Get
                 Return _ADDRESS_ENDDATE
@@ -485,7 +475,6 @@ Namespace AddForms.Constituent
         ''' ISDECEASED and DECEASEDDATE are independent fields. This class does not keep them
         ''' consistent: a deceased date can be set while this flag stays False, and the reverse.
         ''' </summary>
-        Private _ISDECEASED As System.Nullable(Of Boolean) = False
         Public Property ISDECEASED() As System.Nullable(Of Boolean)
             Get
                 Return _ISDECEASED
@@ -495,7 +484,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _DECEASEDDATE As FuzzyDate = "00000000"
         Public Property DECEASEDDATE() As FuzzyDate
             Get
                 Return _DECEASEDDATE
@@ -514,7 +502,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _EDUCATIONALHISTORY_ISPRIMARYRECORD As System.Nullable(Of Boolean) = False
         Public Property EDUCATIONALHISTORY_ISPRIMARYRECORD() As System.Nullable(Of Boolean)
             Get
                 Return _EDUCATIONALHISTORY_ISPRIMARYRECORD
@@ -528,7 +515,6 @@ Namespace AddForms.Constituent
         ''' This starts at the Unknown member of its own enum type, separate from GENDERCODEVALUES
         ''' and SPOUSE_GENDERCODEVALUES.
         ''' </summary>
-        Private _EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODE As EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODEVALUES = EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODEVALUES.Unknown
         Public Property EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODE() As EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODEVALUES
             Get
                 Return _EDUCATIONALHISTORY_CONSTITUENCYSTATUSCODE
@@ -545,7 +531,6 @@ Namespace AddForms.Constituent
         ''' MyBase.New and before the constructor body. A non-numeric string here would throw
         ''' InvalidCastException there and no instance would be created.
         ''' </summary>
-        Private _EDUCATIONALHISTORY_CLASSOF As System.Nullable(Of Integer) = CType("0", System.Nullable(Of Integer))
         Public Property EDUCATIONALHISTORY_CLASSOF() As System.Nullable(Of Integer)
             Get
                 Return _EDUCATIONALHISTORY_CLASSOF
@@ -564,7 +549,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _EDUCATIONALHISTORY_STARTDATE As FuzzyDate = "00000000"
         Public Property EDUCATIONALHISTORY_STARTDATE() As FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_STARTDATE
@@ -669,7 +653,6 @@ Namespace AddForms.Constituent
         ''' GENDERCODEVALUES. Copying one into the other therefore needs an explicit conversion
         ''' under Option Strict On, even if the members look the same.
         ''' </summary>
-        Private _SPOUSE_GENDERCODE As SPOUSE_GENDERCODEVALUES = SPOUSE_GENDERCODEVALUES.Unknown
         Public Property SPOUSE_GENDERCODE() As SPOUSE_GENDERCODEVALUES
             Get
                 Return _SPOUSE_GENDERCODE
@@ -679,7 +662,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _SPOUSE_BIRTHDATE As FuzzyDate = "00000000"
         Public Property SPOUSE_BIRTHDATE() As FuzzyDate
             Get
                 Return _SPOUSE_BIRTHDATE
@@ -711,7 +693,6 @@ Namespace AddForms.Constituent
         ''' The three SPOUSE_COPY flags start True, while every other Boolean flag in this class
         ''' starts False. To get False for any of them, a caller must clear each one separately.
         ''' </summary>
-        Private _SPOUSE_COPY_ADDRESS As System.Nullable(Of Boolean) = True
         Public Property SPOUSE_COPY_ADDRESS() As System.Nullable(Of Boolean)
             Get
                 Return _SPOUSE_COPY_ADDRESS
@@ -721,7 +702,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _SPOUSE_COPY_PHONENUMBER As System.Nullable(Of Boolean) = True
         Public Property SPOUSE_COPY_PHONENUMBER() As System.Nullable(Of Boolean)
             Get
                 Return _SPOUSE_COPY_PHONENUMBER
@@ -731,7 +711,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _SPOUSE_COPY_EMAILADDRESS As System.Nullable(Of Boolean) = True
         Public Property SPOUSE_COPY_EMAILADDRESS() As System.Nullable(Of Boolean)
             Get
                 Return _SPOUSE_COPY_EMAILADDRESS
@@ -906,7 +885,6 @@ Namespace AddForms.Constituent
         ''' <summary>
         ''' This starts False with HasValue True, matching ADDRESS_DONOTMAIL on the record itself.
         ''' </summary>
-        Private _PRIMARYBUSINESS_ADDRESS_DONOTMAIL As System.Nullable(Of Boolean) = False
         Public Property PRIMARYBUSINESS_ADDRESS_DONOTMAIL() As System.Nullable(Of Boolean)
             Get
                 Return _PRIMARYBUSINESS_ADDRESS_DONOTMAIL
@@ -928,7 +906,6 @@ Namespace AddForms.Constituent
         ''' <summary>
         ''' This starts at 0 with HasValue True, matching NUMEMPLOYEES on the record itself.
         ''' </summary>
-        Private _PRIMARYBUSINESS_NUMEMPLOYEES As System.Nullable(Of Integer) = 0
         Public Property PRIMARYBUSINESS_NUMEMPLOYEES() As System.Nullable(Of Integer)
             Get
                 Return _PRIMARYBUSINESS_NUMEMPLOYEES
@@ -938,7 +915,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _PRIMARYBUSINESS_NUMSUBSIDIARIES As System.Nullable(Of Integer) = 0
         Public Property PRIMARYBUSINESS_NUMSUBSIDIARIES() As System.Nullable(Of Integer)
             Get
                 Return _PRIMARYBUSINESS_NUMSUBSIDIARIES
@@ -1043,7 +1019,6 @@ Namespace AddForms.Constituent
         ''' HasValue True. The same InvalidCastException risk applies if the literal stops being an
         ''' integer string.
         ''' </summary>
-        Private _EDUCATIONALHISTORY_PREFERREDCLASSYEAR As System.Nullable(Of Integer) = CType("0", System.Nullable(Of Integer))
         Public Property EDUCATIONALHISTORY_PREFERREDCLASSYEAR() As System.Nullable(Of Integer)
             Get
                 Return _EDUCATIONALHISTORY_PREFERREDCLASSYEAR
@@ -1066,7 +1041,6 @@ Namespace AddForms.Constituent
         ''' This starts from the same eight-character literal as the other FuzzyDate fields, through
         ''' FuzzyDate's conversion from String.
         ''' </summary>
-        Private _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE As FuzzyDate = "00000000"
         Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE() As FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
@@ -1090,7 +1064,6 @@ Namespace AddForms.Constituent
         ''' EDUCATIONALHISTORY_DATELEFT and EDUCATIONALHISTORY_CLASSOF, and nothing here checks one
         ''' against another.
         ''' </summary>
-        Private _EDUCATIONALHISTORY_DATEGRADUATED As FuzzyDate = "00000000"
         Public Property EDUCATIONALHISTORY_DATEGRADUATED() As FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_DATEGRADUATED
@@ -1100,7 +1073,6 @@ Namespace AddForms.Constituent
             End Set
         End Property
 
-        Private _EDUCATIONALHISTORY_DATELEFT As FuzzyDate = "00000000"
         Public Property EDUCATIONALHISTORY_DATELEFT() As FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_DATELEFT

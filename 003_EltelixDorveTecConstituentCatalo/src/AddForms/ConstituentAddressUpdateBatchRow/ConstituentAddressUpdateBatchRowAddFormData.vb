@@ -54,8 +54,8 @@ Namespace AddForms.ConstituentAddressUpdateBatchRow
 		''' ToStorageString is called on this without a Nothing check when saving, so keep an
 		''' initial value here. The same applies to ENDDATE.
 		''' </summary>
-		Private _STARTDATE As MonthDay = "0000"
-		Private _ENDDATE As MonthDay = "0000"
+		Private _STARTDATE As MonthDay = CType("0000", MonthDay)
+		Private _ENDDATE As MonthDay = CType("0000", MonthDay)
 		Private _DONOTMAILREASONCODEID As System.Nullable(Of Guid)
 		Private _UPDATEMATCHINGHOUSEHOLDADDRESSES As System.Nullable(Of Boolean) = False
 		Private _HASMATCHINGADDRESSES As System.Nullable(Of Boolean) = False

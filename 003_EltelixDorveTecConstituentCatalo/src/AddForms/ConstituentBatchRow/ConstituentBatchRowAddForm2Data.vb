@@ -1338,7 +1338,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1371,7 +1371,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.SEQUENCE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                                Me.SEQUENCE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                             Else
                                 Me.SEQUENCE = CType(piValue, Nullable(Of Integer))
                             End If
@@ -1475,7 +1475,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1506,7 +1506,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.SEQUENCE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                                Me.SEQUENCE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                             Else
                                 Me.SEQUENCE = CType(piValue, Nullable(Of Integer))
                             End If
@@ -1587,7 +1587,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1665,7 +1665,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1753,7 +1753,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1857,7 +1857,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -1998,7 +1998,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -2027,7 +2027,7 @@ Namespace AddForms.ConstituentBatchRow
                                 ' The string form is parsed the same way as the top-level
                                 ' FuzzyDate fields, matching the ToStorageString output written on
                                 ' save.
-                                Me.DATEFROM = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue,String))
+                                Me.DATEFROM = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue,String))
                             Else
                                 Me.DATEFROM = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -2043,7 +2043,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.DATETO = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue,String))
+                                Me.DATETO = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue,String))
                             Else
                                 Me.DATETO = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -2150,7 +2150,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -2304,7 +2304,7 @@ Namespace AddForms.ConstituentBatchRow
                 Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
                 Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
                 Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-                Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+                Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
                 Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
                 piGuidValue = Guid.Empty
@@ -2428,7 +2428,7 @@ Namespace AddForms.ConstituentBatchRow
             Dim piDateTimeValue As Nullable(Of DateTime) = Nothing
             Dim piFuzzyDateValue As Eltelix.DorveTec.FuzzyDate? = Nothing
             Dim piMonthDayValue As Eltelix.DorveTec.MonthDay? = Nothing
-            Dim piTimeValue As Eltelix.DorveTec.TimeOnly? = Nothing
+            Dim piTimeValue As Eltelix.DorveTec.HourMinute? = Nothing
             Dim piIntegerValue As Nullable(Of Integer) = Nothing
 
             ' piValue and piField are cleared before each TryGetValue block, so a value left from
@@ -2494,7 +2494,7 @@ Namespace AddForms.ConstituentBatchRow
                                 ' A string value is parsed with DataListStringValueToFuzzyDate.
                                 ' That is the form BuildDataFormItemForSave writes through
                                 ' ToStorageString, so a saved date can be read back here.
-                                Me.BIRTHDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.BIRTHDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 ' A non-string value must already be a FuzzyDate, or this cast
                                 ' throws.
@@ -2539,7 +2539,7 @@ Namespace AddForms.ConstituentBatchRow
                     ' the item does not clear the 0 default.
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.NUMEMPLOYEES = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.NUMEMPLOYEES = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.NUMEMPLOYEES = CType(piValue, Nullable(Of Integer))
                         End If
@@ -2555,7 +2555,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.NUMSUBSIDIARIES = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.NUMSUBSIDIARIES = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.NUMSUBSIDIARIES = CType(piValue, Nullable(Of Integer))
                         End If
@@ -2658,7 +2658,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.ADDRESS_CERTIFICATIONDATA = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.ADDRESS_CERTIFICATIONDATA = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.ADDRESS_CERTIFICATIONDATA = CType(piValue, Nullable(Of Integer))
                         End If
@@ -2722,7 +2722,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.SEQUENCE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.SEQUENCE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.SEQUENCE = CType(piValue, Nullable(Of Integer))
                         End If
@@ -2755,7 +2755,7 @@ Namespace AddForms.ConstituentBatchRow
                         If (TypeOf (piValue) Is String) Then
                             ' A string value is parsed with DataListStringValueToMonthDay,
                             ' matching the ToStorageString form written on save.
-                            Me.ADDRESS_STARTDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToMonthDay(CType(piValue, String))
+                            Me.ADDRESS_STARTDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToMonthDay(CType(piValue, String))
                         Else
                             Me.ADDRESS_STARTDATE = CType(piValue, Eltelix.DorveTec.MonthDay)
                         End If
@@ -2771,7 +2771,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.ADDRESS_ENDDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToMonthDay(CType(piValue, String))
+                            Me.ADDRESS_ENDDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToMonthDay(CType(piValue, String))
                         Else
                             Me.ADDRESS_ENDDATE = CType(piValue, Eltelix.DorveTec.MonthDay)
                         End If
@@ -2812,7 +2812,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.DECEASEDDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.DECEASEDDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.DECEASEDDATE = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -2848,7 +2848,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.EDUCATIONALHISTORY_CLASSOF = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.EDUCATIONALHISTORY_CLASSOF = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.EDUCATIONALHISTORY_CLASSOF = CType(piValue, Nullable(Of Integer))
                         End If
@@ -2869,7 +2869,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.EDUCATIONALHISTORY_STARTDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.EDUCATIONALHISTORY_STARTDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.EDUCATIONALHISTORY_STARTDATE = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -2942,7 +2942,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.SPOUSE_BIRTHDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.SPOUSE_BIRTHDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.SPOUSE_BIRTHDATE = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -3079,7 +3079,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.PRIMARYBUSINESS_NUMEMPLOYEES = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                                Me.PRIMARYBUSINESS_NUMEMPLOYEES = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                             Else
                                 Me.PRIMARYBUSINESS_NUMEMPLOYEES = CType(piValue, Nullable(Of Integer))
                             End If
@@ -3095,7 +3095,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.PRIMARYBUSINESS_NUMSUBSIDIARIES = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                                Me.PRIMARYBUSINESS_NUMSUBSIDIARIES = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                             Else
                                 Me.PRIMARYBUSINESS_NUMSUBSIDIARIES = CType(piValue, Nullable(Of Integer))
                             End If
@@ -3231,7 +3231,7 @@ Namespace AddForms.ConstituentBatchRow
                     piValue = piField.Value
                     If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                         If (TypeOf (piValue) Is String) Then
-                            Me.EDUCATIONALHISTORY_PREFERREDCLASSYEAR = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(piValue,String))
+                            Me.EDUCATIONALHISTORY_PREFERREDCLASSYEAR = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(piValue,String))
                         Else
                             Me.EDUCATIONALHISTORY_PREFERREDCLASSYEAR = CType(piValue, Nullable(Of Integer))
                         End If
@@ -3252,7 +3252,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -3339,7 +3339,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.EDUCATIONALHISTORY_DATEGRADUATED = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.EDUCATIONALHISTORY_DATEGRADUATED = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.EDUCATIONALHISTORY_DATEGRADUATED = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If
@@ -3355,7 +3355,7 @@ Namespace AddForms.ConstituentBatchRow
                         piValue = piField.Value
                         If (piValue IsNot Nothing AndAlso piValue IsNot DBNull.Value) Then
                             If (TypeOf (piValue) Is String) Then
-                                Me.EDUCATIONALHISTORY_DATELEFT = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
+                                Me.EDUCATIONALHISTORY_DATELEFT = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(piValue, String))
                             Else
                                 Me.EDUCATIONALHISTORY_DATELEFT = CType(piValue, Eltelix.DorveTec.FuzzyDate)
                             End If

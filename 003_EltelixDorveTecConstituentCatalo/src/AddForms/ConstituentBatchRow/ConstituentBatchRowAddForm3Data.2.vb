@@ -72,11 +72,11 @@ Namespace AddForms.ConstituentBatchRow
         ''' FuzzyDate comes from Eltelix.DorveTec.XmlTypes. This setter assigns it with no check of
         ''' its own.
         ''' </summary>
-        Public Property BIRTHDATE() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property BIRTHDATE() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _BIRTHDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _BIRTHDATE = value
             End Set
         End Property
@@ -406,11 +406,11 @@ Namespace AddForms.ConstituentBatchRow
         ''' This is typed MonthDay, not FuzzyDate or Date like the other dates in this class.
         ''' ADDRESS_ENDDATE uses the same type.
         ''' </summary>
-        Public Property ADDRESS_STARTDATE() As Global.Eltelix.DorveTec.XmlTypes.MonthDay
+        Public Property ADDRESS_STARTDATE() As Global.Eltelix.DorveTec.MonthDay
             Get
                 Return _ADDRESS_STARTDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+            Set(ByVal value As Global.Eltelix.DorveTec.MonthDay)
                 _ADDRESS_STARTDATE = value
             End Set
         End Property
@@ -419,11 +419,11 @@ Namespace AddForms.ConstituentBatchRow
         ''' No check orders this value against ADDRESS_STARTDATE. Both are stored exactly as
         ''' assigned.
         ''' </summary>
-        Public Property ADDRESS_ENDDATE() As Global.Eltelix.DorveTec.XmlTypes.MonthDay
+        Public Property ADDRESS_ENDDATE() As Global.Eltelix.DorveTec.MonthDay
             Get
                 Return _ADDRESS_ENDDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+            Set(ByVal value As Global.Eltelix.DorveTec.MonthDay)
                 _ADDRESS_ENDDATE = value
             End Set
         End Property
@@ -481,11 +481,11 @@ Namespace AddForms.ConstituentBatchRow
         ''' The value is stored as given. Nothing in this class checks it against BIRTHDATE or
         ''' ISDECEASED.
         ''' </summary>
-        Public Property DECEASEDDATE() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property DECEASEDDATE() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _DECEASEDDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _DECEASEDDATE = value
             End Set
         End Property
@@ -543,11 +543,11 @@ Namespace AddForms.ConstituentBatchRow
             End Set
         End Property
 
-        Public Property EDUCATIONALHISTORY_STARTDATE() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property EDUCATIONALHISTORY_STARTDATE() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_STARTDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _EDUCATIONALHISTORY_STARTDATE = value
             End Set
         End Property
@@ -662,11 +662,11 @@ Namespace AddForms.ConstituentBatchRow
         ''' <summary>
         ''' The spouse's birth date is stored apart from BIRTHDATE. Neither setter reads the other.
         ''' </summary>
-        Public Property SPOUSE_BIRTHDATE() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property SPOUSE_BIRTHDATE() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _SPOUSE_BIRTHDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _SPOUSE_BIRTHDATE = value
             End Set
         End Property
@@ -1061,11 +1061,11 @@ Namespace AddForms.ConstituentBatchRow
             End Set
         End Property
 
-        Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = value
             End Set
         End Property
@@ -1083,20 +1083,20 @@ Namespace AddForms.ConstituentBatchRow
         ''' The graduation and leaving dates are independent of each other and of
         ''' EDUCATIONALHISTORY_STARTDATE. No ordering is checked here.
         ''' </summary>
-        Public Property EDUCATIONALHISTORY_DATEGRADUATED() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property EDUCATIONALHISTORY_DATEGRADUATED() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_DATEGRADUATED
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _EDUCATIONALHISTORY_DATEGRADUATED = value
             End Set
         End Property
 
-        Public Property EDUCATIONALHISTORY_DATELEFT() As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property EDUCATIONALHISTORY_DATELEFT() As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _EDUCATIONALHISTORY_DATELEFT
             End Get
-            Set(ByVal value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(ByVal value As Global.Eltelix.DorveTec.FuzzyDate)
                 _EDUCATIONALHISTORY_DATELEFT = value
             End Set
         End Property

@@ -35,7 +35,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _SUFFIXCODEID As System.Nullable(Of Guid)
 
     'BIRTHDATE
-    Private _BIRTHDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _BIRTHDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'GENDERCODE
     Private _GENDERCODE As GENDERCODEVALUES = GENDERCODEVALUES.Unknown
@@ -134,10 +134,10 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _ADDRESS_LOT As String
 
     'ADDRESS_STARTDATE
-    Private _ADDRESS_STARTDATE As Global.Eltelix.DorveTec.XmlTypes.MonthDay = "0000"
+    Private _ADDRESS_STARTDATE As Global.Eltelix.DorveTec.MonthDay = "0000"
 
     'ADDRESS_ENDDATE
-    Private _ADDRESS_ENDDATE As Global.Eltelix.DorveTec.XmlTypes.MonthDay = "0000"
+    Private _ADDRESS_ENDDATE As Global.Eltelix.DorveTec.MonthDay = "0000"
 
     'PRIMARYADDRESSEE_NAMEFORMATTYPECODEID
     Private _PRIMARYADDRESSEE_NAMEFORMATTYPECODEID As System.Nullable(Of Guid)
@@ -155,7 +155,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _ISDECEASED As System.Nullable(Of Boolean) = False
 
     'DECEASEDDATE
-    Private _DECEASEDDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _DECEASEDDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_EDUCATIONALINSTITUTIONID
     Private _EDUCATIONALHISTORY_EDUCATIONALINSTITUTIONID As System.Nullable(Of Guid)
@@ -182,10 +182,10 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _EDUCATIONALHISTORY_GPA As Decimal = Nothing
 
     'EDUCATIONALHISTORY_STARTDATE
-    Private _EDUCATIONALHISTORY_STARTDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _EDUCATIONALHISTORY_STARTDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_ENDDATE
-    Private _EDUCATIONALHISTORY_ENDDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _EDUCATIONALHISTORY_ENDDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_KNOWNNAME
     Private _EDUCATIONALHISTORY_KNOWNNAME As String
@@ -227,7 +227,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _SPOUSE_GENDERCODE As SPOUSE_GENDERCODEVALUES = SPOUSE_GENDERCODEVALUES.Unknown
 
     'SPOUSE_BIRTHDATE
-    Private _SPOUSE_BIRTHDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _SPOUSE_BIRTHDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'SPOUSE_EMAILADDRESS_EMAILADDRESSTYPECODEID
     Private _SPOUSE_EMAILADDRESS_EMAILADDRESSTYPECODEID As System.Nullable(Of Guid)
@@ -359,7 +359,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Private _EDUCATIONALHISTORY_EDUCATIONALSOURCECODEID As System.Nullable(Of Guid)
 
     'EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
-    Private _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_COMMENT
     Private _EDUCATIONALHISTORY_COMMENT As String
@@ -374,10 +374,10 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     Public EDUCATIONALINVOLVEMENT As ConstituentBatchRowAddFormData.EDUCATIONALINVOLVEMENT_DATAITEM()
 
     'EDUCATIONALHISTORY_DATEGRADUATED
-    Private _EDUCATIONALHISTORY_DATEGRADUATED As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _EDUCATIONALHISTORY_DATEGRADUATED As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_DATELEFT
-    Private _EDUCATIONALHISTORY_DATELEFT As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate = "00000000"
+    Private _EDUCATIONALHISTORY_DATELEFT As Global.Eltelix.DorveTec.FuzzyDate = "00000000"
 
     'EDUCATIONALHISTORY_LEVELCODEID
     Private _EDUCATIONALHISTORY_LEVELCODEID As System.Nullable(Of Guid)
@@ -529,13 +529,13 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' BIRTHDATE
     ''' </summary>
-    Public Property [BIRTHDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [BIRTHDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             ' When the form leaves BIRTHDATE out or sends Nothing or DBNull, this returns the
             ' "00000000" initializer. That value is still saved through ToStorageString.
             Return _BIRTHDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _BIRTHDATE = value
         End Set
     End Property'BIRTHDATE
@@ -915,13 +915,13 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' ADDRESS_STARTDATE
     ''' </summary>
-    Public Property [ADDRESS_STARTDATE] As Global.Eltelix.DorveTec.XmlTypes.MonthDay
+    Public Property [ADDRESS_STARTDATE] As Global.Eltelix.DorveTec.MonthDay
         Get
             ' An unset start date returns the "0000" initializer, and ADDRESS_ENDDATE does the
             ' same.
             Return _ADDRESS_STARTDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+        Set(value As Global.Eltelix.DorveTec.MonthDay)
             _ADDRESS_STARTDATE = value
         End Set
     End Property'ADDRESS_STARTDATE
@@ -929,11 +929,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' ADDRESS_ENDDATE
     ''' </summary>
-    Public Property [ADDRESS_ENDDATE] As Global.Eltelix.DorveTec.XmlTypes.MonthDay
+    Public Property [ADDRESS_ENDDATE] As Global.Eltelix.DorveTec.MonthDay
         Get
             Return _ADDRESS_ENDDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+        Set(value As Global.Eltelix.DorveTec.MonthDay)
             _ADDRESS_ENDDATE = value
         End Set
     End Property'ADDRESS_ENDDATE
@@ -1001,11 +1001,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' DECEASEDDATE
     ''' </summary>
-    Public Property [DECEASEDDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [DECEASEDDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _DECEASEDDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _DECEASEDDATE = value
         End Set
     End Property'DECEASEDDATE
@@ -1113,11 +1113,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' EDUCATIONALHISTORY_STARTDATE
     ''' </summary>
-    Public Property [EDUCATIONALHISTORY_STARTDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [EDUCATIONALHISTORY_STARTDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _EDUCATIONALHISTORY_STARTDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _EDUCATIONALHISTORY_STARTDATE = value
         End Set
     End Property'EDUCATIONALHISTORY_STARTDATE
@@ -1125,11 +1125,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' EDUCATIONALHISTORY_ENDDATE
     ''' </summary>
-    Public Property [EDUCATIONALHISTORY_ENDDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [EDUCATIONALHISTORY_ENDDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _EDUCATIONALHISTORY_ENDDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _EDUCATIONALHISTORY_ENDDATE = value
         End Set
     End Property'EDUCATIONALHISTORY_ENDDATE
@@ -1293,11 +1293,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' SPOUSE_BIRTHDATE
     ''' </summary>
-    Public Property [SPOUSE_BIRTHDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [SPOUSE_BIRTHDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _SPOUSE_BIRTHDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _SPOUSE_BIRTHDATE = value
         End Set
     End Property'SPOUSE_BIRTHDATE
@@ -1765,11 +1765,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
     ''' </summary>
-    Public Property [EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = value
         End Set
     End Property'EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE
@@ -1789,11 +1789,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' EDUCATIONALHISTORY_DATEGRADUATED
     ''' </summary>
-    Public Property [EDUCATIONALHISTORY_DATEGRADUATED] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [EDUCATIONALHISTORY_DATEGRADUATED] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _EDUCATIONALHISTORY_DATEGRADUATED
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _EDUCATIONALHISTORY_DATEGRADUATED = value
         End Set
     End Property'EDUCATIONALHISTORY_DATEGRADUATED
@@ -1801,11 +1801,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
     ''' <summary>
     ''' EDUCATIONALHISTORY_DATELEFT
     ''' </summary>
-    Public Property [EDUCATIONALHISTORY_DATELEFT] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+    Public Property [EDUCATIONALHISTORY_DATELEFT] As Global.Eltelix.DorveTec.FuzzyDate
         Get
             Return _EDUCATIONALHISTORY_DATELEFT
         End Get
-        Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+        Set(value As Global.Eltelix.DorveTec.FuzzyDate)
             _EDUCATIONALHISTORY_DATELEFT = value
         End Set
     End Property'EDUCATIONALHISTORY_DATELEFT
@@ -1970,7 +1970,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.BIRTHDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.BIRTHDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.BIRTHDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -2275,7 +2275,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.ADDRESS_STARTDATE = DataListUtility.DataListStringValueToMonthDay(CType(value, String))
                 Else
-                    Me.ADDRESS_STARTDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+                    Me.ADDRESS_STARTDATE = CType(value, Global.Eltelix.DorveTec.MonthDay)
                 End If
 
             End If
@@ -2294,7 +2294,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.ADDRESS_ENDDATE = DataListUtility.DataListStringValueToMonthDay(CType(value, String))
                 Else
-                    Me.ADDRESS_ENDDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.MonthDay)
+                    Me.ADDRESS_ENDDATE = CType(value, Global.Eltelix.DorveTec.MonthDay)
                 End If
 
             End If
@@ -2345,7 +2345,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.DECEASEDDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.DECEASEDDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.DECEASEDDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -2444,7 +2444,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.EDUCATIONALHISTORY_STARTDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.EDUCATIONALHISTORY_STARTDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.EDUCATIONALHISTORY_STARTDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -2463,7 +2463,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.EDUCATIONALHISTORY_ENDDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.EDUCATIONALHISTORY_ENDDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.EDUCATIONALHISTORY_ENDDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -2562,7 +2562,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.SPOUSE_BIRTHDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.SPOUSE_BIRTHDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.SPOUSE_BIRTHDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -2988,7 +2988,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -3095,7 +3095,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.EDUCATIONALHISTORY_DATEGRADUATED = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.EDUCATIONALHISTORY_DATEGRADUATED = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.EDUCATIONALHISTORY_DATEGRADUATED = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -3114,7 +3114,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                 If (TypeOf (value) Is String) Then
                     Me.EDUCATIONALHISTORY_DATELEFT = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                 Else
-                    Me.EDUCATIONALHISTORY_DATELEFT = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                    Me.EDUCATIONALHISTORY_DATELEFT = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                 End If
 
             End If
@@ -4854,10 +4854,10 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
         Private _NAME As String
 
         'DATEFROM
-        Private _DATEFROM As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Private _DATEFROM As Global.Eltelix.DorveTec.FuzzyDate
 
         'DATETO
-        Private _DATETO As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Private _DATETO As Global.Eltelix.DorveTec.FuzzyDate
 
         'EDUCATIONALINSTITUTIONID
         Private _EDUCATIONALINSTITUTIONID As System.Nullable(Of Guid)
@@ -4914,11 +4914,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
         ''' <summary>
         ''' DATEFROM
         ''' </summary>
-        Public Property [DATEFROM] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property [DATEFROM] As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _DATEFROM
             End Get
-            Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(value As Global.Eltelix.DorveTec.FuzzyDate)
                 _DATEFROM = value
             End Set
         End Property'DATEFROM
@@ -4926,11 +4926,11 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
         ''' <summary>
         ''' DATETO
         ''' </summary>
-        Public Property [DATETO] As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate
+        Public Property [DATETO] As Global.Eltelix.DorveTec.FuzzyDate
             Get
                 Return _DATETO
             End Get
-            Set(value As Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+            Set(value As Global.Eltelix.DorveTec.FuzzyDate)
                 _DATETO = value
             End Set
         End Property'DATETO
@@ -5016,7 +5016,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                     If (TypeOf (value) Is String) Then
                         Me.DATEFROM = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                     Else
-                        Me.DATEFROM = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                        Me.DATEFROM = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                     End If
 
                 End If
@@ -5035,7 +5035,7 @@ Public NotInheritable Class ConstituentBatchRowAddFormData
                     If (TypeOf (value) Is String) Then
                         Me.DATETO = DataListUtility.DataListStringValueToFuzzyDate(CType(value, String))
                     Else
-                        Me.DATETO = CType(value, Global.Eltelix.DorveTec.XmlTypes.FuzzyDate)
+                        Me.DATETO = CType(value, Global.Eltelix.DorveTec.FuzzyDate)
                     End If
 
                 End If

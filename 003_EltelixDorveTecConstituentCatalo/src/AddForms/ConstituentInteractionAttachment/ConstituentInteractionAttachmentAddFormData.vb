@@ -145,7 +145,7 @@ Public NotInheritable Class ConstituentInteractionAttachmentAddFormData
         Dim fldval As Eltelix.DorveTec.XMLTypes.DataForms.DataFormFieldValue = Nothing
         Dim s As String = Nothing
         Dim g As Guid = Nothing
-        Dim d As DateTime
+        Dim d As DateTime?
         
     s = Nothing
     If dfi.TryGetValueForPropertyAssignment("HEADERCONTENTKEY", s)Then
@@ -157,8 +157,8 @@ Public NotInheritable Class ConstituentInteractionAttachmentAddFormData
         Me.TITLE = s
     End If
         
-    ' d is a non-nullable DateTime. A value is stored in the nullable property only when the
-    ' lookup succeeds, so DATEENTERED otherwise stays as it was.
+    ' A value is stored in the nullable property only when the lookup succeeds, so DATEENTERED
+    ' otherwise stays as it was.
     d = Nothing
     If dfi.TryGetValueForPropertyAssignment("DATEENTERED", d)Then
         Me.DATEENTERED = d

@@ -44,6 +44,12 @@ Namespace AddForms.ConstituentLetter
             Return LoadData(provider, request)
         End Function
 
+        Public Shared Function LoadData(provider As DorveTecWebServiceProvider, contextRecordId As String) As ConstituentLetterBasicAddDataFormData
+            Dim request As DataFormLoadRequest = CreateLoadRequest(provider)
+            request.ContextRecordID = contextRecordId
+            Return LoadData(provider, request)
+        End Function
+
         Public Shared Function LoadData(provider As DorveTecWebServiceProvider, request As DataFormLoadRequest) As ConstituentLetterBasicAddDataFormData
             Return DataFormServices.GetFormData(Of ConstituentLetterBasicAddDataFormData)(provider, request)
         End Function

@@ -496,7 +496,7 @@ Namespace AddForms.FinancialInstitution
 							If strVal IsNot Nothing Then
 								' String values are parsed with DataListStringValueToInt. Other
 								' values are converted with CType.
-								Me.SEQUENCE = Eltelix.DorveTec.WebAPI.DataListUtility.DataListStringValueToInt(DirectCast(value, String))
+								Me.SEQUENCE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(DirectCast(value, String))
 							Else
 								Me.SEQUENCE = CType(value, Nullable(Of Integer))
 							End If

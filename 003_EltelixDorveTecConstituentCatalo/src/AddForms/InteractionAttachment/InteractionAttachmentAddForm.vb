@@ -31,6 +31,10 @@ Namespace AddForms.InteractionAttachment
             Return InteractionAttachmentAddForm.LoadData(provider, request)
         End Function
         
+        Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider) As InteractionAttachmentAddFormData
+            Return InteractionAttachmentAddForm.LoadData(provider, InteractionAttachmentAddForm.CreateLoadRequest(provider))
+        End Function
+        
         Public Shared Function LoadData(ByVal provider As DorveTecWebServiceProvider, ByVal request As ServiceProxy.DataFormLoadRequest) As InteractionAttachmentAddFormData
             Return DataFormServices.GetFormData(Of InteractionAttachmentAddFormData)(provider, request)
         End Function

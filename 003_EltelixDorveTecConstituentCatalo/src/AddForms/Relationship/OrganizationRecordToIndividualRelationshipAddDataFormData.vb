@@ -799,98 +799,98 @@ Namespace AddForms.Relationship
 			Dim dffv As DataForms.DataFormFieldValue = Nothing
 			Dim s As String = Nothing
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("CONSTITUENTNAME", s) Then
+			If dfi.TryGetValueForPropertyAssignment("CONSTITUENTNAME", s) Then
 				Me.CONSTITUENTNAME = s
 			End If
 			' For a Guid, Nothing is Guid.Empty, so the later g = Nothing resets match this
 			' initializer.
 			Dim g As Guid = Guid.Empty
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("ORGPRIMARYADDRESSID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("ORGPRIMARYADDRESSID", g) Then
 				Me.ORGPRIMARYADDRESSID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("RECIPROCALCONSTITUENTID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("RECIPROCALCONSTITUENTID", g) Then
 				Me.RECIPROCALCONSTITUENTID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("RECIPROCALTYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("RECIPROCALTYPECODEID", g) Then
 				Me.RECIPROCALTYPECODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("RELATIONSHIPTYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("RELATIONSHIPTYPECODEID", g) Then
 				Me.RELATIONSHIPTYPECODEID = g
 			End If
 			Dim b As Boolean = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ISCONTACT", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ISCONTACT", b) Then
 				Me.ISCONTACT = b
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ISPRIMARYCONTACT", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ISPRIMARYCONTACT", b) Then
 				Me.ISPRIMARYCONTACT = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("CONTACTTYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("CONTACTTYPECODEID", g) Then
 				Me.CONTACTTYPECODEID = g
 			End If
 			' Unlike s, g and b, t is shared by all four date reads and is never reset. Each date
 			' property is assigned only when its own read returns True.
 			Dim t As Date?
-			If dfi.TryGetValueForPropertyAssignment(Of Date?)("RELATIONSHIPSTARTDATE", t) Then
+			If dfi.TryGetValueForPropertyAssignment("RELATIONSHIPSTARTDATE", t) Then
 				Me.RELATIONSHIPSTARTDATE = t
 			End If
-			If dfi.TryGetValueForPropertyAssignment(Of Date?)("RELATIONSHIPENDDATE", t) Then
+			If dfi.TryGetValueForPropertyAssignment("RELATIONSHIPENDDATE", t) Then
 				Me.RELATIONSHIPENDDATE = t
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("POSITION", s) Then
+			If dfi.TryGetValueForPropertyAssignment("POSITION", s) Then
 				Me.POSITION = s
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ISPRIMARYBUSINESS", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ISPRIMARYBUSINESS", b) Then
 				Me.ISPRIMARYBUSINESS = b
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ADDADDRESS", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ADDADDRESS", b) Then
 				Me.ADDADDRESS = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("ADDRESSTYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("ADDRESSTYPECODEID", g) Then
 				Me.ADDRESSTYPECODEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("ADDRESSBLOCK", s) Then
+			If dfi.TryGetValueForPropertyAssignment("ADDRESSBLOCK", s) Then
 				Me.ADDRESSBLOCK = s
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("CITY", s) Then
+			If dfi.TryGetValueForPropertyAssignment("CITY", s) Then
 				Me.CITY = s
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("STATEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("STATEID", g) Then
 				Me.STATEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("POSTCODE", s) Then
+			If dfi.TryGetValueForPropertyAssignment("POSTCODE", s) Then
 				Me.POSTCODE = s
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("COUNTRYID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("COUNTRYID", g) Then
 				Me.COUNTRYID = g
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("DONOTMAIL", b) Then
+			If dfi.TryGetValueForPropertyAssignment("DONOTMAIL", b) Then
 				Me.DONOTMAIL = b
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("CART", s) Then
+			If dfi.TryGetValueForPropertyAssignment("CART", s) Then
 				Me.CART = s
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("LOT", s) Then
+			If dfi.TryGetValueForPropertyAssignment("LOT", s) Then
 				Me.LOT = s
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("DPC", s) Then
+			If dfi.TryGetValueForPropertyAssignment("DPC", s) Then
 				Me.DPC = s
 			End If
 			' A MonthDay can arrive either as its stored string or already typed. Strings go
@@ -927,54 +927,54 @@ Namespace AddForms.Relationship
 				End If
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("PRIMARY", b) Then
+			If dfi.TryGetValueForPropertyAssignment("PRIMARY", b) Then
 				Me.PRIMARY = b
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("SPOUSENAME", s) Then
+			If dfi.TryGetValueForPropertyAssignment("SPOUSENAME", s) Then
 				Me.SPOUSENAME = s
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("UPDATEMATCHINGSPOUSEADDRESSES", b) Then
+			If dfi.TryGetValueForPropertyAssignment("UPDATEMATCHINGSPOUSEADDRESSES", b) Then
 				Me.UPDATEMATCHINGSPOUSEADDRESSES = b
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("OMITFROMVALIDATION", b) Then
+			If dfi.TryGetValueForPropertyAssignment("OMITFROMVALIDATION", b) Then
 				Me.OMITFROMVALIDATION = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("COUNTYCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("COUNTYCODEID", g) Then
 				Me.COUNTYCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("CONGRESSIONALDISTRICTCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("CONGRESSIONALDISTRICTCODEID", g) Then
 				Me.CONGRESSIONALDISTRICTCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("STATEHOUSEDISTRICTCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("STATEHOUSEDISTRICTCODEID", g) Then
 				Me.STATEHOUSEDISTRICTCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("STATESENATEDISTRICTCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("STATESENATEDISTRICTCODEID", g) Then
 				Me.STATESENATEDISTRICTCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("LOCALPRECINCTCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("LOCALPRECINCTCODEID", g) Then
 				Me.LOCALPRECINCTCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("INFOSOURCECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("INFOSOURCECODEID", g) Then
 				Me.INFOSOURCECODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("REGIONCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("REGIONCODEID", g) Then
 				Me.REGIONCODEID = g
 			End If
-			If dfi.TryGetValueForPropertyAssignment(Of Date?)("LASTVALIDATIONATTEMPTDATE", t) Then
+			If dfi.TryGetValueForPropertyAssignment("LASTVALIDATIONATTEMPTDATE", t) Then
 				Me.LASTVALIDATIONATTEMPTDATE = t
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("VALIDATIONMESSAGE", s) Then
+			If dfi.TryGetValueForPropertyAssignment("VALIDATIONMESSAGE", s) Then
 				Me.VALIDATIONMESSAGE = s
 			End If
 			o = Nothing
@@ -1047,27 +1047,27 @@ Namespace AddForms.Relationship
 				End If
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("DONOTMAILREASONCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("DONOTMAILREASONCODEID", g) Then
 				Me.DONOTMAILREASONCODEID = g
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("JOBCATEGORYCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("JOBCATEGORYCODEID", g) Then
 				Me.JOBCATEGORYCODEID = g
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("REPLACERELATIONSHIP", b) Then
+			If dfi.TryGetValueForPropertyAssignment("REPLACERELATIONSHIP", b) Then
 				Me.REPLACERELATIONSHIP = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("REPLACEMENTRELATIONSHIPID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("REPLACEMENTRELATIONSHIPID", g) Then
 				Me.REPLACEMENTRELATIONSHIPID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("INFOSOURCECOMMENTS", s) Then
+			If dfi.TryGetValueForPropertyAssignment("INFOSOURCECOMMENTS", s) Then
 				Me.INFOSOURCECOMMENTS = s
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("COMMENTS", s) Then
+			If dfi.TryGetValueForPropertyAssignment("COMMENTS", s) Then
 				Me.COMMENTS = s
 			End If
 			o = Nothing
@@ -1087,19 +1087,19 @@ Namespace AddForms.Relationship
 				End If
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ADDPHONE", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ADDPHONE", b) Then
 				Me.ADDPHONE = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("PHONETYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONETYPECODEID", g) Then
 				Me.PHONETYPECODEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("NUMBER", s) Then
+			If dfi.TryGetValueForPropertyAssignment("NUMBER", s) Then
 				Me.NUMBER = s
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("PHONECOUNTRYID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONECOUNTRYID", g) Then
 				Me.PHONECOUNTRYID = g
 			End If
 			' HourMinute values follow the same string-or-typed rule as MonthDay, using
@@ -1133,59 +1133,59 @@ Namespace AddForms.Relationship
 					End If
 				End If
 			End If
-			If dfi.TryGetValueForPropertyAssignment(Of Date?)("PHONESTARTDATE", t) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONESTARTDATE", t) Then
 				Me.PHONESTARTDATE = t
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("PHONEPRIMARY", b) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONEPRIMARY", b) Then
 				Me.PHONEPRIMARY = b
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("DONOTCALL", b) Then
+			If dfi.TryGetValueForPropertyAssignment("DONOTCALL", b) Then
 				Me.DONOTCALL = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("DONOTCALLREASONCODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("DONOTCALLREASONCODEID", g) Then
 				Me.DONOTCALLREASONCODEID = g
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("PHONEISCONFIDENTIAL", b) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONEISCONFIDENTIAL", b) Then
 				Me.PHONEISCONFIDENTIAL = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("PHONEINFOSOURCECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONEINFOSOURCECODEID", g) Then
 				Me.PHONEINFOSOURCECODEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("PHONEINFOSOURCECOMMENTS", s) Then
+			If dfi.TryGetValueForPropertyAssignment("PHONEINFOSOURCECOMMENTS", s) Then
 				Me.PHONEINFOSOURCECOMMENTS = s
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("ADDEMAILADDRESS", b) Then
+			If dfi.TryGetValueForPropertyAssignment("ADDEMAILADDRESS", b) Then
 				Me.ADDEMAILADDRESS = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("EMAILADDRESSTYPECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("EMAILADDRESSTYPECODEID", g) Then
 				Me.EMAILADDRESSTYPECODEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("EMAILADDRESS", s) Then
+			If dfi.TryGetValueForPropertyAssignment("EMAILADDRESS", s) Then
 				Me.EMAILADDRESS = s
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("EMAILADDRESSPRIMARY", b) Then
+			If dfi.TryGetValueForPropertyAssignment("EMAILADDRESSPRIMARY", b) Then
 				Me.EMAILADDRESSPRIMARY = b
 			End If
 			b = False
-			If dfi.TryGetValueForPropertyAssignment(Of Boolean)("DONOTEMAIL", b) Then
+			If dfi.TryGetValueForPropertyAssignment("DONOTEMAIL", b) Then
 				Me.DONOTEMAIL = b
 			End If
 			g = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of Guid)("EMAILADDRESSINFOSOURCECODEID", g) Then
+			If dfi.TryGetValueForPropertyAssignment("EMAILADDRESSINFOSOURCECODEID", g) Then
 				Me.EMAILADDRESSINFOSOURCECODEID = g
 			End If
 			s = Nothing
-			If dfi.TryGetValueForPropertyAssignment(Of String)("EMAILADDRESSINFOSOURCECOMMENTS", s) Then
+			If dfi.TryGetValueForPropertyAssignment("EMAILADDRESSINFOSOURCECOMMENTS", s) Then
 				Me.EMAILADDRESSINFOSOURCECOMMENTS = s
 			End If
 			o = Nothing
@@ -1389,11 +1389,11 @@ Namespace AddForms.Relationship
 				Dim s As String = Nothing
 				Dim g As Guid = Nothing
 				g = Guid.Empty
-				If dfi.TryGetValueForPropertyAssignment(Of Guid)("COUNTRYID", g) Then
+				If dfi.TryGetValueForPropertyAssignment("COUNTRYID", g) Then
 					Me.COUNTRYID = g
 				End If
 				s = Nothing
-				If dfi.TryGetValueForPropertyAssignment(Of String)("COUNTRYNAME", s) Then
+				If dfi.TryGetValueForPropertyAssignment("COUNTRYNAME", s) Then
 					Me.COUNTRYNAME = s
 				End If
 			End Sub
@@ -1448,12 +1448,12 @@ Namespace AddForms.Relationship
 				Dim dffv As DataForms.DataFormFieldValue = Nothing
 				Dim g As Guid = Nothing
 				g = Guid.Empty
-				If dfi.TryGetValueForPropertyAssignment(Of Guid)("COUNTRYID", g) Then
+				If dfi.TryGetValueForPropertyAssignment("COUNTRYID", g) Then
 					Me.COUNTRYID = g
 				End If
 				Dim b As Boolean = Nothing
 				b = False
-				If dfi.TryGetValueForPropertyAssignment(Of Boolean)("BROWSABLE", b) Then
+				If dfi.TryGetValueForPropertyAssignment("BROWSABLE", b) Then
 					Me.BROWSABLE = b
 				End If
 			End Sub

@@ -296,7 +296,7 @@ Namespace AddForms.Relationship
                         ' String values go through DataListStringValueToInt. Any other value is
                         ' cast straight to Nullable(Of Int32).
                         If TypeOf optionSetValue Is String Then
-                            Me.CONSTITUENTTYPE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
+                            Me.CONSTITUENTTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
                         Else
                             Me.CONSTITUENTTYPE = CType(optionSetValue, System.Nullable(Of Int32))
                         End If
@@ -311,7 +311,7 @@ Namespace AddForms.Relationship
                     optionSetValue = dffv.Value
                     If Not optionSetValue Is Nothing AndAlso Not optionSetValue Is System.DBNull.Value Then
                         If TypeOf optionSetValue Is String Then
-                            Me.RECIPROCALCONSTITUENTTYPE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
+                            Me.RECIPROCALCONSTITUENTTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
                         Else
                             Me.RECIPROCALCONSTITUENTTYPE = CType(optionSetValue, System.Nullable(Of Int32))
                         End If
@@ -608,7 +608,7 @@ Namespace AddForms.Relationship
                     optionSetValue = dffv.Value
                     If Not optionSetValue Is Nothing AndAlso Not optionSetValue Is System.DBNull.Value Then
                         If TypeOf optionSetValue Is String Then
-                            Me.CONSTITUENTTYPE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
+                            Me.CONSTITUENTTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
                         Else
                             Me.CONSTITUENTTYPE = CType(optionSetValue, System.Nullable(Of Int32))
                         End If
@@ -623,7 +623,7 @@ Namespace AddForms.Relationship
                     optionSetValue = dffv.Value
                     If Not optionSetValue Is Nothing AndAlso Not optionSetValue Is System.DBNull.Value Then
                         If TypeOf optionSetValue Is String Then
-                            Me.RECIPROCALCONSTITUENTTYPE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
+                            Me.RECIPROCALCONSTITUENTTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(optionSetValue, String))
                         Else
                             Me.RECIPROCALCONSTITUENTTYPE = CType(optionSetValue, System.Nullable(Of Int32))
                         End If

@@ -170,8 +170,8 @@ Namespace DataLists.Constituent
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class RelationshipOrganizationToOrganizationList
 
-    Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipOrganizationToOrganizationListRow)
+    Private Shared ReadOnly _specId As New Guid("9d204017-d643-433b-8c65-65cdbb112fc6")
+    Private Shared ReadOnly _rowFactoryDelegate As New Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipOrganizationToOrganizationListRow)(AddressOf CreateListRow)
 
     ''' <summary>
     ''' The class has only shared members, so instances are not allowed.

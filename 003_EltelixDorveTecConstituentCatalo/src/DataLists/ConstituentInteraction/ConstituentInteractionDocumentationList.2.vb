@@ -55,6 +55,18 @@ Public NotInheritable Class ConstituentInteractionDocumentationList
         Return GetRows(provider, request)
     End Function
 
+    Public Shared Function GetRows(ByVal provider As DorveTecWebServiceProvider, ByVal recordID As String, ByVal filter As ConstituentInteractionDocumentationListFilterData) As ConstituentInteractionDocumentationListRow()
+        If String.IsNullOrEmpty(recordID) Then
+            Throw New ArgumentException("recordID is required for this datalist.", "recordID")
+        End If
+        Dim request As DataListLoadRequest = CreateRequest(provider)
+        request.ContextRecordID = recordID
+        If filter IsNot Nothing Then
+            request.Parameters = filter.BuildDataFormItemForFilter()
+        End If
+        Return GetRows(provider, request)
+    End Function
+
     ''' <summary>
     ''' Sends the caller's request unchanged. Unlike the other overload, this one does not check
     ''' that ContextRecordID has been set.

@@ -9,9 +9,7 @@ Namespace DataLists.Organization
 	''' </summary>
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class OrganizationParentHistoryDataList
-		<NonSerialized()> _
 		Private Shared ReadOnly _specId As Guid
-		<NonSerialized()> _
 		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of OrganizationParentHistoryDataListRow)
 
 		''' <summary>

@@ -9,9 +9,7 @@ Namespace DataLists.Record
 	''' </summary>
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class ConstituentDataReviewRecordHistoryDataList
-		<NonSerialized()> _
 		Private Shared ReadOnly _specId As Guid
-		<NonSerialized()> _
 		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDataReviewRecordHistoryDataListRow)
 
 		''' <summary>

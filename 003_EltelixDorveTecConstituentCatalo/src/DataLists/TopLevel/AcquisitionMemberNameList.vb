@@ -10,9 +10,7 @@ Namespace DataLists.TopLevel
 	''' </summary>
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class AcquisitionMemberNameList
-		<NonSerialized()> _
 		Private Shared ReadOnly _specId As Guid
-		<NonSerialized()> _
 		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AcquisitionMemberNameListRow)
 
 		''' <summary>

@@ -90,8 +90,8 @@ Public NotInheritable Class ConstituentProfileDashboardVolunteerTimesheetDatalis
   Private Sub New()
   End Sub
 
-	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTimesheetDatalistRow)
+	Private Shared ReadOnly _specId As New System.Guid("f939903d-ffc0-4203-82bb-7308adc8a32b")
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTimesheetDatalistRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

@@ -127,7 +127,7 @@ Namespace EditForms.Address
     ''' </summary>
     Friend Sub SetValues(dfi As DataFormItem)
       Dim tempObject As Object = Nothing
-      Dim tempValue As Boolean? = Nothing
+      Dim tempValue As Boolean = Nothing
       Dim dateTempValue As System.Nullable(Of Date)
       Dim tempDataFormFieldValue As DataFormFieldValue = Nothing
       Dim tempGuid As Guid = Guid.Empty

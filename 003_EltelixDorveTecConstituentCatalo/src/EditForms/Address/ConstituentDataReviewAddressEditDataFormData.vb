@@ -788,8 +788,8 @@ Namespace EditForms.Address
         ''' MonthDay carries a month and day without a year. The load path fills it from data-list
         ''' strings as well as from typed values.
         ''' </summary>
-        Public Overloads Property STARTDATE As Global.Eltelix.DorveTec.WebAPI.MonthDay
-        Public Overloads Property ENDDATE As Global.Eltelix.DorveTec.WebAPI.MonthDay
+        Public Overloads Property STARTDATE As Global.Eltelix.DorveTec.MonthDay
+        Public Overloads Property ENDDATE As Global.Eltelix.DorveTec.MonthDay
         Public Overloads Property PRIMARY As Global.System.Nullable(Of Global.System.Boolean)
         Public Overloads Property DONOTMAIL As Global.System.Nullable(Of Global.System.Boolean)
         Public Overloads Property OMITFROMVALIDATION As Global.System.Nullable(Of Global.System.Boolean)
@@ -807,7 +807,7 @@ Namespace EditForms.Address
         Public Overloads Property NCOARETURN As String
         Public Overloads Property NCOAFOOTNOTE As String
         Public Overloads Property NCOADPVFOOTNOTE As String
-        Public Overloads Property NCOAMOVEDATE As Global.Eltelix.DorveTec.WebAPI.FuzzyDate
+        Public Overloads Property NCOAMOVEDATE As Global.Eltelix.DorveTec.FuzzyDate
         Public Overloads Property NCOADMASUPPRESSION As Global.System.Nullable(Of Global.System.Boolean)
         Public Overloads Property NCOAMAILGRADE As String
         ''' <summary>

@@ -357,7 +357,7 @@ Public NotInheritable Class ConstituentUpdateBatchRowEditFormData
 		' for the gender codes, and it is reset to 0 before each of those lookups.
 		Dim byteValue As Byte = 0
 		If dfi.TryGetValueForPropertyAssignment("CONSTITUENTTYPECODE", byteValue) Then
-			Me.CONSTITUENTTYPECODE = CType(byteValue, Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.CONSTITUENTTYPECODEVALUES)
+			Me.CONSTITUENTTYPECODE = CType(byteValue, Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.CONSTITUENTTYPECODEVALUES)
 		End If
 
 		obj = Nothing
@@ -384,7 +384,7 @@ Public NotInheritable Class ConstituentUpdateBatchRowEditFormData
 
 		byteValue = 0
 		If dfi.TryGetValueForPropertyAssignment("GENDERCODE", byteValue) Then
-			Me.GENDERCODE = CType(byteValue, Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.GENDERCODEVALUES)
+			Me.GENDERCODE = CType(byteValue, Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.GENDERCODEVALUES)
 		End If
 
 		' The Boolean is read into a plain variable but stored in a Nullable. A field absent from
@@ -736,7 +736,7 @@ Public NotInheritable Class ConstituentUpdateBatchRowEditFormData
 
 		byteValue = 0
 		If dfi.TryGetValueForPropertyAssignment("SPOUSE_GENDERCODE", byteValue) Then
-			Me.SPOUSE_GENDERCODE = CType(byteValue, Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.SPOUSE_GENDERCODEVALUES)
+			Me.SPOUSE_GENDERCODE = CType(byteValue, Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditFormData.SPOUSE_GENDERCODEVALUES)
 		End If
 
 		str = Nothing

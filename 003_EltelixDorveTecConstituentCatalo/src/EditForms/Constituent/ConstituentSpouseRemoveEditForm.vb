@@ -476,7 +476,7 @@ Namespace EditForms.Constituent
                     value = dfvalue.Value
                     If (value IsNot Nothing AndAlso value IsNot DBNull.Value) Then
                         If TypeOf (value) Is String Then
-                            Me.CONSTITUENTTYPE = DataListStringValueToInt(CType(value, String))
+                            Me.CONSTITUENTTYPE = DataListUtility.DataListStringValueToInt(CType(value, String))
                         Else
 
                             Me.CONSTITUENTTYPE = If(value Is Nothing, intValueCONSTITUENTTYPE, CType(value, Int32?))

@@ -292,22 +292,22 @@ Namespace EditForms.ConstituentAddressUpdateBatchRow
       End Set
     End Property
 
-    Private _STARTDATE As Eltelix.DorveTec.WebAPI.MonthDay
-    Public Property STARTDATE() As Eltelix.DorveTec.WebAPI.MonthDay
+    Private _STARTDATE As Eltelix.DorveTec.MonthDay
+    Public Property STARTDATE() As Eltelix.DorveTec.MonthDay
       Get
         Return _STARTDATE
       End Get
-      Set(ByVal value As Eltelix.DorveTec.WebAPI.MonthDay)
+      Set(ByVal value As Eltelix.DorveTec.MonthDay)
         _STARTDATE = value
       End Set
     End Property
 
-    Private _ENDDATE As Eltelix.DorveTec.WebAPI.MonthDay
-    Public Property ENDDATE() As Eltelix.DorveTec.WebAPI.MonthDay
+    Private _ENDDATE As Eltelix.DorveTec.MonthDay
+    Public Property ENDDATE() As Eltelix.DorveTec.MonthDay
       Get
         Return _ENDDATE
       End Get
-      Set(ByVal value As Eltelix.DorveTec.WebAPI.MonthDay)
+      Set(ByVal value As Eltelix.DorveTec.MonthDay)
         _ENDDATE = value
       End Set
     End Property

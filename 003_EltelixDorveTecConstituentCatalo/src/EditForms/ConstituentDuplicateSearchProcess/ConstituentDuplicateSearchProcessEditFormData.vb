@@ -235,7 +235,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
 							vs = dfiValue
 							' Strings go through DataListStringValueToInt. Anything else must be a
 							' boxed Integer.
-							Me.NAMEMATCHTHRESHOLD = DataListStringValueToInt(vs)
+							Me.NAMEMATCHTHRESHOLD = DataListUtility.DataListStringValueToInt(vs)
 						Else
 							' DirectCast unboxes only an exact Integer. A boxed Byte, Short or
 							' Long here throws InvalidCastException.
@@ -254,7 +254,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
 						Dim vs As String
 						If TypeOf (dfiValue) Is String Then
 							vs = dfiValue
-							Me.ADDRESSMATCHTHRESHOLD = DataListStringValueToInt(vs)
+							Me.ADDRESSMATCHTHRESHOLD = DataListUtility.DataListStringValueToInt(vs)
 						Else
 							Me.ADDRESSMATCHTHRESHOLD = DirectCast(dfiValue, Integer)
 						End If
@@ -271,7 +271,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
 						Dim vs As String
 						If TypeOf (dfiValue) Is String Then
 							vs = dfiValue
-							Me.OVERALLMATCHTHRESHOLD = DataListStringValueToInt(vs)
+							Me.OVERALLMATCHTHRESHOLD = DataListUtility.DataListStringValueToInt(vs)
 						Else
 							Me.OVERALLMATCHTHRESHOLD = DirectCast(dfiValue, Integer)
 						End If

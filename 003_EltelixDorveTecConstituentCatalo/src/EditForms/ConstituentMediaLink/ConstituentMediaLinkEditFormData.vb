@@ -156,7 +156,7 @@ Namespace EditForms.ConstituentMediaLink
                     dfvValueAsObject = dfv.Value
                     If (dfvValueAsObject IsNot Nothing) AndAlso (dfvValueAsObject IsNot DBNull.Value) Then
                         If TypeOf dfvValueAsObject Is String Then
-                            CONTEXTTYPE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(CType(dfvValueAsObject, String))
+                            CONTEXTTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(dfvValueAsObject, String))
                         Else
                             CONTEXTTYPE = CType(dfvValueAsObject, Nullable(Of Integer))
                         End If

@@ -208,7 +208,7 @@ Namespace EditForms.ConstituentMergeProcess
                     dfvValueAsObject = dfv.Value
                     If (dfvValueAsObject IsNot Nothing) AndAlso (dfvValueAsObject IsNot DBNull.Value) Then
                         If TypeOf dfvValueAsObject Is String Then
-                            MINSIMILARITY = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToDec(CType(dfvValueAsObject, String))
+                            MINSIMILARITY = Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(CType(dfvValueAsObject, String))
                         Else
                             MINSIMILARITY = CType(dfvValueAsObject, Decimal)
                         End If

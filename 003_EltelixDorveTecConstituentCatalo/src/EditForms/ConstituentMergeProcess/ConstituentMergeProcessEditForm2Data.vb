@@ -301,7 +301,7 @@ Namespace EditForms.ConstituentMergeProcess
                         If (TypeOf (tValue) Is String) Then
                             ' Text values are parsed by the data-list helper rather than by VB's
                             ' own conversion.
-                            Me.MINSIMILARITY = Eltelix.DorveTec.WebAPI.DataListUtility.DataListStringValueToDec(CType(tValue,String))
+                            Me.MINSIMILARITY = Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(CType(tValue,String))
                         Else
                             ' Any non-string value goes through VB's Object-to-Decimal conversion,
                             ' which throws InvalidCastException if the value cannot convert.

@@ -202,7 +202,7 @@ Namespace EditForms.ConstituentNote
                         If (TypeOf (tValue) Is String) Then
                             ' The string form is parsed by the data-list helper and then wrapped
                             ' as a nullable integer.
-                            Me.CONTEXTTYPE = CType(Eltelix.DorveTec.WebAPI.DataListUtility.DataListStringValueToInt(CType(tValue,String)),System.Nullable(Of Integer))
+                            Me.CONTEXTTYPE = CType(Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(tValue,String)),System.Nullable(Of Integer))
                         Else
                             ' Any non-string value goes through VB's conversion to a nullable
                             ' integer, which throws if the value cannot convert.
@@ -451,7 +451,7 @@ Namespace EditForms.ConstituentNote
                     If ((tValue IsNot Nothing)  _
                                 AndAlso (Not (tValue) Is System.DBNull.Value)) Then
                         If (TypeOf (tValue) Is String) Then
-                            Me.CONTEXTTYPE = CType(Eltelix.DorveTec.WebAPI.DataListUtility.DataListStringValueToInt(CType(tValue,String)),System.Nullable(Of Integer))
+                            Me.CONTEXTTYPE = CType(Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(tValue,String)),System.Nullable(Of Integer))
                         Else
                             Me.CONTEXTTYPE = CType(tValue,System.Nullable(Of Integer))
                         End If

@@ -262,7 +262,7 @@ Namespace EditForms.CorrespondenceProcess
                     bn_LETTERFILE = dfv_LETTERFILE.Value
                     If bn_LETTERFILE IsNot Nothing AndAlso bn_LETTERFILE IsNot System.DBNull.Value Then
                         If TypeOf bn_LETTERFILE Is String Then
-                            Me.LETTERFILE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToByteArray(CType(bn_LETTERFILE, String))
+                            Me.LETTERFILE = Eltelix.DorveTec.DataListUtility.DataListStringValueToByteArray(CType(bn_LETTERFILE, String))
                         Else
                             Me.LETTERFILE = CType(bn_LETTERFILE, Byte())
                         End If
@@ -290,7 +290,7 @@ Namespace EditForms.CorrespondenceProcess
                     bn_LABELFILE = dfv_LABELFILE.Value
                     If bn_LABELFILE IsNot Nothing AndAlso bn_LABELFILE IsNot System.DBNull.Value Then
                         If TypeOf bn_LABELFILE Is String Then
-                            Me.LABELFILE = Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataListUtility.DataListStringValueToByteArray(CType(bn_LABELFILE, String))
+                            Me.LABELFILE = Eltelix.DorveTec.DataListUtility.DataListStringValueToByteArray(CType(bn_LABELFILE, String))
                         Else
                             Me.LABELFILE = CType(bn_LABELFILE, Byte())
                         End If

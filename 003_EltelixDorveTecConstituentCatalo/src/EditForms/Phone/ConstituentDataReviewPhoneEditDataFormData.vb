@@ -73,8 +73,8 @@ Public NotInheritable Class ConstituentDataReviewPhoneEditDataFormData
     ''' Not nullable, so it reads as User (0) when the reply has no origin value.
     ''' </summary>
     Public Shadows Property ORIGINCODE As ORIGINCODEVALUES
-    Public Shadows Property SEASONALSTARTDATE As Global.Eltelix.DorveTec.XmlTypes.DataForms.MonthDay
-    Public Shadows Property SEASONALENDDATE As Global.Eltelix.DorveTec.XmlTypes.DataForms.MonthDay
+    Public Shadows Property SEASONALSTARTDATE As Global.Eltelix.DorveTec.MonthDay
+    Public Shadows Property SEASONALENDDATE As Global.Eltelix.DorveTec.MonthDay
     ''' <summary>
     ''' Identifies the form spec that save requests for this data target.
     ''' </summary>

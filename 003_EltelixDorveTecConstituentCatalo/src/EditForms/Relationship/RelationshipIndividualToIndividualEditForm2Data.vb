@@ -84,53 +84,53 @@ Namespace EditForms.Relationship
             Dim lOutGuid As Guid = Nothing
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("RELATIONSHIPCONSTITUENTID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("RELATIONSHIPCONSTITUENTID", lOutGuid) Then
                 Me.RELATIONSHIPCONSTITUENTID = CType(lOutGuid, System.Guid)
             End If
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("RECIPROCALCONSTITUENTID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("RECIPROCALCONSTITUENTID", lOutGuid) Then
                 Me.RECIPROCALCONSTITUENTID = CType(lOutGuid, System.Guid)
             End If
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("RECIPROCALTYPECODEID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("RECIPROCALTYPECODEID", lOutGuid) Then
                 Me.RECIPROCALTYPECODEID = CType(lOutGuid, System.Guid)
             End If
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("RELATIONSHIPTYPECODEID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("RELATIONSHIPTYPECODEID", lOutGuid) Then
                 Me.RELATIONSHIPTYPECODEID = CType(lOutGuid, System.Guid)
             End If
 
             Dim lOutBool As Boolean = False
-            If dfi.TryGetValueForPropertyAssignment(Of System.Boolean)("ISSPOUSE", lOutBool) Then
+            If dfi.TryGetValueForPropertyAssignment("ISSPOUSE", lOutBool) Then
                 Me.ISSPOUSE = CType(lOutBool, System.Boolean)
             End If
 
             ' The dates are read as Nullable(Of Date) to match their property type. The same local
             ' is reused for ENDDATE.
             Dim lOutFuzzyDate As System.Nullable(Of Date)
-            If dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of Date))("STARTDATE", lOutFuzzyDate) Then
+            If dfi.TryGetValueForPropertyAssignment("STARTDATE", lOutFuzzyDate) Then
                 Me.STARTDATE = lOutFuzzyDate
             End If
 
-            If dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of Date))("ENDDATE", lOutFuzzyDate) Then
+            If dfi.TryGetValueForPropertyAssignment("ENDDATE", lOutFuzzyDate) Then
                 Me.ENDDATE = lOutFuzzyDate
             End If
 
             lOutString = Nothing
-            If dfi.TryGetValueForPropertyAssignment(Of System.String)("CONSTITUENTNAME", lOutString) Then
+            If dfi.TryGetValueForPropertyAssignment("CONSTITUENTNAME", lOutString) Then
                 Me.CONSTITUENTNAME = lOutString
             End If
 
             lOutString = Nothing
-            If dfi.TryGetValueForPropertyAssignment(Of System.String)("RECIPROCALCONSTITUENTNAME", lOutString) Then
+            If dfi.TryGetValueForPropertyAssignment("RECIPROCALCONSTITUENTNAME", lOutString) Then
                 Me.RECIPROCALCONSTITUENTNAME = lOutString
             End If
 
             lOutBool = False
-            If dfi.TryGetValueForPropertyAssignment(Of System.Boolean)("PRIMARYSOFTCREDITRELATIONSHIPEXISTS", lOutBool) Then
+            If dfi.TryGetValueForPropertyAssignment("PRIMARYSOFTCREDITRELATIONSHIPEXISTS", lOutBool) Then
                 Me.PRIMARYSOFTCREDITRELATIONSHIPEXISTS = CType(lOutBool, System.Boolean)
             End If
 
@@ -157,7 +157,7 @@ Namespace EditForms.Relationship
             End If
 
             lOutBool = False
-            If dfi.TryGetValueForPropertyAssignment(Of System.Boolean)("RECIPROCALSOFTCREDITRELATIONSHIPEXISTS", lOutBool) Then
+            If dfi.TryGetValueForPropertyAssignment("RECIPROCALSOFTCREDITRELATIONSHIPEXISTS", lOutBool) Then
                 Me.RECIPROCALSOFTCREDITRELATIONSHIPEXISTS = CType(lOutBool, System.Boolean)
             End If
 
@@ -178,12 +178,12 @@ Namespace EditForms.Relationship
             End If
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("PRIMARYRECOGNITIONTYPECODEID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("PRIMARYRECOGNITIONTYPECODEID", lOutGuid) Then
                 Me.PRIMARYRECOGNITIONTYPECODEID = CType(lOutGuid, System.Guid)
             End If
 
             lOutGuid = Guid.Empty
-            If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("RECIPROCALRECOGNITIONTYPECODEID", lOutGuid) Then
+            If dfi.TryGetValueForPropertyAssignment("RECIPROCALRECOGNITIONTYPECODEID", lOutGuid) Then
                 Me.RECIPROCALRECOGNITIONTYPECODEID = CType(lOutGuid, System.Guid)
             End If
 

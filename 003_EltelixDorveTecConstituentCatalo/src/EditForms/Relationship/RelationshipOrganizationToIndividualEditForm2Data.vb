@@ -1,6 +1,6 @@
 Imports Eltelix.DorveTec.WebApi.DataList
 Imports Eltelix.DorveTec.WebAPI
-Imports BBUtility = Eltelix.DorveTec.BBUtility
+Imports BBUtility = Eltelix.DorveTec
 Imports Eltelix.DorveTec.XmlTypes.DataForms
 
 Namespace EditForms.Relationship
@@ -856,9 +856,9 @@ Namespace EditForms.Relationship
 					objValue = dffldValue.Value
 					If (objValue IsNot Nothing AndAlso Not objValue Is System.DBNull.Value) Then
 						If (TypeOf objValue Is System.String) Then
-							Me.STARTDATE = Eltelix.DorveTec.WebApi.DataList.DataListUtility.DataListStringValueToMonthDay(CType(objValue, String))
+							Me.STARTDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToMonthDay(CType(objValue, String))
 						Else
-							Me.STARTDATE = CType(objValue, Eltelix.DorveTec.BBUtility.MonthDay)
+							Me.STARTDATE = CType(objValue, Eltelix.DorveTec.MonthDay)
 						End If
 					End If
 				End If
@@ -871,9 +871,9 @@ Namespace EditForms.Relationship
 					objValue = dffldValue.Value
 					If (objValue IsNot Nothing AndAlso Not objValue Is System.DBNull.Value) Then
 						If (TypeOf objValue Is System.String) Then
-							Me.ENDDATE = Eltelix.DorveTec.WebApi.DataList.DataListUtility.DataListStringValueToMonthDay(CType(objValue, String))
+							Me.ENDDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToMonthDay(CType(objValue, String))
 						Else
-							Me.ENDDATE = CType(objValue, Eltelix.DorveTec.BBUtility.MonthDay)
+							Me.ENDDATE = CType(objValue, Eltelix.DorveTec.MonthDay)
 						End If
 					End If
 				End If
@@ -947,7 +947,7 @@ Namespace EditForms.Relationship
 					objValue = dffldValue.Value
 					If (objValue IsNot Nothing AndAlso Not objValue Is System.DBNull.Value) Then
 						If (TypeOf objValue Is System.String) Then
-							Me.CERTIFICATIONDATA = Eltelix.DorveTec.WebApi.DataList.DataListUtility.DataListStringValueToInt(CType(objValue, String))
+							Me.CERTIFICATIONDATA = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(objValue, String))
 						Else
 							Me.CERTIFICATIONDATA = CType(objValue, System.Nullable(Of Integer))
 						End If
@@ -978,9 +978,9 @@ Namespace EditForms.Relationship
 					objValue = dffldValue.Value
 					If (objValue IsNot Nothing AndAlso Not objValue Is System.DBNull.Value) Then
 						If (TypeOf objValue Is System.String) Then
-							Me.NCOAMOVEDATE = Eltelix.DorveTec.WebApi.DataList.DataListUtility.DataListStringValueToFuzzyDate(CType(objValue, String))
+							Me.NCOAMOVEDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(objValue, String))
 						Else
-							Me.NCOAMOVEDATE = CType(objValue, Eltelix.DorveTec.BBUtility.FuzzyDate)
+							Me.NCOAMOVEDATE = CType(objValue, Eltelix.DorveTec.FuzzyDate)
 						End If
 					End If
 				End If

@@ -6,6 +6,7 @@ Namespace SearchLists.Constituent
 ''' builds carry no such attribute.
 ''' </summary>
 <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Partial Class ConstituentBatchDuplicateLookupIDSearchFilterData : End Class
 #End If
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Serializable()> _

@@ -8,6 +8,7 @@ Namespace SearchLists.Constituent
 ''' where it makes the debugger step over these plain accessors.
 ''' </summary>
 <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Partial Class ConstituentSearchFilterData : End Class
 #End If
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Serializable()> _

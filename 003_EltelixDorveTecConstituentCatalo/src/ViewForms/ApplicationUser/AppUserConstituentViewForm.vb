@@ -101,7 +101,7 @@ Namespace ViewForms.ApplicationUser
 
 			'CONSTITUENTID
 			Dim tmpGuidCONSTITUENTID As System.Guid = Guid.Empty
-			If dfi.TryGetValueForPropertyAssignment(Of System.Guid)("CONSTITUENTID", tmpGuidCONSTITUENTID) Then
+			If dfi.TryGetValueForPropertyAssignment("CONSTITUENTID", tmpGuidCONSTITUENTID) Then
 				Me.CONSTITUENTID = tmpGuidCONSTITUENTID
 			End If
 			'CONSTITUENTNAME

@@ -596,7 +596,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.DECEASEDDATE = Utilities.DataListUtility.DataListStringValueToFuzzyDate(CStr(lvalue))
+							Me.DECEASEDDATE = DataListUtility.DataListStringValueToFuzzyDate(CStr(lvalue))
 						Else
 							' A non-string value must already be a FuzzyDate or convertible to
 							' one, or CType throws InvalidCastException.
@@ -614,7 +614,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.PICTURE = Utilities.DataListUtility.DataListStringValueToByteArray(CStr(lvalue))
+							Me.PICTURE = DataListUtility.DataListStringValueToByteArray(CStr(lvalue))
 						Else
 							' A non-string value must already be a Byte array, or CType throws
 							' InvalidCastException.
@@ -701,7 +701,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.MATCHFINDERONLINERECORDID = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+							Me.MATCHFINDERONLINERECORDID = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 						Else
 							' Only string values go through DataListStringValueToInt. Any other
 							' value goes through CType, which throws if it cannot become an
@@ -720,7 +720,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.SOLICITCODECOUNT = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+							Me.SOLICITCODECOUNT = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 						Else
 							Me.SOLICITCODECOUNT = CType(lvalue, Integer?)
 						End If
@@ -765,7 +765,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.GROUPMEMBERCOUNT = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+							Me.GROUPMEMBERCOUNT = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 						Else
 							Me.GROUPMEMBERCOUNT = CType(lvalue, Integer?)
 						End If
@@ -1066,7 +1066,7 @@ Namespace ViewForms.Constituent
 					lvalue = dffv.Value
 					If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 						If TypeOf lvalue Is String Then
-							Me.DONORSTATECODE = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+							Me.DONORSTATECODE = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 						Else
 							Me.DONORSTATECODE = CType(lvalue, Integer?)
 						End If
@@ -1222,7 +1222,7 @@ Namespace ViewForms.Constituent
 						lvalue = dffv.Value
 						If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 							If TypeOf lvalue Is String Then
-								Me.SEQUENCE = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+								Me.SEQUENCE = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 							Else
 								Me.SEQUENCE = CType(lvalue, Integer?)
 							End If
@@ -1295,7 +1295,7 @@ Namespace ViewForms.Constituent
 						lvalue = dffv.Value
 						If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 							If TypeOf lvalue Is String Then
-								Me.SEQUENCE = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+								Me.SEQUENCE = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 							Else
 								Me.SEQUENCE = CType(lvalue, Integer?)
 							End If
@@ -1352,7 +1352,7 @@ Namespace ViewForms.Constituent
 						lvalue = dffv.Value
 						If lvalue IsNot Nothing AndAlso lvalue IsNot DBNull.Value Then
 							If TypeOf lvalue Is String Then
-								Me.SEQUENCE = New Integer?(Utilities.DataListUtility.DataListStringValueToInt(CStr(lvalue)))
+								Me.SEQUENCE = New Integer?(DataListUtility.DataListStringValueToInt(CStr(lvalue)))
 							Else
 								Me.SEQUENCE = CType(lvalue, Integer?)
 							End If

@@ -277,7 +277,7 @@ Namespace ViewForms.Constituent
 					If ((Not (lastApiValue) Is Nothing) _
 								AndAlso (Not (lastApiValue) Is System.DBNull.Value)) Then
 						If (TypeOf (lastApiValue) Is String) Then
-							Me.GENDERCODE = CType(Eltelix.DorveTec.XmlTypes.DataForms.DataListUtility.DataListStringValueToInt(CType(lastApiValue,String)),GENDERCODEVALUES)
+							Me.GENDERCODE = CType(Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(lastApiValue,String)),GENDERCODEVALUES)
 						Else
 							Me.GENDERCODE = CType(CType(lastApiValue,Integer),GENDERCODEVALUES)
 						End If
@@ -295,7 +295,7 @@ Namespace ViewForms.Constituent
 					If ((Not (lastApiValue) Is Nothing) _
 								AndAlso (Not (lastApiValue) Is System.DBNull.Value)) Then
 						If (TypeOf (lastApiValue) Is String) Then
-							Me.BIRTHDATE = Eltelix.DorveTec.XmlTypes.DataForms.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
+							Me.BIRTHDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
 						Else
 							Me.BIRTHDATE = CType(lastApiValue, FuzzyDate)
 						End If

@@ -191,7 +191,7 @@ Namespace ViewForms.Constituent
 					If ((Not (lastApiValue) Is Nothing) _
 								AndAlso (Not (lastApiValue) Is System.DBNull.Value)) Then
 						If (TypeOf (lastApiValue) Is String) Then
-							Me.BIRTHDATE = Eltelix.DorveTec.XmlTypes.DataForms.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
+							Me.BIRTHDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
 						Else
 							Me.BIRTHDATE = CType(lastApiValue, FuzzyDate)
 						End If
@@ -208,7 +208,7 @@ Namespace ViewForms.Constituent
 					If ((Not (lastApiValue) Is Nothing) _
 								AndAlso (Not (lastApiValue) Is System.DBNull.Value)) Then
 						If (TypeOf (lastApiValue) Is String) Then
-							Me.AGE = Eltelix.DorveTec.XmlTypes.DataForms.DataListUtility.DataListStringValueToInt(CType(lastApiValue,String))
+							Me.AGE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(lastApiValue,String))
 						Else
 							Me.AGE = CType(lastApiValue, System.Nullable(Of Integer))
 						End If
@@ -229,7 +229,7 @@ Namespace ViewForms.Constituent
 					If ((Not (lastApiValue) Is Nothing) _
 								AndAlso (Not (lastApiValue) Is System.DBNull.Value)) Then
 						If (TypeOf (lastApiValue) Is String) Then
-							Me.DECEASEDDATE = Eltelix.DorveTec.XmlTypes.DataForms.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
+							Me.DECEASEDDATE = Eltelix.DorveTec.DataListUtility.DataListStringValueToFuzzyDate(CType(lastApiValue,String))
 						Else
 							Me.DECEASEDDATE = CType(lastApiValue, FuzzyDate)
 						End If

@@ -580,7 +580,7 @@ Namespace ViewForms.Constituent
         Dim fieldValue As Object = Nothing
         Dim dataFormFieldValue As Eltelix.DorveTec.XmlTypes.DataForms.DataFormFieldValue = Nothing
 
-        Dim dataType As Eltelix.DorveTec.XmlTypes.DataType = Eltelix.DorveTec.XmlTypes.DataType.String
+        Dim dataType As Eltelix.DorveTec.XmlTypes.FormFieldDataType = Eltelix.DorveTec.XmlTypes.FormFieldDataType.String
         Dim _string As System.String = Nothing
         ' Nothing on these value-type locals gives their defaults, False, zero and Guid.Empty,
         ' never a null.
@@ -688,7 +688,7 @@ Namespace ViewForms.Constituent
         ' TryGetValue and converted here rather than through TryGetValueForPropertyAssignment.
         fieldValue = Nothing
         dataFormFieldValue = Nothing
-        dataType = XmlTypes.DataType.Int32
+        dataType = XmlTypes.FormFieldDataType.Integer
         If dfi.TryGetValue("AGE", dataFormFieldValue) Then
             ' A missing entry, a Nothing entry, a Nothing value or DBNull all leave AGE unchanged,
             ' and none of them is an error.

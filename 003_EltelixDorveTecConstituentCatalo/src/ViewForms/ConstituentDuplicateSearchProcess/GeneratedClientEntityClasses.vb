@@ -672,7 +672,7 @@ Namespace ViewForms.ConstituentDuplicateSearchProcess
         
         ''' <param name="provider">The DorveTecWebServiceProvider to use for the WebAPI call.</param>
         ''' <param name="recordId">The RecordID parameter expects an ID value for a new or existing record.</param>
-        Public Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider,  _
+        Public Shared Overloads Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider,  _
                     ByVal recordId As String) As ConstituentDuplicateSearchProcessViewFormData
             ' Runs before the request is built, so an ID that DataFormServices rejects stops here
             ' without a service call.

@@ -297,10 +297,8 @@ Namespace ViewForms.EmailAddress
             End If
 
             ' STARTDATE
-            Dim tValue As DateTime = Nothing
-            ' Nothing on a DateTime is its default value, 01/01/0001, not null. That default is
-            ' never stored for a missing date, because the property is set only when the lookup
-            ' succeeds.
+            Dim tValue As DateTime? = Nothing
+            ' The property is set only when the lookup succeeds, so a missing date stays as it was.
             If dfi.TryGetValueForPropertyAssignment("STARTDATE", tValue) Then
                 Me.STARTDATE = tValue
             End If

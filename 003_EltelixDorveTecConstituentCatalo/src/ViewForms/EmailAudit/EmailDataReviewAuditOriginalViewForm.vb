@@ -294,9 +294,8 @@ Namespace ViewForms.EmailAudit
             End If
 
             ' STARTDATE
-            Dim tValue As DateTime = Nothing
-            ' Assigning Nothing gives DateTime its default value, 01/01/0001. It reaches a
-            ' property only if the lookup succeeds, so a missing date stays Nothing.
+            Dim tValue As DateTime? = Nothing
+            ' It reaches a property only if the lookup succeeds, so a missing date stays Nothing.
             If dfi.TryGetValueForPropertyAssignment("STARTDATE", tValue) Then
                 Me.STARTDATE = tValue
             End If

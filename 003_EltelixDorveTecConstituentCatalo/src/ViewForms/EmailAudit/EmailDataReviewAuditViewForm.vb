@@ -293,9 +293,8 @@ Namespace ViewForms.EmailAudit
             End If
 
             ' STARTDATE
-            Dim tValue As DateTime = Nothing
-            ' DateTime's default, 01/01/0001, is what Nothing assigns here. It is stored only
-            ' after a successful lookup, so absent dates stay Nothing.
+            Dim tValue As DateTime? = Nothing
+            ' It is stored only after a successful lookup, so absent dates stay Nothing.
             If dfi.TryGetValueForPropertyAssignment("STARTDATE", tValue) Then
                 Me.STARTDATE = tValue
             End If

@@ -61,24 +61,24 @@ Namespace ViewForms.Interaction
       Dim propValue_DT_TEMP As System.Nullable(Of DateTime) = Nothing
       ' The date holder is shared with ACTUALDATE and is not cleared in between. This is harmless
       ' only because each assignment is guarded by its own True result.
-      If (dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of DateTime))("EXPECTEDDATE", propValue_DT_TEMP) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("EXPECTEDDATE", propValue_DT_TEMP) = True) Then
         Me.EXPECTEDDATE = propValue_DT_TEMP
       End If
         
       'Property: ACTUALDATE        
-      If (dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of DateTime))("ACTUALDATE", propValue_DT_TEMP) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("ACTUALDATE", propValue_DT_TEMP) = True) Then
         Me.ACTUALDATE = propValue_DT_TEMP
       End If
         
       'Property: OBJECTIVE        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("OBJECTIVE", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("OBJECTIVE", propValue_S) = True) Then
         Me.OBJECTIVE = propValue_S
       End If
         
       'Property: STATUS        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("STATUS", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("STATUS", propValue_S) = True) Then
         Me.STATUS = propValue_S
       End If
         
@@ -119,19 +119,19 @@ Namespace ViewForms.Interaction
         
       'Property: OWNER        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("OWNER", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("OWNER", propValue_S) = True) Then
         Me.OWNER = propValue_S
       End If
         
       'Property: EVENT        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("EVENT", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("EVENT", propValue_S) = True) Then
         Me.[EVENT] = propValue_S
       End If
         
       'Property: TYPE        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("TYPE", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("TYPE", propValue_S) = True) Then
         Me.[TYPE] = propValue_S
       End If
     End Sub
@@ -180,7 +180,7 @@ Namespace ViewForms.Interaction
         
         'Property: [DATE]        
         Dim propValue_DT_TEMP As System.Nullable(Of DateTime) = Nothing
-        If (dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of DateTime))("DATE", propValue_DT_TEMP) = True) Then
+        If (dfi.TryGetValueForPropertyAssignment("DATE", propValue_DT_TEMP) = True) Then
           Me.[DATE] = propValue_DT_TEMP
         End If
           
@@ -334,48 +334,48 @@ Namespace ViewForms.Interaction
       Dim propValue_BY As Byte
       
       'Property: CONSTITUENTID        
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("CONSTITUENTID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("CONSTITUENTID", propValue_GUID) = True) Then
         Me.CONSTITUENTID = propValue_GUID
       End If
         
       'Property: CONSTITUENTNAME        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("CONSTITUENTNAME", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("CONSTITUENTNAME", propValue_S) = True) Then
         Me.CONSTITUENTNAME = propValue_S
       End If
         
       'Property: CUSTOMIDENTIFIER        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("CUSTOMIDENTIFIER", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("CUSTOMIDENTIFIER", propValue_S) = True) Then
         Me.CUSTOMIDENTIFIER = propValue_S
       End If
         
       'Property: INTERACTIONTYPECODEID        
       propValue_GUID = Guid.Empty
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("INTERACTIONTYPECODEID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("INTERACTIONTYPECODEID", propValue_GUID) = True) Then
         Me.INTERACTIONTYPECODEID = propValue_GUID
       End If
         
       'Property: OBJECTIVE        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("OBJECTIVE", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("OBJECTIVE", propValue_S) = True) Then
         Me.OBJECTIVE = propValue_S
       End If
         
       'Property: FUNDRAISERID        
       propValue_GUID = Guid.Empty
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("FUNDRAISERID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("FUNDRAISERID", propValue_GUID) = True) Then
         Me.FUNDRAISERID = propValue_GUID
       End If
         
       'Property: EXPECTEDDATE        
       Dim propValue_DT_TEMP As System.Nullable(Of DateTime) = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of DateTime))("EXPECTEDDATE", propValue_DT_TEMP) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("EXPECTEDDATE", propValue_DT_TEMP) = True) Then
         Me.EXPECTEDDATE = propValue_DT_TEMP
       End If
         
       'Property: ACTUALDATE        
-      If (dfi.TryGetValueForPropertyAssignment(Of System.Nullable(Of DateTime))("ACTUALDATE", propValue_DT_TEMP) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("ACTUALDATE", propValue_DT_TEMP) = True) Then
         Me.ACTUALDATE = propValue_DT_TEMP
       End If
         
@@ -383,19 +383,19 @@ Namespace ViewForms.Interaction
       propValue_BY = 0
       ' STATUSCODE is read as a Byte, so it is limited to 0 to 255. If the field is absent, the
       ' property stays Nothing rather than becoming 0.
-      If (dfi.TryGetValueForPropertyAssignment(Of Byte)("STATUSCODE", propValue_BY) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("STATUSCODE", propValue_BY) = True) Then
         Me.STATUSCODE = propValue_BY
       End If
         
       'Property: COMMENT        
       propValue_S = Nothing
-      If (dfi.TryGetValueForPropertyAssignment(Of String)("COMMENT", propValue_S) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("COMMENT", propValue_S) = True) Then
         Me.COMMENT = propValue_S
       End If
         
       'Property: EVENTID        
       propValue_GUID = Guid.Empty
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("EVENTID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("EVENTID", propValue_GUID) = True) Then
         Me.EVENTID = propValue_GUID
       End If
         
@@ -426,13 +426,13 @@ Namespace ViewForms.Interaction
         
       'Property: INTERACTIONCATEGORYID        
       propValue_GUID = Guid.Empty
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("INTERACTIONCATEGORYID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("INTERACTIONCATEGORYID", propValue_GUID) = True) Then
         Me.INTERACTIONCATEGORYID = propValue_GUID
       End If
         
       'Property: INTERACTIONSUBCATEGORYID        
       propValue_GUID = Guid.Empty
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("INTERACTIONSUBCATEGORYID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("INTERACTIONSUBCATEGORYID", propValue_GUID) = True) Then
         Me.INTERACTIONSUBCATEGORYID = propValue_GUID
       End If
         
@@ -499,7 +499,7 @@ Namespace ViewForms.Interaction
       'Property: TIMEZONEENTRYID        
       propValue_GUID = Guid.Empty
       ' TIMEZONEENTRYID is read separately from the four times and is not applied to them here.
-      If (dfi.TryGetValueForPropertyAssignment(Of Guid)("TIMEZONEENTRYID", propValue_GUID) = True) Then
+      If (dfi.TryGetValueForPropertyAssignment("TIMEZONEENTRYID", propValue_GUID) = True) Then
         Me.TIMEZONEENTRYID = propValue_GUID
       End If
         
@@ -602,13 +602,13 @@ Namespace ViewForms.Interaction
         Dim propValue_GUID As System.Guid = Guid.Empty
         
         'Property: [ID]        
-        If (dfi.TryGetValueForPropertyAssignment(Of Guid)("ID", propValue_GUID) = True) Then
+        If (dfi.TryGetValueForPropertyAssignment("ID", propValue_GUID) = True) Then
           Me.[ID] = propValue_GUID
         End If
           
         'Property: [CONSTITUENTID]        
         propValue_GUID = Guid.Empty
-        If (dfi.TryGetValueForPropertyAssignment(Of Guid)("CONSTITUENTID", propValue_GUID) = True) Then
+        If (dfi.TryGetValueForPropertyAssignment("CONSTITUENTID", propValue_GUID) = True) Then
           Me.[CONSTITUENTID] = propValue_GUID
         End If
       End Sub
@@ -649,13 +649,13 @@ Namespace ViewForms.Interaction
         Dim propValue_GUID As System.Guid = Guid.Empty
         
         'Property: [ID]        
-        If (dfi.TryGetValueForPropertyAssignment(Of Guid)("ID", propValue_GUID) = True) Then
+        If (dfi.TryGetValueForPropertyAssignment("ID", propValue_GUID) = True) Then
           Me.[ID] = propValue_GUID
         End If
           
         'Property: [SITEID]        
         propValue_GUID = Guid.Empty
-        If (dfi.TryGetValueForPropertyAssignment(Of Guid)("SITEID", propValue_GUID) = True) Then
+        If (dfi.TryGetValueForPropertyAssignment("SITEID", propValue_GUID) = True) Then
           Me.[SITEID] = propValue_GUID
         End If
       End Sub

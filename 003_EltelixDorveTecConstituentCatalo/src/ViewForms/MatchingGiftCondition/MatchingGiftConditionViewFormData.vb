@@ -228,7 +228,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.MATCHINGFACTOR = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.MATCHINGFACTOR = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))
@@ -262,7 +262,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.MINMATCHPERGIFT = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.MINMATCHPERGIFT = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))
@@ -293,7 +293,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.MAXMATCHPERGIFT = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.MAXMATCHPERGIFT = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))
@@ -321,7 +321,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.MAXMATCHANNUAL = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.MAXMATCHANNUAL = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))
@@ -349,7 +349,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.MAXMATCHTOTAL = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.MAXMATCHTOTAL = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))

@@ -581,7 +581,7 @@ Inherits Global.Eltelix.DorveTec.WebAPI.ViewFormData
 								AndAlso (tempValue IsNot Global.System.DBNull.Value) Then
 
 						If (TypeOf tempValue Is String) Then
-							Me.DONATIONAMOUNT = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.ViewForms.DataListUtility.DataListStringValueToDec(
+							Me.DONATIONAMOUNT = Global.Eltelix.DorveTec.DataListUtility.DataListStringValueToDec(
 								CType(
 									tempValue,
 									String))
