@@ -87,7 +87,7 @@ Namespace AddForms.BatchNumberingScheme
           val = dffv.Value
           If val IsNot Nothing AndAlso Not Object.ReferenceEquals(val, DBNull.Value) Then
             If TypeOf val Is String Then
-              Me.ACTUALSEQUENCE = DorveTec.WebAPI.DataList.DataListUtility.DataListStringValueToInt(CType(val, String))
+              Me.ACTUALSEQUENCE = DorveTec.DataListUtility.DataListStringValueToInt(CType(val, String))
             Else
               Me.ACTUALSEQUENCE = CType(val, Integer?)
             End If

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Diagnostics.CodeAnalysis
 
-Namespace AddForms.BatchWorkflowStatus
+Namespace AddForms.BatchWorkflowState
 ''' <summary>Wrapper for the BatchWorkflowStatusAddForm DataForm, which provides strongly-typed properties for inspecting and setting values</summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 Public NotInheritable Class BatchWorkflowStatusAddForm

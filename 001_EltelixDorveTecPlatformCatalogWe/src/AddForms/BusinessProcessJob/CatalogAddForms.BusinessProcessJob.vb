@@ -8,7 +8,7 @@ Public NotInheritable Class BusinessProcessJobAddForm
         _specId = New System.Guid("{2c1c118b-54b7-4164-a3f2-fedbb7d9f1d8}")
         ' Runs once, on first use of the type, so the XML converter for this spec id is registered
         ' before any load.
-        WebApiClient.DataFormServices.RegisterDataFormConverter(_specId, AddressOf BusinessProcessJobAddFormData.FromXml)
+        Eltelix.DorveTec.WebAPI.DataFormServices.RegisterDataFormConverter(_specId, Function(xml As String) New BusinessProcessJobAddFormData(xml))
     End Sub
     
     ''' <summary>

@@ -583,7 +583,7 @@ Namespace AddForms.ImportProcess
                                 ' through DataListStringValueToInt, and any other value is cast
                                 ' straight to a nullable Int32.
                                 If o.GetType Is GetType(System.String) Then
-                                    Me.INDEX = Eltelix.DorveTec.WebAPI.DataListUtility.DataListStringValueToInt(CType(o, String))
+                                    Me.INDEX = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(o, String))
                                 Else
                                     Me.INDEX = CType(o, System.Nullable(Of System.Int32))
                                 End If

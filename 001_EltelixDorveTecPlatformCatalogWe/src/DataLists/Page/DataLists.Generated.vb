@@ -1232,6 +1232,7 @@ Public NotInheritable Class RecordTypeDataFormInstancesListRow
 
 End Class
 
+#If False Then ' RecordTypeDataListList is built from RecordType/RecordTypeDataListList.vb
 ''' <summary>Datalist that returns a list of data lists that are associated with the record type of the provided record</summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 Public NotInheritable Class RecordTypeDataListList
@@ -1289,5 +1290,6 @@ Public NotInheritable Class RecordTypeDataListList
 	''' <summary>Prototype for the create row method.</summary>
 	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeDataListListRow)
 End Class
+#End If
 
 End Namespace

@@ -4,6 +4,7 @@ Imports System.CodeDom.Compiler
 
 Namespace DataLists.RecordType
 
+#If False Then ' RecordTypeSmartQueryListRow is built from RecordTypeSmartQueryList.vb
   ''' <summary>
   ''' One row of the record-type smart query list. The Friend constructor fills each field from its
   ''' position in the raw string array the service returns, so the column order there is a fixed
@@ -90,6 +91,7 @@ Namespace DataLists.RecordType
       _INSTALLED = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(5))
     End Sub
   End Class
+#End If
 
   ''' <summary>
   ''' Static-only wrapper for the merge-selections list. The private constructor stops instances,
@@ -169,7 +171,7 @@ Namespace DataLists.RecordType
       MyBase.New()
       ' Two values are read, at indices 0 and 1, matching the count of 1 passed here.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(1, dataListRowValues, SelectionMergeSelectionsDataList.SpecId)
-      _ID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _NAME = dataListRowValues(1)
     End Sub
   End Class
@@ -342,7 +344,7 @@ Namespace DataLists.Report
       MyBase.New()
       ' Count 3 covers indices 0 to 3; Folder is read last at index 3.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(3, dataListRowValues, ReportLinkedReportsDataList.SpecId)
-      _ID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _Name = dataListRowValues(1)
       _Description = dataListRowValues(2)
       _Folder = dataListRowValues(3)
@@ -442,7 +444,7 @@ Namespace DataLists.Report
       MyBase.New()
       ' Count 4 covers the five values at indices 0 to 4.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(4, dataListRowValues, ReportPageReferencesList.SpecId)
-      _ID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _NAME = dataListRowValues(1)
       _DESCRIPTION = dataListRowValues(2)
       _RECORDTYPE = dataListRowValues(3)
@@ -608,17 +610,17 @@ Namespace DataLists.Report
       _DATATYPE = dataListRowValues(2)
       _DESCRIPTOR = dataListRowValues(3)
       ' DESCRIPTORTYPE is a Byte, so only 0 to 255 can be held.
-      _DESCRIPTORTYPE = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToByte(dataListRowValues(4))
+      _DESCRIPTORTYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToByte(dataListRowValues(4))
       ' DESCRIPTORID sits at index 5, between the descriptor type and the Boolean flags.
-      _DESCRIPTORID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(5))
+      _DESCRIPTORID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(5))
       ' Indices 6, 7 and 8 hold the HIDDEN, REQUIRED and READONLY flags in that order. Swapping
       ' two of them would not fail at run time, because all three are Boolean.
-      _HIDDEN = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(6))
-      _REQUIRED = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(7))
-      _READONLY = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(8))
+      _HIDDEN = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(6))
+      _REQUIRED = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(7))
+      _READONLY = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(8))
       ' INSTALLEDPRODUCTSLIST stays a single string and is not split here.
       _INSTALLEDPRODUCTSLIST = dataListRowValues(9)
-      _INSTALLED = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(10))
+      _INSTALLED = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(10))
     End Sub
   End Class
 
@@ -715,10 +717,10 @@ Namespace DataLists.Report
       MyBase.New()
       ' Count 4 covers indices 0 to 4. ENABLEQUICKFIND at index 3 is the only Boolean.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(4, dataListRowValues, ReportSelectionFiltersList.SpecId)
-      _SEARCHLISTID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _SEARCHLISTID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _SEARCHLISTNAME = dataListRowValues(1)
       _RECORDTYPENAME = dataListRowValues(2)
-      _ENABLEQUICKFIND = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToBool(dataListRowValues(3))
+      _ENABLEQUICKFIND = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(3))
       _CAPTION = dataListRowValues(4)
     End Sub
   End Class
@@ -829,11 +831,11 @@ Namespace DataLists.Report
       MyBase.New()
       ' Count 4 covers the five values at indices 0 to 4.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(4, dataListRowValues, ReportSnapshotsList.SpecId)
-      _ID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _HISTORYID = dataListRowValues(1)
       _NAME = dataListRowValues(2)
       _DESCRIPTION = dataListRowValues(3)
-      _DATEADDED = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToDate(dataListRowValues(4))
+      _DATEADDED = Eltelix.DorveTec.DataListUtility.DataListStringValueToDate(dataListRowValues(4))
     End Sub
   End Class
 
@@ -1000,16 +1002,16 @@ Namespace DataLists.Report
       MyBase.New()
       ' Count 7 covers the eight values at indices 0 to 7.
       Eltelix.DorveTec.WebApi.DataListServices.ValidateDataListOutputColumnCount(7, dataListRowValues, ReportTaskReferencesList.SpecId)
-      _ID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+      _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
       _NAME = dataListRowValues(1)
       _DESCRIPTION = dataListRowValues(2)
       _FUNCTIONALAREANAME = dataListRowValues(3)
       _TASKGROUP = dataListRowValues(4)
       ' SEQUENCE is an Integer converted from its text value at index 5.
-      _SEQUENCE = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(dataListRowValues(5))
+      _SEQUENCE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(dataListRowValues(5))
       ' FUNCTIONALAREAID at index 6 comes after SEQUENCE, so the two typed columns must stay in
       ' this order.
-      _FUNCTIONALAREAID = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToGuid(dataListRowValues(6))
+      _FUNCTIONALAREAID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(6))
       _IMAGEKEY = dataListRowValues(7)
     End Sub
   End Class

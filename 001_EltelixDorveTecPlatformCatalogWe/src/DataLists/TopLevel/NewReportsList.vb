@@ -29,10 +29,10 @@ Namespace DataLists.TopLevel
         ''' Shared and read-only, so every request and every row check for this list type uses the
         ''' same ID.
         ''' </summary>
-        Private Shared ReadOnly _specId As System.Guid
+        Private Shared ReadOnly _specId As System.Guid = New System.Guid("fbe10029-0e16-e211-87a6-e40b099227e9")
 
         ' XxxList
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of NewReportsListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of NewReportsListRow) = AddressOf CreateListRow
         ''' <summary>
         ''' Private so the class cannot be instantiated; all of its members are shared.
         ''' </summary>

@@ -83,7 +83,7 @@ Namespace DataLists.TopLevel
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(1, dataListRowValues, SelectionsByGroupNameDataList.SpecId)
             ' Values are read by position, so the index order here must match the order of the
             ' columns the service returns.
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             _NAME = dataListRowValues(1)
         End Sub
         

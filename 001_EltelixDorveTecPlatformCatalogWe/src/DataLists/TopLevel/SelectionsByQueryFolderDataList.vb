@@ -81,12 +81,12 @@ Namespace DataLists.TopLevel
             ' Reads four strings at indexes 0 to 3 and passes 3, the highest index, to the column
             ' check.
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(3, dataListRowValues, SelectionsByQueryFolderDataList.SpecId)
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             _NAME = dataListRowValues(1)
             ' TYPE and DISPLAYORDER are converted to Integer here. If their column type changes,
             ' both this conversion and the property types must change with it.
-            _TYPE = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToInt(dataListRowValues(2))
-            _DISPLAYORDER = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToInt(dataListRowValues(3))
+            _TYPE = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(dataListRowValues(2))
+            _DISPLAYORDER = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(dataListRowValues(3))
         End Sub
         
         Public Property ID() As System.Guid

@@ -72,11 +72,11 @@ Namespace DataLists.TopLevel
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(3, dataListRowValues, SiteHierarchyList.SpecId)
             ' Values are mapped by position, so this order must follow the order of the returned
             ' columns.
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             _NAME = dataListRowValues(1)
             ' DESCRIPTION is kept as the raw string, with no conversion.
             _DESCRIPTION = dataListRowValues(2)
-            _PARENTID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(3))
+            _PARENTID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(3))
         End Sub
         
         Public Property ID() As System.Guid

@@ -68,7 +68,7 @@ Namespace DataLists.TopLevel
             MyBase.New
             ' Reads three values at indexes 0 to 2 and passes 2, the highest index read.
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(2, dataListRowValues, SiteList.SpecId)
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             ' Name and Description are taken as raw strings. Only ID is converted.
             _Name = dataListRowValues(1)
             _Description = dataListRowValues(2)

@@ -98,19 +98,19 @@ Namespace DataLists.TopLevel
             MyBase.New
             ' Reads eleven values at indexes 0 to 10 and passes 10, the highest index read.
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(10, dataListRowValues, SmartFieldList.SpecId)
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             _SMARTFIELDNAME = dataListRowValues(1)
             ' Only ID, LASTRUNON, SMARTFIELDPROCEDUREID and SYSTEMFIELD are converted. Every other
             ' column is kept as the raw string.
-            _LASTRUNON = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToDate(dataListRowValues(2))
+            _LASTRUNON = Eltelix.DorveTec.DataListUtility.DataListStringValueToDate(dataListRowValues(2))
             _RECORDTYPE = dataListRowValues(3)
             _PROCEDURENAME = dataListRowValues(4)
             _DATATYPE = dataListRowValues(5)
-            _SMARTFIELDPROCEDUREID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(6))
+            _SMARTFIELDPROCEDUREID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(6))
             _SMARTFIELDDATAFORMITEM = dataListRowValues(7)
             ' Positions 8 to 10 follow the date and GUID columns, so inserting a column anywhere
             ' earlier shifts every index after it.
-            _SYSTEMFIELD = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToBool(dataListRowValues(8))
+            _SYSTEMFIELD = Eltelix.DorveTec.DataListUtility.DataListStringValueToBool(dataListRowValues(8))
             _SITES = dataListRowValues(9)
             _SMARTFIELDDESCRIPTION = dataListRowValues(10)
         End Sub

@@ -113,13 +113,13 @@ Namespace DataLists.TopLevel
             Global.Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(16, dataListRowValues, SmartFieldProcessStatusList.SpecId)
             ' Only ID and the two dates are converted. Everything else is assigned exactly as
             ' received.
-            _ID = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
             _Process_name = dataListRowValues(1)
             _Status = dataListRowValues(2)
             _Status_message = dataListRowValues(3)
             _Started_by = dataListRowValues(4)
-            _Started_on = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToDate(dataListRowValues(5))
-            _Ended_on = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.DataListUtility.DataListStringValueToDate(dataListRowValues(6))
+            _Started_on = Eltelix.DorveTec.DataListUtility.DataListStringValueToDate(dataListRowValues(5))
+            _Ended_on = Eltelix.DorveTec.DataListUtility.DataListStringValueToDate(dataListRowValues(6))
             ' Duration stays a string. It is not computed from Started_on and Ended_on here.
             _Duration = dataListRowValues(7)
             _Number_of_records_processed = dataListRowValues(8)

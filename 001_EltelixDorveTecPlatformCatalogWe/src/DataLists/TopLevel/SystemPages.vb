@@ -1187,6 +1187,7 @@ Public NotInheritable Class NewRecordTypesListFilterData
 End Class
 #End Region 'New Record Types [R]
 
+#If False Then ' NewReportsList and NewReportsListRow are built from NewReportsList.vb
 #Region "New Reports [R]"
 
 ''' <summary>Provides convenient access to get the latest new reports from the catalog.</summary>
@@ -1373,5 +1374,6 @@ Public NotInheritable Class NewReportsListRow
 End Class
 
 #End Region 'New Reports [R]
+#End If
 
 End Namespace

@@ -153,7 +153,7 @@ Public NotInheritable Class BatchCommitProcessParameterEditForm4Data
 				oValue = dfv.Value
 				If Not oValue Is Nothing AndAlso oValue IsNot DBNull.Value Then
 					If TypeOf oValue Is String Then
-						Me.EXCEPTIONLEVEL = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(oValue)
+						Me.EXCEPTIONLEVEL = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(oValue)
 					Else
 						Me.EXCEPTIONLEVEL = CType(oValue, Global.System.Nullable(Of System.Int32))
 					End If

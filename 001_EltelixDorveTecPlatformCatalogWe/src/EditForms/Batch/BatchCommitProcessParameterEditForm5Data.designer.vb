@@ -161,7 +161,7 @@ Public NotInheritable Class BatchCommitProcessParameterEditForm5Data
 				oValue = dfv.Value
 				If Not oValue Is Nothing AndAlso oValue IsNot DBNull.Value Then
 					If TypeOf oValue Is String Then
-						Me.EXCEPTIONLEVEL = Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataListUtility.DataListStringValueToInt(oValue)
+						Me.EXCEPTIONLEVEL = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(oValue)
 					Else
 						Me.EXCEPTIONLEVEL = CType(oValue, Global.System.Nullable(Of System.Int32))
 					End If

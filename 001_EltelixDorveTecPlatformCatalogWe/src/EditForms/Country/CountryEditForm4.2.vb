@@ -1,5 +1,71 @@
 Namespace EditForms.Country
 
+	''' <summary>
+	''' Same mapping as the form 3 codes plus New Zealand, for CountryEditForm4Data codes. All three
+	''' methods must use identical strings.
+	''' </summary>
+	Public NotInheritable Class CountryEditForm4Codes
+		
+		Private Sub New()
+			MyBase.New
+		End Sub
+		
+		''' <summary>
+		''' A name's position is its code minus 1. "New Zealand" is at index 4 with code 5, so any
+		''' new name must be added at the end to keep this rule.
+		''' </summary>
+		Public Shared Function VALIDATIONCOUNTRYCODEVALUES_GetList() As String()
+			Dim c(4) As String
+			c(0) = "Australia"
+			c(1) = "Canada"
+			c(2) = "United Kingdom"
+			c(3) = "United States"
+			c(4) = "New Zealand"
+			Return c
+		End Function
+		
+		''' <summary>
+		''' Matching is exact and case-sensitive. Any other text, including Nothing, throws
+		''' ArgumentOutOfRangeException.
+		''' </summary>
+		Public Shared Function VALIDATIONCOUNTRYCODEVALUES_GetId(ByVal description As String) As CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES
+			Select Case description
+				Case "Australia"
+					Return CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.Australia
+				Case "Canada"
+					Return CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.Canada
+				Case "United Kingdom"
+					Return CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.United_Kingdom
+				Case "United States"
+					Return CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.United_States
+				Case "New Zealand"
+					Return CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.New_Zealand
+				Case Else
+					Throw New ArgumentOutOfRangeException("description")
+			End Select
+		End Function
+		
+		''' <summary>
+		''' A code with no name, including 0, returns String.Empty instead of throwing.
+		''' </summary>
+		Public Shared Function VALIDATIONCOUNTRYCODEVALUES_GetDescription(ByVal id As CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES) As String
+			Select Case id
+				Case CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.Australia
+					Return "Australia"
+				Case CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.Canada
+					Return "Canada"
+				Case CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.United_Kingdom
+					Return "United Kingdom"
+				Case CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.United_States
+					Return "United States"
+				Case CountryEditForm4Data.VALIDATIONCOUNTRYCODEVALUES.New_Zealand
+					Return "New Zealand"
+				Case Else
+					Return String.Empty
+			End Select
+		End Function
+	End Class
+
 	Public NotInheritable Class CountryEditForm4
 
 		''' <summary>
@@ -518,6 +584,9 @@ Namespace EditForms.Country
 			
 				tempObject = LOCALPRECINCTLABEL
  			dfi.SetValueIfNotNull("LOCALPRECINCTLABEL", tempObject)
+			
+				tempObject = [DEFAULT]
+ 			dfi.SetValueIfNotNull("DEFAULT", tempObject)
 			
 				tempObject = PHONEFORMATCODE
  			dfi.SetValueIfNotNull("PHONEFORMATCODE", tempObject)

@@ -235,7 +235,7 @@ Namespace EditForms.SmartQueryInstance
                     SYSTEMROLEID = retriever_SYSTEMROLEID
                 End If
                 ' Assign GRANTORDENY
-                Dim retriever_GRANTORDENY As [Byte]? = Nothing
+                Dim retriever_GRANTORDENY As [Byte] = Nothing
                 If (dfi.TryGetValueForPropertyAssignment("GRANTORDENY", retriever_GRANTORDENY) = True) Then
                     GRANTORDENY = CType(retriever_GRANTORDENY, GRANTORDENYVALUES)
                 End If
@@ -357,34 +357,34 @@ Namespace EditForms.SmartQueryInstance
                 Me.FOLDERID = retriever_FOLDERID
             End If
             'Assign ISFAVORITE 
-            Dim retriever_ISFAVORITE As Boolean? = Nothing
+            Dim retriever_ISFAVORITE As Boolean = Nothing
             If (dfi.TryGetValueForPropertyAssignment("ISFAVORITE", retriever_ISFAVORITE) = True) Then
                 Me.ISFAVORITE = retriever_ISFAVORITE
             End If
             'Assign ISMOBILE
-            Dim retriever_ISMOBILE As Boolean? = Nothing
+            Dim retriever_ISMOBILE As Boolean = Nothing
             If (dfi.TryGetValueForPropertyAssignment("ISMOBILE", retriever_ISMOBILE) = True) Then
                 Me.ISMOBILE = retriever_ISMOBILE
             End If
             'Assign ALLOWEDITALL
-            Dim retriever_ALLOWEDITALL As Boolean? = Nothing
+            Dim retriever_ALLOWEDITALL As Boolean = Nothing
             If (dfi.TryGetValueForPropertyAssignment("ALLOWEDITALL", retriever_ALLOWEDITALL) = True) Then
                 Me.ALLOWEDITALL = retriever_ALLOWEDITALL
             End If
             'Assign CREATESELECTION
-            Dim retriever_CREATESELECTION As Boolean? = Nothing
+            Dim retriever_CREATESELECTION As Boolean = Nothing
             If (dfi.TryGetValueForPropertyAssignment("CREATESELECTION", retriever_CREATESELECTION) = True) Then
                 Me.CREATESELECTION = retriever_CREATESELECTION
             End If
             ' Assign SELECTION_TYPE
-            Dim retriever_SELECTION_TYPE As [Byte]? = Nothing
+            Dim retriever_SELECTION_TYPE As [Byte] = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SELECTION_TYPE", retriever_SELECTION_TYPE) = True) Then
                 ' The cast does not check range: a byte other than 0 or 1 gives an undeclared
                 ' SELECTION_TYPEVALUES value.
                 Me.SELECTION_TYPE = CType(retriever_SELECTION_TYPE, SELECTION_TYPEVALUES)
             End If
             'Assign SHOWINDESIGNER  
-            Dim retriever_SHOWINDESIGNER As Boolean? = Nothing
+            Dim retriever_SHOWINDESIGNER As Boolean = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SHOWINDESIGNER", retriever_SHOWINDESIGNER) = True) Then
                 Me.SHOWINDESIGNER = retriever_SHOWINDESIGNER
             End If
@@ -401,7 +401,7 @@ Namespace EditForms.SmartQueryInstance
                 Me.SELECTIONSETID = retriever_SELECTIONSETID
             End If
             ' Assign SECURITYLEVEL
-            Dim retriever_SECURITYLEVEL As [Byte]? = Nothing
+            Dim retriever_SECURITYLEVEL As [Byte] = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SECURITYLEVEL", retriever_SECURITYLEVEL) = True) Then
                 ' The same unchecked cast: a byte such as 5 becomes an undeclared
                 ' SECURITYLEVELVALUES value.

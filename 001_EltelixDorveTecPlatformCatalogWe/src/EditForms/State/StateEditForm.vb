@@ -149,7 +149,7 @@ Namespace EditForms.State
             End If
 
             'This is a boolean type
-            Dim retriever_INACTIVE As Boolean? = Nothing
+            Dim retriever_INACTIVE As Boolean = Nothing
             'Assign INACTIVE  
             retriever_INACTIVE = Nothing
             If (dfi.TryGetValueForPropertyAssignment("INACTIVE", retriever_INACTIVE) = True) Then

@@ -780,7 +780,7 @@ Namespace EditForms.TopLevel
 					val = dfv.Value
 					If (val IsNot Nothing) AndAlso (Not TypeOf (val) Is DBNull) Then
 						If TypeOf (val) Is String Then
-							Me.DISPLAYORDER = Eltelix.DorveTec.Xml.DataListUtility.DataListStringValueToInt(CType(val, String))
+							Me.DISPLAYORDER = Eltelix.DorveTec.DataListUtility.DataListStringValueToInt(CType(val, String))
 						Else
 							Me.DISPLAYORDER = CType(val, Int32?)
 						End If

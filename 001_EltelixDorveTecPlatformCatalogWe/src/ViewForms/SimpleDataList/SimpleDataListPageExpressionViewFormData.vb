@@ -55,11 +55,11 @@ Namespace ViewForms.SimpleDataList
 			Dim boolValue As Boolean = false
 			
 			strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
             boolValue = false
             ' HASPARAMETERS is nullable. Nothing means the key was absent, while False means the
             ' item carried false.
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="HASPARAMETERS", value:=boolValue) Then HASPARAMETERS = boolValue
+            If dfi.TryGetValueForPropertyAssignment("HASPARAMETERS", boolValue) Then HASPARAMETERS = boolValue
 			
 		End Sub
 

@@ -63,30 +63,30 @@ Namespace ViewForms.SimpleDataList
             guidValue = Guid.Empty
             ' The local is a plain Guid but the property is nullable. Nothing therefore marks an
             ' absent key, and a present key assigns whatever Guid it holds, Guid.Empty included.
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SYSTEMRECORDID", value:=guidValue) Then SYSTEMRECORDID = guidValue
+            If dfi.TryGetValueForPropertyAssignment("SYSTEMRECORDID", guidValue) Then SYSTEMRECORDID = guidValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DESCRIPTION", value:=strValue) Then DESCRIPTION = strValue
+            If dfi.TryGetValueForPropertyAssignment("DESCRIPTION", strValue) Then DESCRIPTION = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="AUTHOR", value:=strValue) Then AUTHOR = strValue
+            If dfi.TryGetValueForPropertyAssignment("AUTHOR", strValue) Then AUTHOR = strValue
             dateValue = Nothing
             ' DATEADDED and DATECHANGED stay Nothing when their keys are absent.
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DATEADDED", value:=dateValue) Then DATEADDED = dateValue
+            If dfi.TryGetValueForPropertyAssignment("DATEADDED", dateValue) Then DATEADDED = dateValue
             dateValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DATECHANGED", value:=dateValue) Then DATECHANGED = dateValue
+            If dfi.TryGetValueForPropertyAssignment("DATECHANGED", dateValue) Then DATECHANGED = dateValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="IMPLEMENTATION", value:=strValue) Then IMPLEMENTATION = strValue
+            If dfi.TryGetValueForPropertyAssignment("IMPLEMENTATION", strValue) Then IMPLEMENTATION = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="INSTALLEDPRODUCTLIST", value:=strValue) Then INSTALLEDPRODUCTLIST = strValue
+            If dfi.TryGetValueForPropertyAssignment("INSTALLEDPRODUCTLIST", strValue) Then INSTALLEDPRODUCTLIST = strValue
             boolValue = false
             ' Because INSTALLED is nullable, an absent key (Nothing) is kept apart from a stored
             ' false.
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="INSTALLED", value:=boolValue) Then INSTALLED = boolValue
+            If dfi.TryGetValueForPropertyAssignment("INSTALLED", boolValue) Then INSTALLED = boolValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SPECUINAME", value:=strValue) Then SPECUINAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("SPECUINAME", strValue) Then SPECUINAME = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="UINAME", value:=strValue) Then UINAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("UINAME", strValue) Then UINAME = strValue
 			
 		End Sub
 

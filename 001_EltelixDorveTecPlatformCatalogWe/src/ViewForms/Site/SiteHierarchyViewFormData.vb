@@ -63,19 +63,19 @@ Namespace ViewForms.Site
             ' Reset before each lookup so a value from the previous key cannot carry into this
             ' one.
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SITETYPECODE", value:=strValue) Then SITETYPECODE = strValue
+            If dfi.TryGetValueForPropertyAssignment("SITETYPECODE", strValue) Then SITETYPECODE = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SHORTNAME", value:=strValue) Then SHORTNAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("SHORTNAME", strValue) Then SHORTNAME = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SITEID", value:=strValue) Then SITEID = strValue
+            If dfi.TryGetValueForPropertyAssignment("SITEID", strValue) Then SITEID = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="ACRONYM", value:=strValue) Then ACRONYM = strValue
+            If dfi.TryGetValueForPropertyAssignment("ACRONYM", strValue) Then ACRONYM = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SITEPATH", value:=strValue) Then SITEPATH = strValue
+            If dfi.TryGetValueForPropertyAssignment("SITEPATH", strValue) Then SITEPATH = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DESCRIPTION", value:=strValue) Then DESCRIPTION = strValue
+            If dfi.TryGetValueForPropertyAssignment("DESCRIPTION", strValue) Then DESCRIPTION = strValue
 			
 		End Sub
 

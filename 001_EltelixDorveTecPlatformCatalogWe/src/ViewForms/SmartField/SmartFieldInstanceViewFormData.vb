@@ -71,24 +71,24 @@ Namespace ViewForms.SmartField
 			Dim dateValue As Date? = Nothing
 			
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="TYPE", value:=strValue) Then TYPE = strValue
+            If dfi.TryGetValueForPropertyAssignment("TYPE", strValue) Then TYPE = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+            If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
             byteValue = CType(0, Byte)
             ' The byte is cast with no range check. For example, 3 gives Money, but 9 gives the
             ' value 9, which has no named member. DATATYPECODE is not nullable, so an absent key
             ' leaves 0, which reads as String.
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DATATYPECODE", value:=byteValue) Then DATATYPECODE = CType(byteValue, DATATYPECODEVALUES)
+            If dfi.TryGetValueForPropertyAssignment("DATATYPECODE", byteValue) Then DATATYPECODE = CType(byteValue, DATATYPECODEVALUES)
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DATATYPE", value:=strValue) Then DATATYPE = strValue
+            If dfi.TryGetValueForPropertyAssignment("DATATYPE", strValue) Then DATATYPE = strValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SOURCEQUERYVIEW", value:=strValue) Then SOURCEQUERYVIEW = strValue
+            If dfi.TryGetValueForPropertyAssignment("SOURCEQUERYVIEW", strValue) Then SOURCEQUERYVIEW = strValue
             dateValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="LASTRUNON", value:=dateValue) Then LASTRUNON = dateValue
+            If dfi.TryGetValueForPropertyAssignment("LASTRUNON", dateValue) Then LASTRUNON = dateValue
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="DESCRIPTION", value:=strValue) Then DESCRIPTION = strValue
+            If dfi.TryGetValueForPropertyAssignment("DESCRIPTION", strValue) Then DESCRIPTION = strValue
             boolValue = false
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="USEVALUEGROUP", value:=boolValue) Then USEVALUEGROUP = boolValue
+            If dfi.TryGetValueForPropertyAssignment("USEVALUEGROUP", boolValue) Then USEVALUEGROUP = boolValue
 			
 			' This code assigns nested data items to an array of VALUEGROUPS_DATAITEM
 			Dim VALUEGROUPS_DATAITEMList As List(Of VALUEGROUPS_DATAITEM)
@@ -123,7 +123,7 @@ Namespace ViewForms.SmartField
             End If
             
             boolValue = false
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="SITEFILTERENABLED", value:=boolValue) Then SITEFILTERENABLED = boolValue
+            If dfi.TryGetValueForPropertyAssignment("SITEFILTERENABLED", boolValue) Then SITEFILTERENABLED = boolValue
 			
 			' This code assigns nested data items to an array of SITES_DATAITEM
 			Dim SITES_DATAITEMList As List(Of SITES_DATAITEM)
@@ -152,7 +152,7 @@ Namespace ViewForms.SmartField
             End If
             
             strValue = Nothing
-            If dfi.TryGetValueForPropertyAssignment(propertyName:="CURRENCY", value:=strValue) Then CURRENCY = strValue
+            If dfi.TryGetValueForPropertyAssignment("CURRENCY", strValue) Then CURRENCY = strValue
 			
 		End Sub
 
@@ -193,11 +193,11 @@ Namespace ViewForms.SmartField
 				Dim guidValue As Guid = Guid.Empty
 				
                 guidValue = Guid.Empty
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="ID", value:=guidValue) Then ID = guidValue
+                If dfi.TryGetValueForPropertyAssignment("ID", guidValue) Then ID = guidValue
                 strValue = Nothing
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+                If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
                 strValue = Nothing
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="VALUERANGE", value:=strValue) Then VALUERANGE = strValue
+                If dfi.TryGetValueForPropertyAssignment("VALUERANGE", strValue) Then VALUERANGE = strValue
 				
 			End Sub
 
@@ -240,11 +240,11 @@ Namespace ViewForms.SmartField
 				Dim guidValue As Guid = Guid.Empty
 				
                 guidValue = Guid.Empty
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="ID", value:=guidValue) Then ID = guidValue
+                If dfi.TryGetValueForPropertyAssignment("ID", guidValue) Then ID = guidValue
                 guidValue = Guid.Empty
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="SITEID", value:=guidValue) Then SITEID = guidValue
+                If dfi.TryGetValueForPropertyAssignment("SITEID", guidValue) Then SITEID = guidValue
                 strValue = Nothing
-                If dfi.TryGetValueForPropertyAssignment(propertyName:="NAME", value:=strValue) Then NAME = strValue
+                If dfi.TryGetValueForPropertyAssignment("NAME", strValue) Then NAME = strValue
 				
 			End Sub
 
