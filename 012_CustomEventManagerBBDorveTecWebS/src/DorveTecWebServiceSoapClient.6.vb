@@ -13,7 +13,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' the reply and the error header. The flattened form takes the plain request, hands the
     ''' reply back through a ByRef parameter and returns the error header.
     ''' </summary>
-    Public Function KpiDashboardGetMetaData(ByVal KpiDashboardGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiDashboardGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiDashboardGetMetaData
+    Public Function KpiDashboardGetMetaData(ByVal KpiDashboardGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiDashboardGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         ' A new wrapper is built on every call, so no request state carries over between calls
         ' on the same client.
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiDashboardGetMetaDataRequest1()
@@ -50,7 +50,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened dashboard save. A timeout here does not show whether the service applied the
     ''' save, so check the service state before sending it again.
     ''' </summary>
-    Public Function KpiDashboardSave(ByVal KpiDashboardSaveRequest As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiDashboardSaveReply As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiDashboardSave
+    Public Function KpiDashboardSave(ByVal KpiDashboardSaveRequest As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiDashboardSaveReply As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveRequest1()
         inValue.KpiDashboardSaveRequest = KpiDashboardSaveRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiDashboardSaveResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiDashboardSave(inValue)
@@ -72,7 +72,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened indicator metadata read. The reply parameter is output only; any value passed
     ''' in is replaced.
     ''' </summary>
-    Public Function KpiGetMetaData(ByVal KpiGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiGetMetaData
+    Public Function KpiGetMetaData(ByVal KpiGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataRequest1()
         inValue.KpiGetMetaDataRequest = KpiGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiGetMetaData(inValue)
@@ -92,7 +92,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened indicator tree read. An exception from the channel propagates unchanged;
     ''' nothing here catches or wraps it.
     ''' </summary>
-    Public Function KpiGetTree(ByVal KpiGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiGetTreeReply As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiGetTree
+    Public Function KpiGetTree(ByVal KpiGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiGetTreeReply As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiGetTreeRequest1()
         inValue.KpiGetTreeRequest = KpiGetTreeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiGetTreeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiGetTree(inValue)
@@ -113,7 +113,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened instance delete. A timeout does not show whether the delete took effect on the
     ''' service.
     ''' </summary>
-    Public Function KpiInstanceDelete(ByVal KpiInstanceDeleteRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceDeleteReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceDelete
+    Public Function KpiInstanceDelete(ByVal KpiInstanceDeleteRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceDeleteReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteRequest1()
         inValue.KpiInstanceDeleteRequest = KpiInstanceDeleteRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceDeleteResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceDelete(inValue)
@@ -133,7 +133,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened dynamic goal value read. As in every flattened form, the reply is set before
     ''' the header is returned, so both belong to the same response.
     ''' </summary>
-    Public Function KpiInstanceGetDynamicGoalValue(ByVal KpiInstanceGetDynamicGoalValueRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetDynamicGoalValueReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetDynamicGoalValue
+    Public Function KpiInstanceGetDynamicGoalValue(ByVal KpiInstanceGetDynamicGoalValueRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetDynamicGoalValueReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueRequest1()
         inValue.KpiInstanceGetDynamicGoalValueRequest = KpiInstanceGetDynamicGoalValueRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetDynamicGoalValueResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetDynamicGoalValue(inValue)
@@ -153,7 +153,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened lookup of an instance ID by name. The name travels inside the request object
     ''' and is not checked or trimmed here.
     ''' </summary>
-    Public Function KpiInstanceGetIDByName(ByVal KpiInstanceGetIDByNameRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetIDByNameReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetIDByName
+    Public Function KpiInstanceGetIDByName(ByVal KpiInstanceGetIDByNameRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetIDByNameReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameRequest1()
         inValue.KpiInstanceGetIDByNameRequest = KpiInstanceGetIDByNameRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetIDByNameResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetIDByName(inValue)
@@ -173,7 +173,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened instance list read by catalog ID. What an empty list or an unknown ID produces
     ''' comes from the service; this method adds no handling.
     ''' </summary>
-    Public Function KpiInstanceGetListByKpiCatalogID(ByVal KpiInstanceGetListByKpiCatalogIDRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetListByKpiCatalogIDReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetListByKpiCatalogID
+    Public Function KpiInstanceGetListByKpiCatalogID(ByVal KpiInstanceGetListByKpiCatalogIDRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetListByKpiCatalogIDReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDRequest1()
         inValue.KpiInstanceGetListByKpiCatalogIDRequest = KpiInstanceGetListByKpiCatalogIDRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetListByKpiCatalogIDResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetListByKpiCatalogID(inValue)
@@ -192,7 +192,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' <summary>
     ''' Flattened instance metadata read. The ByRef reply is assigned only on success.
     ''' </summary>
-    Public Function KpiInstanceGetMetaData(ByVal KpiInstanceGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetMetaData
+    Public Function KpiInstanceGetMetaData(ByVal KpiInstanceGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataRequest1()
         inValue.KpiInstanceGetMetaDataRequest = KpiInstanceGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetMetaData(inValue)
@@ -212,7 +212,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened instance status read. Each call is a separate round trip; nothing is cached on
     ''' the client.
     ''' </summary>
-    Public Function KpiInstanceGetStatus(ByVal KpiInstanceGetStatusRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetStatusReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetStatus
+    Public Function KpiInstanceGetStatus(ByVal KpiInstanceGetStatusRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetStatusReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusRequest1()
         inValue.KpiInstanceGetStatusRequest = KpiInstanceGetStatusRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetStatusResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetStatus(inValue)
@@ -232,7 +232,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened instance tree read. It follows the same wrap, call, unwrap steps as the other
     ''' flattened forms.
     ''' </summary>
-    Public Function KpiInstanceGetTree(ByVal KpiInstanceGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetTreeReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceGetTree
+    Public Function KpiInstanceGetTree(ByVal KpiInstanceGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceGetTreeReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeRequest1()
         inValue.KpiInstanceGetTreeRequest = KpiInstanceGetTreeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceGetTreeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceGetTree(inValue)
@@ -252,7 +252,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened instance save. As with the dashboard save, a timeout leaves the outcome on the
     ''' service unknown.
     ''' </summary>
-    Public Function KpiInstanceSave(ByVal KpiInstanceSaveRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceSaveReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiInstanceSave
+    Public Function KpiInstanceSave(ByVal KpiInstanceSaveRequest As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiInstanceSaveReply As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveRequest1()
         inValue.KpiInstanceSaveRequest = KpiInstanceSaveRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiInstanceSaveResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiInstanceSave(inValue)
@@ -272,7 +272,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened web UI support check. The answer arrives in the reply object, not in the
     ''' returned header.
     ''' </summary>
-    Public Function KpiSupportsWebUI(ByVal KpiSupportsWebUIRequest As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiSupportsWebUIReply As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.KpiSupportsWebUI
+    Public Function KpiSupportsWebUI(ByVal KpiSupportsWebUIRequest As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef KpiSupportsWebUIReply As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIRequest1 = New CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIRequest1()
         inValue.KpiSupportsWebUIRequest = KpiSupportsWebUIRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.KpiSupportsWebUIResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).KpiSupportsWebUI(inValue)
@@ -292,7 +292,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened merge task metadata read. The request object is sent by reference inside the
     ''' wrapper, so a later change to it by the caller does not affect a call already made.
     ''' </summary>
-    Public Function MergeTaskGetMetaData(ByVal MergeTaskGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef MergeTaskGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.MergeTaskGetMetaData
+    Public Function MergeTaskGetMetaData(ByVal MergeTaskGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef MergeTaskGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataRequest1()
         inValue.MergeTaskGetMetaDataRequest = MergeTaskGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.MergeTaskGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).MergeTaskGetMetaData(inValue)
@@ -312,7 +312,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened notification read by record type. The record type travels inside the request
     ''' object and is not checked here.
     ''' </summary>
-    Public Function NotificationGetByRecordType(ByVal NotificationGetByRecordTypeRequest As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef NotificationGetByRecordTypeReply As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.NotificationGetByRecordType
+    Public Function NotificationGetByRecordType(ByVal NotificationGetByRecordTypeRequest As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef NotificationGetByRecordTypeReply As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeRequest1 = New CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeRequest1()
         inValue.NotificationGetByRecordTypeRequest = NotificationGetByRecordTypeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.NotificationGetByRecordTypeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).NotificationGetByRecordType(inValue)
@@ -332,7 +332,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened notification list for one record. The reply is output only and is overwritten
     ''' on success.
     ''' </summary>
-    Public Function NotificationListForRecord(ByVal NotificationListForRecordRequest As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef NotificationListForRecordReply As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.NotificationListForRecord
+    Public Function NotificationListForRecord(ByVal NotificationListForRecordRequest As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef NotificationListForRecordReply As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordRequest1 = New CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordRequest1()
         inValue.NotificationListForRecordRequest = NotificationListForRecordRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.NotificationListForRecordResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).NotificationListForRecord(inValue)
@@ -352,7 +352,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened page definition list read by record type. Exceptions from the channel reach
     ''' the caller unchanged.
     ''' </summary>
-    Public Function PageDefinitionGetListByRecordType(ByVal PageDefinitionGetListByRecordTypeRequest As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef PageDefinitionGetListByRecordTypeReply As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.PageDefinitionGetListByRecordType
+    Public Function PageDefinitionGetListByRecordType(ByVal PageDefinitionGetListByRecordTypeRequest As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef PageDefinitionGetListByRecordTypeReply As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeRequest1 = New CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeRequest1()
         inValue.PageDefinitionGetListByRecordTypeRequest = PageDefinitionGetListByRecordTypeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetListByRecordTypeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).PageDefinitionGetListByRecordType(inValue)
@@ -372,7 +372,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened page definition metadata read. It follows the same wrap, call, unwrap steps as
     ''' the other flattened forms.
     ''' </summary>
-    Public Function PageDefinitionGetMetaData(ByVal PageDefinitionGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef PageDefinitionGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.PageDefinitionGetMetaData
+    Public Function PageDefinitionGetMetaData(ByVal PageDefinitionGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef PageDefinitionGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataRequest1()
         inValue.PageDefinitionGetMetaDataRequest = PageDefinitionGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.PageDefinitionGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).PageDefinitionGetMetaData(inValue)
@@ -392,7 +392,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened query view lookup value read. The header return lets a caller tell a service
     ''' error from a successful empty reply.
     ''' </summary>
-    Public Function QueryViewGetLookUpValues(ByVal QueryViewGetLookUpValuesRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetLookUpValuesReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.QueryViewGetLookUpValues
+    Public Function QueryViewGetLookUpValues(ByVal QueryViewGetLookUpValuesRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetLookUpValuesReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesRequest1 = New CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesRequest1()
         inValue.QueryViewGetLookUpValuesRequest = QueryViewGetLookUpValuesRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.QueryViewGetLookUpValuesResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).QueryViewGetLookUpValues(inValue)
@@ -411,7 +411,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' <summary>
     ''' Flattened query view metadata read. The reply parameter's prior value is ignored.
     ''' </summary>
-    Public Function QueryViewGetMetaData(ByVal QueryViewGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.QueryViewGetMetaData
+    Public Function QueryViewGetMetaData(ByVal QueryViewGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataRequest1()
         inValue.QueryViewGetMetaDataRequest = QueryViewGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.QueryViewGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).QueryViewGetMetaData(inValue)
@@ -431,7 +431,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened query view root list read. One call makes one round trip on this client's
     ''' channel.
     ''' </summary>
-    Public Function QueryViewGetRootList(ByVal QueryViewGetRootListRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetRootListReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.QueryViewGetRootList
+    Public Function QueryViewGetRootList(ByVal QueryViewGetRootListRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetRootListReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListRequest1 = New CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListRequest1()
         inValue.QueryViewGetRootListRequest = QueryViewGetRootListRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.QueryViewGetRootListResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).QueryViewGetRootList(inValue)
@@ -451,7 +451,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened query view tree read. The whole tree comes back in one reply; nothing here
     ''' pages or splits it.
     ''' </summary>
-    Public Function QueryViewGetTree(ByVal QueryViewGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetTreeReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.QueryViewGetTree
+    Public Function QueryViewGetTree(ByVal QueryViewGetTreeRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetTreeReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeRequest1 = New CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeRequest1()
         inValue.QueryViewGetTreeRequest = QueryViewGetTreeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).QueryViewGetTree(inValue)
@@ -471,7 +471,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened read of a single query view tree node. It sits beside the full tree read, and
     ''' each is a separate service call.
     ''' </summary>
-    Public Function QueryViewGetTreeNode(ByVal QueryViewGetTreeNodeRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetTreeNodeReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.QueryViewGetTreeNode
+    Public Function QueryViewGetTreeNode(ByVal QueryViewGetTreeNodeRequest As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef QueryViewGetTreeNodeReply As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeRequest1 = New CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeRequest1()
         inValue.QueryViewGetTreeNodeRequest = QueryViewGetTreeNodeRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.QueryViewGetTreeNodeResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).QueryViewGetTreeNode(inValue)
@@ -491,7 +491,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened record operation metadata read. The header is returned last, after the reply
     ''' is set.
     ''' </summary>
-    Public Function RecordOperationGetMetaData(ByVal RecordOperationGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.RecordOperationGetMetaData
+    Public Function RecordOperationGetMetaData(ByVal RecordOperationGetMetaDataRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationGetMetaDataReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataRequest1 = New CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataRequest1()
         inValue.RecordOperationGetMetaDataRequest = RecordOperationGetMetaDataRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetMetaDataResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).RecordOperationGetMetaData(inValue)
@@ -511,7 +511,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened record operation prompt read. What the prompt contains is up to the service;
     ''' this method only moves it across.
     ''' </summary>
-    Public Function RecordOperationGetPrompt(ByVal RecordOperationGetPromptRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationGetPromptReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.RecordOperationGetPrompt
+    Public Function RecordOperationGetPrompt(ByVal RecordOperationGetPromptRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationGetPromptReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptRequest1 = New CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptRequest1()
         inValue.RecordOperationGetPromptRequest = RecordOperationGetPromptRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.RecordOperationGetPromptResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).RecordOperationGetPrompt(inValue)
@@ -531,7 +531,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened deferred result read for a record operation. It is a separate call that does
     ''' not itself start the record operation.
     ''' </summary>
-    Public Function RecordOperationPerformGetDeferredResult(ByVal RecordOperationPerformGetDeferredResultRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationPerformGetDeferredResultReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.RecordOperationPerformGetDeferredResult
+    Public Function RecordOperationPerformGetDeferredResult(ByVal RecordOperationPerformGetDeferredResultRequest As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef RecordOperationPerformGetDeferredResultReply As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultRequest1 = New CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultRequest1()
         inValue.RecordOperationPerformGetDeferredResultRequest = RecordOperationPerformGetDeferredResultRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.RecordOperationPerformGetDeferredResultResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).RecordOperationPerformGetDeferredResult(inValue)
@@ -550,7 +550,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' <summary>
     ''' Flattened search list load. The criteria travel inside the request object unchanged.
     ''' </summary>
-    Public Function SearchListLoad(ByVal SearchListLoadRequest As CustomEventManager.BBDorveTecWebSvc.SearchListLoadRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SearchListLoadReply As CustomEventManager.BBDorveTecWebSvc.SearchListLoadReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.SearchListLoad
+    Public Function SearchListLoad(ByVal SearchListLoadRequest As CustomEventManager.BBDorveTecWebSvc.SearchListLoadRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SearchListLoadReply As CustomEventManager.BBDorveTecWebSvc.SearchListLoadReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.SearchListLoadRequest1 = New CustomEventManager.BBDorveTecWebSvc.SearchListLoadRequest1()
         inValue.SearchListLoadRequest = SearchListLoadRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.SearchListLoadResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).SearchListLoad(inValue)
@@ -570,7 +570,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened smart query load. It returns when the service replies, or throws when the
     ''' binding's timeout passes first.
     ''' </summary>
-    Public Function SmartQueryLoad(ByVal SmartQueryLoadRequest As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SmartQueryLoadReply As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.SmartQueryLoad
+    Public Function SmartQueryLoad(ByVal SmartQueryLoadRequest As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SmartQueryLoadReply As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadRequest1 = New CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadRequest1()
         inValue.SmartQueryLoadRequest = SmartQueryLoadRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).SmartQueryLoad(inValue)
@@ -590,7 +590,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened deferred result read for a smart query load. It is separate from the load call
     ''' above, so each needs its own error header check.
     ''' </summary>
-    Public Function SmartQueryLoadGetDeferredResult(ByVal SmartQueryLoadGetDeferredResultRequest As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SmartQueryLoadGetDeferredResultReply As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.SmartQueryLoadGetDeferredResult
+    Public Function SmartQueryLoadGetDeferredResult(ByVal SmartQueryLoadGetDeferredResultRequest As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef SmartQueryLoadGetDeferredResultReply As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultRequest1 = New CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultRequest1()
         inValue.SmartQueryLoadGetDeferredResultRequest = SmartQueryLoadGetDeferredResultRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.SmartQueryLoadGetDeferredResultResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).SmartQueryLoadGetDeferredResult(inValue)
@@ -610,7 +610,7 @@ Partial Public Class DorveTecWebServiceSoapClient
     ''' Flattened ad hoc query run. The reply is set only when the channel call returns without
     ''' throwing.
     ''' </summary>
-    Public Function AdHocQueryProcess(ByVal AdHocQueryProcessRequest As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef AdHocQueryProcessReply As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader Implements CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap.AdHocQueryProcess
+    Public Function AdHocQueryProcess(ByVal AdHocQueryProcessRequest As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessRequest, <System.Runtime.InteropServices.OutAttribute()> ByRef AdHocQueryProcessReply As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessReply) As CustomEventManager.BBDorveTecWebSvc.ResponseErrorHeader
         Dim inValue As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessRequest1 = New CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessRequest1()
         inValue.AdHocQueryProcessRequest = AdHocQueryProcessRequest
         Dim retVal As CustomEventManager.BBDorveTecWebSvc.AdHocQueryProcessResponse = CType(Me,CustomEventManager.BBDorveTecWebSvc.DorveTecWebServiceSoap).AdHocQueryProcess(inValue)

@@ -225,6 +225,8 @@ Public Enum AdHocQuerySecurityLevel
     AllRoles
     
     SelectedRoles
+    
+    [Private]
 End Enum
 
 ''' <summary>

@@ -167,7 +167,7 @@ Public NotInheritable Class StandInServer
 
         Dim arguments As Object() = New Object() {}
         If info.RequestType IsNot Nothing Then
-            Dim requestSerializer As XmlSerializer = GetSerializer(info.RequestType, info.RequestElement)
+            Dim requestSerializer As XmlSerializer = GetSerializer(info.RequestType, info.RequestElement, payload.NamespaceURI)
             Dim request As Object
             Try
                 request = requestSerializer.Deserialize(New XmlNodeReader(payload))
@@ -191,7 +191,7 @@ Public NotInheritable Class StandInServer
             Throw ex.InnerException
         End Try
 
-        Dim serializer As XmlSerializer = GetSerializer(info.ReplyType, info.ReplyElement)
+        Dim serializer As XmlSerializer = GetSerializer(info.ReplyType, info.ReplyElement, payload.NamespaceURI)
         If info.Wrapped Then
             Return Sub(w)
                        w.WriteStartElement(info.WrapperElement, ApiNamespace)
@@ -347,18 +347,19 @@ Public NotInheritable Class StandInServer
     End Function
 
     ''' <summary>
-    ''' One serializer per class and element (in the API namespace), made once: serializers made with
-    ''' a root override are not cached by the framework.
+    ''' One serializer per class, element and namespace, made once: serializers made with a root
+    ''' override are not cached by the framework. The reply takes the namespace the request came in
+    ''' (the API namespace from 011; none from Mono's WCF client of part 012).
     ''' </summary>
-    Private Shared Function GetSerializer(ByVal type As Type, ByVal element As String) As XmlSerializer
-        Dim key As String = type.FullName & "|" & element
+    Private Shared Function GetSerializer(ByVal type As Type, ByVal element As String, Optional ByVal ns As String = ApiNamespace) As XmlSerializer
+        Dim key As String = type.FullName & "|" & element & "|" & ns
         SyncLock _serializers
             Dim serializer As XmlSerializer = Nothing
             If Not _serializers.TryGetValue(key, serializer) Then
                 If element Is Nothing Then
                     serializer = New XmlSerializer(type)
                 Else
-                    serializer = New XmlSerializer(type, New XmlRootAttribute(element) With {.Namespace = ApiNamespace})
+                    serializer = New XmlSerializer(type, New XmlRootAttribute(element) With {.Namespace = ns})
                 End If
                 _serializers.Add(key, serializer)
             End If

@@ -481,9 +481,8 @@ Public NotInheritable Class StandInStore
         SyncLock _lock
             Dim table As StandInCodeTable = FindCodeTable(Guid.Empty, codeTableName)
             Dim entry As StandInCodeTableEntry = table.Entries.FirstOrDefault(Function(e) String.Equals(e.Description, description, StringComparison.OrdinalIgnoreCase))
-            If entry Is Nothing Then
-                Throw New StandInFault(ServiceErrorCode.InvalidRequest, String.Format("The code table '{0}' has no entry '{1}'.", table.Name, description))
-            End If
+            ' An unknown description is no fault: the callers take Guid.Empty as "not found".
+            If entry Is Nothing Then Return Guid.Empty
             Return entry.ID
         End SyncLock
     End Function
