@@ -50,6 +50,30 @@ Public MustInherit Class AddForm(Of T As AddFormData) : Inherits CodeActivity(Of
 
 #Region "Override Functions"
 
+    ''' <summary>
+    ''' Method called when the activity is triggered.
+    ''' </summary>
+    Protected Overrides Function Execute(ByVal context As CodeActivityContext) As T
+        Dim formData As T
+        Dim provider As DorveTecWebServiceProvider = WebApiUtility.GetDorveTecWebApiProvider(context)
+
+        ' Execute the data form load for the context record.
+        formData = ExecuteDataFormLoad(context, provider, Me.ContextRecordId.Get(context))
+
+        ' Assign any supplied data to the form
+        AssignValuesToFormData(context, formData)
+
+        Dim startTime As DateTime = Now()
+        ' Execute the data form save.
+        formData.Save(provider)
+
+        Dim finishTime As DateTime = Now()
+        ' Emit timing record.
+        WebApiUtility.EmitTimingTrackingRecord(context, startTime, finishTime, Me)
+
+        Return formData
+    End Function
+
 #Region "ICatalogActivity Member"
 
     ''' <summary>

@@ -31,6 +31,23 @@ Public MustInherit Class AddFormSave(Of T As AddFormData) : Inherits CodeActivit
 
 #Region "Override Functions"
 
+    ''' <summary>
+    ''' Method called when the activity is triggered.
+    ''' </summary>
+    Protected Overrides Function Execute(ByVal context As CodeActivityContext) As String
+
+        Dim data As T = FormData.Get(context)
+        If data Is Nothing Then
+            Throw New System.ArgumentNullException("FormData", "FormData argument in AddFormSave is null.")
+        End If
+
+        ' Get the web service provider.
+        Dim provider As DorveTecWebServiceProvider = WebApiUtility.GetDorveTecWebApiProvider(context)
+
+        ' The save returns the record id as a string, and that becomes the activity's Result.
+        Return data.Save(provider)
+    End Function
+
 #Region "ICatalogActivity Member"
 
     ''' <summary>

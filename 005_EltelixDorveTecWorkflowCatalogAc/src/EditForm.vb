@@ -51,6 +51,13 @@ Partial Public MustInherit Class EditForm(Of T As EditFormData) : Inherits CodeA
     ''' </summary>
     Protected MustOverride Sub AssignValuesToFormData(ByVal context As CodeActivityContext, ByVal fd As T)
 
+    ''' <summary>
+    ''' Saves fd through the provider and returns the record id the service reports.
+    ''' </summary>
+    Protected Function ExecuteDataFormSave(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal fd As T) As String
+        Return fd.Save(provider)
+    End Function
+
 #End Region
 
 #Region "Override Functions"

@@ -29,6 +29,17 @@ Partial Public MustInherit Class EditFormSave(Of T As EditFormData) : Inherits C
 
 #End Region
 
+#Region "Protected Functions"
+
+    ''' <summary>
+    ''' Saves fd through the provider and returns the record id the service reports.
+    ''' </summary>
+    Protected Function ExecuteDataFormSave(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal fd As T) As String
+        Return fd.Save(provider)
+    End Function
+
+#End Region
+
 #Region "Override Functions"
 
     ''' <summary>

@@ -182,9 +182,11 @@ Public NotInheritable Class StandInOperations
 #Region " Code tables "
 
     Public Function CodeTableEntryAdd(ByVal request As CodeTableEntryAddRequest) As CodeTableEntryAddReply
-        _store.AddCodeTableEntry(request.CodeTableID, request.ID, request.Description, request.Sequence, request.Inactive, request.CodeTableName)
+        ' An entry sent without an ID gets a new one, returned in the reply.
+        Dim entryID As Guid = If(request.ID = Guid.Empty, Guid.NewGuid(), request.ID)
+        _store.AddCodeTableEntry(request.CodeTableID, entryID, request.Description, request.Sequence, request.Inactive, request.CodeTableName)
         Dim reply As New CodeTableEntryAddReply()
-        reply.ID = request.ID
+        reply.ID = entryID
         Return reply
     End Function
 

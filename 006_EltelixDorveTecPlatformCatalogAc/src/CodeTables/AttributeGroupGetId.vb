@@ -12,7 +12,7 @@ Namespace CodeTables
 <System.ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.CodeTableEntryGetIdDesigner))> _
 Public NotInheritable Class AttributeGroupGetId
 	Inherits CodeTableEntryGetId
-	Private _codeTableId As Guid
+	Private _codeTableId As Guid = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.CodeTables.[AttributeGroup].CodeTableId
 
 	''' <summary>
 	''' Auto generated, do not edit

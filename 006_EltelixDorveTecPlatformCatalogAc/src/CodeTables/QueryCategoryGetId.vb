@@ -12,7 +12,7 @@ Namespace CodeTables
     Public NotInheritable Class QueryCategoryGetId
         Inherits Eltelix.DorveTec.Workflow.CatalogActivities.CodeTableEntryGetId
 
-        Private _codeTableId As Guid
+        Private _codeTableId As Guid = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.CodeTables.[QueryCategory].CodeTableId
 
         Public Overrides ReadOnly Property CatalogSpecName() As String
             Get

@@ -62,7 +62,7 @@ Inherits AddFormLoad(Of AddressAddForm2Data)
             ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As AddressAddForm2Data
         ' contextRecordId is passed on unchanged. With Constituent as the context record type, it
         ' names the constituent that receives the address.
-        Return AddressAddForm2.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Address.AddressAddForm2.LoadData(provider, contextRecordId)
     End Function
 
     ''' <summary>

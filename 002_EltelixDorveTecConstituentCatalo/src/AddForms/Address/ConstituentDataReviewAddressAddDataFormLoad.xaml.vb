@@ -17,7 +17,7 @@ Public NotInheritable Class ConstituentDataReviewAddressAddDataFormLoad
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As ConstituentDataReviewAddressAddDataFormData
         'use the saved web client.
-        Return ConstituentDataReviewAddressAddDataForm.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Address.ConstituentDataReviewAddressAddDataForm.LoadData(provider, contextRecordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

@@ -20,7 +20,7 @@ Public NotInheritable Class AddressAttributeAddFormLoad
     ''' this class.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As AddressAttributeAddFormData
-        Return AddressAttributeAddForm.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.AddressAttribute.AddressAttributeAddForm.LoadData(provider, contextRecordId)
     End Function
 
     ''' <summary>

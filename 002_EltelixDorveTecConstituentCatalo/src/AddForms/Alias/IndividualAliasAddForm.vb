@@ -74,7 +74,7 @@ Namespace AddForms.Alias
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As IndividualAliasAddFormData
             ' contextRecordId identifies the Constituent record, as CatalogSpecContextRecordType
             ' states. The loaded data is returned unchanged.
-            Dim fd As IndividualAliasAddFormData = IndividualAliasAddForm.LoadData(provider, contextRecordId)
+            Dim fd As IndividualAliasAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Alias.IndividualAliasAddForm.LoadData(provider, contextRecordId)
             Return fd
         End Function
 

@@ -30,7 +30,7 @@ Namespace AddForms.BatchConstituentUpdate
 		''' The context record ID is the batch that the new row is being added to.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ConstituentUpdateBatchRowAddFormData
-			Return ConstituentUpdateBatchRowAddForm.LoadData(provider, contextRecordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.BatchConstituentUpdate.ConstituentUpdateBatchRowAddForm.LoadData(provider, contextRecordId)
 		End Function
 
 		Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -23,7 +23,7 @@ Namespace AddForms.Configuration
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As FirstNamesAddDataFormData
             ' contextRecordId is accepted to satisfy the base signature but never used. This
             ' LoadData overload takes only the provider, so any value passed in is ignored.
-            Return FirstNamesAddDataForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Configuration.FirstNamesAddDataForm.LoadData(provider)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -26,7 +26,7 @@ Namespace AddForms.Constituent
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As EducationOrganizationAddFormData
 			Dim returnValue As EducationOrganizationAddFormData
-			returnValue = EducationOrganizationAddForm.LoadData(provider)
+			returnValue = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.EducationOrganizationAddForm.LoadData(provider)
 
 			Return returnValue
 		End Function

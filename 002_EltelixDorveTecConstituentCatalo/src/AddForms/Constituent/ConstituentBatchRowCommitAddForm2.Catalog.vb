@@ -63,7 +63,7 @@ Namespace AddForms.Constituent
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As ConstituentBatchRowCommitAddForm2Data
             ' The data from LoadData is returned as is; no fields are set here.
-            Dim result As ConstituentBatchRowCommitAddForm2Data = ConstituentBatchRowCommitAddForm2.LoadData(provider)
+            Dim result As ConstituentBatchRowCommitAddForm2Data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.ConstituentBatchRowCommitAddForm2.LoadData(provider)
             Return result
         End Function
 

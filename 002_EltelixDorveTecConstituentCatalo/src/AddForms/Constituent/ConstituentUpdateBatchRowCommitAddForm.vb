@@ -25,7 +25,7 @@ Public NotInheritable Class ConstituentUpdateBatchRowCommitAddFormLoad
         ' The short name works only because this namespace declares no class called
         ' ConstituentUpdateBatchRowCommitAddForm, so the imported client type is found. Adding
         ' such a class here would make this call bind to it.
-        Dim result As ConstituentUpdateBatchRowCommitAddFormData = ConstituentUpdateBatchRowCommitAddForm.LoadData(provider)
+        Dim result As ConstituentUpdateBatchRowCommitAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.ConstituentUpdateBatchRowCommitAddForm.LoadData(provider)
         Return result
     End Function
 

@@ -13,7 +13,7 @@ Namespace AddForms.Constituent
 		
 		Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As ConstituentUpdateBatchTemplateAddFormData
 			
-			Dim result As ConstituentUpdateBatchTemplateAddFormData = ConstituentUpdateBatchTemplateAddForm.LoadData(provider)
+			Dim result As ConstituentUpdateBatchTemplateAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.ConstituentUpdateBatchTemplateAddForm.LoadData(provider)
 			Return result
 		End Function
 		

@@ -22,7 +22,7 @@ Namespace AddForms.Constituent
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As EducationIndividualRecordAddDataFormData
             ' Loads the form's default field values and returns them unchanged to the base class.
-            Dim result = EducationIndividualRecordAddDataForm.LoadData(provider)
+            Dim result = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.EducationIndividualRecordAddDataForm.LoadData(provider)
             Return result
         End Function
 

@@ -20,7 +20,7 @@ Namespace AddForms.Constituent
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As IndividualRecordAddFormData
             ' contextRecordId is not passed on; the defaults come from the provider alone,
             ' consistent with the empty context record type below.
-            Return IndividualRecordAddForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.IndividualRecordAddForm.LoadData(provider)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -17,7 +17,7 @@ Namespace AddForms.Constituent
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As OrganizationMergerAddDataFormData
             ' The bare client class name resolves here because this activity's name differs from
             ' it.
-            Return OrganizationMergerAddDataForm.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Constituent.OrganizationMergerAddDataForm.LoadData(provider, contextRecordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -46,7 +46,7 @@ Namespace AddForms.ConstituentAttachment
 		''' refers to a constituent.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal contextRecordId As System.String) As ConstituentAttachmentAddFormData
-			Return ConstituentAttachmentAddForm.LoadData(provider, contextRecordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentAttachment.ConstituentAttachmentAddForm.LoadData(provider, contextRecordId)
 		End Function
 
 		'CatalogSpecification implementation.

@@ -21,7 +21,7 @@ Namespace AddForms.ConstituentAttribute
 		''' contextRecordId is passed through as the raw string, with no parsing or checking here.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ConstituentAttributeAddFormData
-			Return ConstituentAttributeAddForm.LoadData(provider, contextRecordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentAttribute.ConstituentAttributeAddForm.LoadData(provider, contextRecordId)
 		End Function
 
 		Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -20,7 +20,7 @@ Namespace AddForms.ConstituentBatchRow
         ''' "Batch" context type it identifies the batch the new row is added to.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ConstituentBatchRowAddForm2Data
-            Dim data = ConstituentBatchRowAddForm2.LoadData(provider, contextRecordId)
+            Dim data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentBatchRow.ConstituentBatchRowAddForm2.LoadData(provider, contextRecordId)
 
             Return data
         End Function

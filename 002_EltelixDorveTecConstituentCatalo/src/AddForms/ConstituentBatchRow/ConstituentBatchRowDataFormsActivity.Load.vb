@@ -28,7 +28,7 @@ Namespace AddForms.ConstituentBatchRow
             Dim r As ConstituentBatchRowAddFormData
             ' The unqualified name resolves through the WebApiClient Imports. This class is named
             ' ConstituentBatchRowAddFormLoad, so it does not shadow the client form.
-            r = ConstituentBatchRowAddForm.LoadData(provider, contextRecordId)
+            r = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentBatchRow.ConstituentBatchRowAddForm.LoadData(provider, contextRecordId)
             Return r
         End Function
 

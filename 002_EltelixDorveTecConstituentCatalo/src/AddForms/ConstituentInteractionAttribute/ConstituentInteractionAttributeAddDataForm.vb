@@ -35,11 +35,11 @@ Namespace AddForms.ConstituentInteractionAttribute
 
         Public Property CODETABLEVALUE As InArgument(Of System.Nullable(Of System.Guid))
 
-        Public Property FUZZYDATEVALUE As InArgument(Of Global.FuzzyDate)
+        Public Property FUZZYDATEVALUE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
         Public Property CONSTITUENTIDVALUE As InArgument(Of System.Nullable(Of System.Guid))
 
-        Public Property HOURMINUTEVALUE As InArgument(Of Global.HourMinute)
+        Public Property HOURMINUTEVALUE As InArgument(Of Global.Eltelix.DorveTec.HourMinute)
 
         Public Property MEMOVALUE As InArgument(Of String)
 

@@ -24,7 +24,7 @@ Public NotInheritable Class ConstituentInteractionAttributeAddDataFormLoad
 
         ' The unqualified name resolves to the web API client only while no type in this namespace
         ' has that exact name. Adding one would rebind this call.
-        Return ConstituentInteractionAttributeAddDataForm.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentInteractionAttribute.ConstituentInteractionAttributeAddDataForm.LoadData(provider, contextRecordId)
 
     End Function
 

@@ -88,7 +88,7 @@ Namespace AddForms.ConstituentLetter
       ' The short name resolves through the WebApiClient Imports. An activity class named
       ' ConstituentLetterAddForm in this namespace would capture it, as happens for the interest
       ' forms.
-      Dim formData As ConstituentLetterAddFormData = ConstituentLetterAddForm.LoadData(provider, contextRecordId)
+      Dim formData As ConstituentLetterAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterAddForm.LoadData(provider, contextRecordId)
       Return formData
     End Function
 

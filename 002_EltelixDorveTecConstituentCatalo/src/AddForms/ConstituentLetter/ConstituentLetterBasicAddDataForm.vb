@@ -11,7 +11,7 @@ Namespace AddForms.ConstituentLetter
 <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentLetterBasicAddDataForm")> _
 Public NotInheritable Class ConstituentLetterBasicAddDataForm
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddForm(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData)
 
     ''' <summary>
     ''' Arguments left unbound in the designer leave the form untouched; see AssignValuesToFormData.
@@ -36,7 +36,7 @@ Public NotInheritable Class ConstituentLetterBasicAddDataForm
     ''' replaces the default with Nothing. Each field is handled on its own, so the order of these
     ''' lines does not matter.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData)
 If Not LETTERNAME.Expression Is Nothing Then fd.LETTERNAME = LETTERNAME.Get(context)
 If Not CONSTITUENTID.Expression Is Nothing Then fd.CONSTITUENTID = CONSTITUENTID.Get(context)
 If Not NAMEFORMATID.Expression Is Nothing Then fd.NAMEFORMATID = NAMEFORMATID.Get(context)
@@ -57,8 +57,8 @@ If Not INTERACTIONSUBCATEGORYID.Expression Is Nothing Then fd.INTERACTIONSUBCATE
     ''' contextRecordId is passed straight to LoadData, with no check for Nothing or an empty string
     ''' here.
     ''' </summary>
-    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData
-        Return Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataForm.LoadData(provider, contextRecordId)
+    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataFormData
+        Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentLetter.ConstituentLetterBasicAddDataForm.LoadData(provider, contextRecordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

@@ -11,7 +11,7 @@ Namespace AddForms.ConstituentMediaLink
 <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMediaLinkAddForm")> _
 Public NotInheritable Class ConstituentMediaLinkAddForm
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddForm(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
 
     Public Property TITLE As InArgument(Of String)
     Public Property DATEENTERED As InArgument(Of System.Nullable(Of System.DateTime))
@@ -23,7 +23,7 @@ Public NotInheritable Class ConstituentMediaLinkAddForm
     ''' Each field is overwritten only when its argument is bound, and unbound arguments keep the
     ''' loaded defaults. DATEENTERED and AUTHORID are nullable, so a bound Nothing clears them.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
 If Not TITLE.Expression Is Nothing Then fd.TITLE = TITLE.Get(context)
 If Not DATEENTERED.Expression Is Nothing Then fd.DATEENTERED = DATEENTERED.Get(context)
 If Not MEDIAURL.Expression Is Nothing Then fd.MEDIAURL = MEDIAURL.Get(context)
@@ -35,8 +35,8 @@ If Not MEDIALINKTYPECODEID.Expression Is Nothing Then fd.MEDIALINKTYPECODEID = M
     ''' This is the same load call as in ConstituentMediaLinkAddFormLoad, and contextRecordId is
     ''' passed through unchanged.
     ''' </summary>
-    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData
-        Return Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddForm.LoadData(provider, contextRecordId)
+    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData
+        Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddForm.LoadData(provider, contextRecordId)
     End Function
     
     Public Overrides ReadOnly Property CatalogSpecName As String

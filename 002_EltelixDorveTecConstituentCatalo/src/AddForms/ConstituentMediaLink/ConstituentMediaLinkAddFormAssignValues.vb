@@ -8,7 +8,7 @@ Namespace AddForms.ConstituentMediaLink
 <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "ConstituentMediaLinkAddForm (Assign Values)")> _
 Public NotInheritable Class ConstituentMediaLinkAddFormAssignValues
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.FormDataAssignValues(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.FormDataAssignValues(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
 
     Public Property TITLE As InArgument(Of String)
     Public Property DATEENTERED As InArgument(Of System.Nullable(Of System.DateTime))
@@ -20,7 +20,7 @@ Public NotInheritable Class ConstituentMediaLinkAddFormAssignValues
     ''' Only bound arguments are written. An unbound argument leaves the field as it was loaded,
     ''' while a bound one that yields Nothing clears the field.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
 If Not TITLE.Expression Is Nothing Then fd.TITLE = TITLE.Get(context)
 If Not DATEENTERED.Expression Is Nothing Then fd.DATEENTERED = DATEENTERED.Get(context)
 If Not MEDIAURL.Expression Is Nothing Then fd.MEDIAURL = MEDIAURL.Get(context)

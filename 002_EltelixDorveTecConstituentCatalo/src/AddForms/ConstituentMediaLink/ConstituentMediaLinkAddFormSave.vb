@@ -8,7 +8,7 @@ Namespace AddForms.ConstituentMediaLink
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMediaLinkAddForm (Save)")> _
 <System.ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSaveDesigner))> _
 Public NotInheritable Class ConstituentMediaLinkAddFormSave
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSave(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMediaLink.ConstituentMediaLinkAddFormData)
 
     Public Overrides ReadOnly Property CatalogSpecName As String
         Get

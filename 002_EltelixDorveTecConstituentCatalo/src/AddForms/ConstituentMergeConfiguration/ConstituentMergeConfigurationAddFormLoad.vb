@@ -8,13 +8,13 @@ Namespace AddForms.ConstituentMergeConfiguration
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.adddataformtemplatespecToolbox.png", "ConstituentMergeConfigurationAddForm (Load)")> _
 <System.ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoadDesigner))> _
 Public NotInheritable Class ConstituentMergeConfigurationAddFormLoad
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoad(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData)
 
-    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData
+    Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData
         ' LoadData takes only the provider here. contextRecordId is accepted to satisfy the
         ' override but never passed on, so any value a workflow supplies has no effect on the
         ' loaded defaults.
-        Return Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddForm.LoadData(provider)
+        Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddForm.LoadData(provider)
     End Function
     
     Public Overrides ReadOnly Property CatalogSpecName As String

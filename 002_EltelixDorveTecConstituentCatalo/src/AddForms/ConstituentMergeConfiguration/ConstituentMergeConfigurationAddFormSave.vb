@@ -8,7 +8,7 @@ Namespace AddForms.ConstituentMergeConfiguration
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfo(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMergeConfigurationAddForm (Save)")> _
 <System.ComponentModel.Designer(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSaveDesigner))> _
 Public NotInheritable Class ConstituentMergeConfigurationAddFormSave
-    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSave(Of Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData)
+    Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.ConstituentMergeConfiguration.ConstituentMergeConfigurationAddFormData)
 
     Public Overrides ReadOnly Property CatalogSpecName As String
         Get

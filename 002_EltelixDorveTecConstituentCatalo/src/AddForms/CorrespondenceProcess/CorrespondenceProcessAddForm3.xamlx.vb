@@ -63,7 +63,7 @@ Namespace AddForms.CorrespondenceProcess
         ''' Save steps then build on.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As CorrespondenceProcessAddForm3Data
-            Dim formData = CorrespondenceProcessAddForm3.LoadData(provider)
+            Dim formData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.CorrespondenceProcess.CorrespondenceProcessAddForm3.LoadData(provider)
             Return formData
         End Function
 

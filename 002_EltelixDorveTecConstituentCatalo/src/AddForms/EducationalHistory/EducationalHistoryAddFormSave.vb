@@ -66,7 +66,7 @@ Namespace AddForms.EducationalHistory
             ' The context record ID is passed through so the defaults are loaded for that
             ' constituent. The unqualified name resolves to the imported web API client type,
             ' since no class here shares its name.
-            Return EducationalHistoryAddForm.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalHistory.EducationalHistoryAddForm.LoadData(provider, contextRecordId)
         End Function
         ''' <summary>
         ''' The name of the DataForm Template

@@ -20,7 +20,7 @@ Namespace AddForms.EducationalInstitution
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")>  _
 	<Designer(GetType(AddFormDesigner))> _
 	Public NotInheritable Class EducationalInstitutionAddForm
-        Inherits AddForm(Of Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
+        Inherits AddForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
 		#Region "Properties for all exposed fields in arguments syntax"
 
 		''' <summary>
@@ -39,7 +39,7 @@ Namespace AddForms.EducationalInstitution
 
 		#Region "Written by the designers"
 
-        Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
+        Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
             If Me.NAME.Expression isnot Nothing Then
                 fd.NAME = Me.NAME.Get(context)
             End If
@@ -60,8 +60,8 @@ Namespace AddForms.EducationalInstitution
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext,
                                                      provider As DorveTecWebServiceProvider,
                                                      contextRecordId As String
-                                                     ) As Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData
-            Return Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddForm.LoadData(provider)
+                                                     ) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddForm.LoadData(provider)
         End Function
 
 		#End Region  ' Written by the designers

@@ -18,7 +18,7 @@ Namespace AddForms.EducationalInstitution
 	<ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png","EducationalInstitutionAddForm (Assign Values)")> _
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")>  _
     Public NotInheritable Class EducationalInstitutionAddFormAssignValues
-        Inherits FormDataAssignValues(Of Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
+        Inherits FormDataAssignValues(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
 		#Region "Exposed Fields as InArguments"
 
 		''' <summary>
@@ -35,7 +35,7 @@ Namespace AddForms.EducationalInstitution
 
 		#End Region  ' Exposed Fields As InArguments
 
-        Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
+        Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EducationalInstitution.EducationalInstitutionAddFormData)
             If Me.NAME.Expression isnot Nothing Then
                 fd.NAME = Me.NAME.Get(context)
             End If

@@ -21,7 +21,7 @@ Namespace AddForms.EmailAddress
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")>  _
 	<Designer(GetType(AddFormSaveDesigner))> _
 	Public NotInheritable Class ConstituentDataReviewEmailAddressAddDataFormSave
-		Inherits AddFormSave(Of Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
+		Inherits AddFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
 		''' <summary>
 		''' Gets the spec name of the ConstituentDataReviewEmailAddressAddDataFormSave
 		''' </summary>
@@ -72,7 +72,7 @@ Namespace AddForms.EmailAddress
     <GeneratedCode("BBMetalWeb", "2010.4.02.0")> _
     <Designer(GetType(AddFormLoadDesigner))> _
     Public NotInheritable Class ConstituentDataReviewEmailAddressAddDataFormLoad
-        Inherits AddFormLoad(Of Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
+        Inherits AddFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
 
         ''' <summary>
         ''' Load data for the ConstituentDataReviewEmailAddressAddDataFormLoad form.
@@ -85,12 +85,12 @@ Namespace AddForms.EmailAddress
                                                         context As System.Activities.CodeActivityContext,
                                                         provider As DorveTecWebServiceProvider,
                                                         contextRecordId As String
-                                                        ) As Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData
+                                                        ) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData
 
             ' The context record id is passed through because this form starts from an email
             ' address audit record, unlike the educational institution form, whose load takes only
             ' the provider.
-            Return Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataForm.LoadData(provider, contextRecordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataForm.LoadData(provider, contextRecordId)
         End Function
 
         ''' <summary>

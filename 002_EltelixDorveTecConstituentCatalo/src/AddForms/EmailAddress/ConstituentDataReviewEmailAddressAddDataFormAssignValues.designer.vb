@@ -18,7 +18,7 @@ Namespace AddForms.EmailAddress
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png","ConstituentDataReviewEmailAddressAddDataForm (Assign Values)")> _
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     Public NotInheritable Class ConstituentDataReviewEmailAddressAddDataFormAssignValues
-		Inherits FormDataAssignValues(Of Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
+		Inherits FormDataAssignValues(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
 		#Region "Exposed Fields as InArguments"
 		''' <summary>
 		''' Gets or sets the EMAILADDRESSTYPECODEID property.
@@ -59,7 +59,7 @@ Namespace AddForms.EmailAddress
 		''' <summary>
 		''' Gets or sets the ORIGINCODE property.
 		''' </summary>
-		Public Property ORIGINCODE As InArgument(Of Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData.ORIGINCODEVALUES)
+		Public Property ORIGINCODE As InArgument(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData.ORIGINCODEVALUES)
 		''' <summary>
 		''' Gets or sets the STARTDATE property.
 		''' </summary>
@@ -71,8 +71,8 @@ Namespace AddForms.EmailAddress
 		''' <summary>
 		''' Assigns values to a dataform instance for the ConstituentDataReviewEmailAddressAddDataFormAssignValues
 		''' </summary>
-		''' <param name="fd">An instance of <see cref="Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData"/></param>
-		Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
+		''' <param name="fd">An instance of <see cref="Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData"/></param>
+		Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.EmailAddress.ConstituentDataReviewEmailAddressAddDataFormData)
 			If Me.EMAILADDRESSTYPECODEID.Expression IsNot Nothing Then
 				fd.EMAILADDRESSTYPECODEID = Me.EMAILADDRESSTYPECODEID.Get(context)
 			End If

@@ -60,7 +60,7 @@ Namespace AddForms.FinancialInstitution
             ' The unqualified name resolves to the imported web API client class only because no
             ' activity in this namespace is named FinancialInstitutionAddForm. Adding one would
             ' silently change this call.
-            Return FinancialInstitutionAddForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.FinancialInstitution.FinancialInstitutionAddForm.LoadData(provider)
 
         End Function
 

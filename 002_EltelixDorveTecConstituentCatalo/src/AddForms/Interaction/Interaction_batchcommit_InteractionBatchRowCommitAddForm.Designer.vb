@@ -47,7 +47,7 @@ Namespace AddForms.Interaction
 		Inherits Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoad(Of InteractionBatchRowCommitAddFormData)
 
 		Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As InteractionBatchRowCommitAddFormData
-			Return InteractionBatchRowCommitAddForm.LoadData(provider)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Interaction.InteractionBatchRowCommitAddForm.LoadData(provider)
 		End Function
 		
 		

@@ -57,7 +57,7 @@ Namespace AddForms.InteractionNote
             ' The bare name resolves through the Imports of the web API client namespace. If an
             ' activity with the same name is added to this namespace, qualify this call with
             ' Global as the other forms do.
-            Dim fd As ConstituentInteractionNoteAddFormData = ConstituentInteractionNoteAddForm.LoadData(provider, contextRecordId)
+            Dim fd As ConstituentInteractionNoteAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.InteractionNote.ConstituentInteractionNoteAddForm.LoadData(provider, contextRecordId)
             Return fd
         End Function
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -67,7 +67,7 @@ Namespace AddForms.NameFormat
             ' No qualification is needed here, because every activity class in this namespace
             ' carries a Save, Load or AssignValues suffix. The imported client class name
             ' therefore does not collide. contextRecordId is passed on unchanged.
-            Dim fd As ConstituentNameFormatAddFormData = ConstituentNameFormatAddForm.LoadData(provider, contextRecordId)
+            Dim fd As ConstituentNameFormatAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.NameFormat.ConstituentNameFormatAddForm.LoadData(provider, contextRecordId)
             Return fd
         End Function
 

@@ -36,9 +36,9 @@ Namespace AddForms.Phone
         
         Public Property UPDATEMATCHINGHOUSEHOLDPHONE() As Global.System.Activities.InArgument(Of Global.System.Nullable(Of Boolean))
         
-        Public Property STARTTIME() As Global.System.Activities.InArgument(Of Global.HourMinute)
+        Public Property STARTTIME() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.HourMinute)
         
-        Public Property ENDTIME() As Global.System.Activities.InArgument(Of Global.HourMinute)
+        Public Property ENDTIME() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.HourMinute)
         
         Public Property INFOSOURCECODEID() As Global.System.Activities.InArgument(Of Global.System.Nullable(Of Global.System.Guid))
         
@@ -60,9 +60,9 @@ Namespace AddForms.Phone
         ''' </summary>
         Public Property ORIGINCODE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Phone.ConstituentDataReviewPhoneAddDataFormData.ORIGINCODEVALUES)
         
-        Public Property SEASONALSTARTDATE() As Global.System.Activities.InArgument(Of Global.MonthDay)
+        Public Property SEASONALSTARTDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.MonthDay)
         
-        Public Property SEASONALENDDATE() As Global.System.Activities.InArgument(Of Global.MonthDay)
+        Public Property SEASONALENDDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.MonthDay)
         
         ''' <summary>
         ''' Copies bound arguments onto the form data. A field is written only when its argument has

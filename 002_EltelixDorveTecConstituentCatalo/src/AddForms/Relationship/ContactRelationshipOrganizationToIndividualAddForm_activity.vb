@@ -82,7 +82,7 @@ Namespace AddForms.Relationship
             ' ContactRelationshipOrganizationToIndividualAddForm, since they end in Save and Load,
             ' so the name resolves to the imported web API client class. Adding an activity with
             ' that exact name would make this call resolve to the activity instead.
-            Return ContactRelationshipOrganizationToIndividualAddForm.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.ContactRelationshipOrganizationToIndividualAddForm.LoadData(provider, contextRecordId)
         End Function
 
 #End Region

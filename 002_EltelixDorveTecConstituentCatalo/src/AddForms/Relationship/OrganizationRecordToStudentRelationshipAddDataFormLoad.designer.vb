@@ -21,7 +21,7 @@ Namespace AddForms.Relationship
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal contextRecordId As String) As OrganizationRecordToStudentRelationshipAddDataFormData
             Dim formData As OrganizationRecordToStudentRelationshipAddDataFormData
 
-            formData = OrganizationRecordToStudentRelationshipAddDataForm.LoadData(provider, contextRecordId)
+            formData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.OrganizationRecordToStudentRelationshipAddDataForm.LoadData(provider, contextRecordId)
 
             Return formData
         End Function

@@ -22,7 +22,7 @@ Public NotInheritable Class RelationshipGroupToOrganizationAddFormLoad
         ' This short name binds to the imported web API client class only while no class of that
         ' name exists in this namespace. The Individual form qualifies the name fully for that
         ' reason.
-        Return RelationshipGroupToOrganizationAddForm.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipGroupToOrganizationAddForm.LoadData(provider, contextRecordId)
     End Function
 
     ''' <summary>

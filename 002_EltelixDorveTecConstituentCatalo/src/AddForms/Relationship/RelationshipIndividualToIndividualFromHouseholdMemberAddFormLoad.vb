@@ -23,7 +23,7 @@ Namespace AddForms.Relationship
         ''' reaches the web API client class rather than this activity.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal contextRecordId As System.String) As RelationshipIndividualToIndividualFromHouseholdMemberAddFormData
-            Return RelationshipIndividualToIndividualFromHouseholdMemberAddForm.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipIndividualToIndividualFromHouseholdMemberAddForm.LoadData(provider, contextRecordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -48,7 +48,7 @@ Namespace AddForms.Relationship
         ''' contextRecordId identifies a record of the context record type, Constituent.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As WebAPI.DorveTecWebServiceProvider, contextRecordId As String) As RelationshipIndividualToOrganizationAddFormData
-            Return RelationshipIndividualToOrganizationAddForm.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipIndividualToOrganizationAddForm.LoadData(provider, contextRecordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

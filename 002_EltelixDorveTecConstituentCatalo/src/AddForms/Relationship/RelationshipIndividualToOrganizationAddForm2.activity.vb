@@ -56,7 +56,7 @@ Namespace AddForms.Relationship
 			' The bare name resolves to the web API client class through the Imports. No activity
 			' in this namespace has that exact name, since the activities here end in Save and
 			' Load.
-			Return RelationshipIndividualToOrganizationAddForm2.LoadData(provider, contextRecordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipIndividualToOrganizationAddForm2.LoadData(provider, contextRecordId)
 		End Function
 
 #Region "Catalog Specification informaion"

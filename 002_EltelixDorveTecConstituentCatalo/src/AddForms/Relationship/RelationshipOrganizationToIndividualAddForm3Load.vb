@@ -27,7 +27,7 @@ Namespace AddForms.Relationship
         ''' form's starting state.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As RelationshipOrganizationToIndividualAddForm3Data
-            Return RelationshipOrganizationToIndividualAddForm3.LoadData(provider, contextRecordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipOrganizationToIndividualAddForm3.LoadData(provider, contextRecordId)
         End Function
 
         ''' <summary>

@@ -50,7 +50,7 @@ Namespace AddForms.Relationship
 		''' "Constituent" context record type declared below.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As RelationshipOrganizationToOrganizationAddFormData
-			Dim data = RelationshipOrganizationToOrganizationAddForm.LoadData(provider, contextRecordId)
+			Dim data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.Relationship.RelationshipOrganizationToOrganizationAddForm.LoadData(provider, contextRecordId)
 			Return data
 		End Function
 

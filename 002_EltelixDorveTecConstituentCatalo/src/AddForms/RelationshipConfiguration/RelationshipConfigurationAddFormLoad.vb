@@ -16,7 +16,7 @@ Namespace AddForms.RelationshipConfiguration
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As WebAPI.DorveTecWebServiceProvider, ByVal contextRecordId As String) As WebApiClient.AddForms.RelationshipConfiguration.RelationshipConfigurationAddFormData
             ' LoadData takes only the provider, so contextRecordId is not used here.
-            Dim ret As RelationshipConfigurationAddFormData = RelationshipConfigurationAddForm.LoadData(provider)
+            Dim ret As RelationshipConfigurationAddFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.AddForms.RelationshipConfiguration.RelationshipConfigurationAddForm.LoadData(provider)
             Return ret
         End Function
 

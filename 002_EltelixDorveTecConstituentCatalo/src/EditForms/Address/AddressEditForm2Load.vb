@@ -20,7 +20,7 @@ Public NotInheritable Class AddressEditForm2Load
         Dim fd As AddressEditForm2Data
         ' Unqualified, this resolves to the imported web API client class. A type named
         ' AddressEditForm2 in this namespace would take precedence over the import.
-        fd = AddressEditForm2.LoadData(provider, recordId)
+        fd = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Address.AddressEditForm2.LoadData(provider, recordId)
         Return fd
     End Function
 

@@ -20,7 +20,7 @@ Namespace EditForms.Address
         Inherits EditFormLoad(Of AddressEditForm3Data)
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Address.AddressEditForm3Data
-            Return AddressEditForm3.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Address.AddressEditForm3.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName() As String

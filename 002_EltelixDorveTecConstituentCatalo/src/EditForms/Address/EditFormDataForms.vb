@@ -269,7 +269,7 @@ Namespace EditForms.Address
             ' Left unqualified because no class in this namespace is named AddressEditForm4, so
             ' the name reaches the client form through the Imports. Adding a class of that name
             ' here would change what this call resolves to.
-            Return AddressEditForm4.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Address.AddressEditForm4.LoadData(provider, recordId)
         End Function
 
         ''' <summary>

@@ -41,7 +41,7 @@ Namespace EditForms.AddressAttribute
     ''' because neither activity in this file is named AddressAttributeEditForm.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As AddressAttributeEditFormData
-      Return AddressAttributeEditForm.LoadData(provider, recordId)
+      Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.AddressAttribute.AddressAttributeEditForm.LoadData(provider, recordId)
     End Function
 
     Public overrides ReadOnly Property CatalogSpecName() As String

@@ -48,7 +48,7 @@ Namespace EditForms.AlternateLookupID
             ' The bare name resolves through the Imports to the client class. A type with that
             ' name declared in this namespace would take precedence and break this call, which
             ' would then need the Global-qualified form used by the alias activities.
-            Return AlternateLookupIDEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.AlternateLookupID.AlternateLookupIDEditForm.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -54,7 +54,7 @@ Public NotInheritable Class ConstituentUpdateBatchRowEditFormLoad
 
 		' recordId is passed to the web service unchanged, with no check here for an empty or
 		' missing ID.
-		Dim data As ConstituentUpdateBatchRowEditFormData = ConstituentUpdateBatchRowEditForm.LoadData(provider, recordId)
+		Dim data As ConstituentUpdateBatchRowEditFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.BatchConstituentUpdate.ConstituentUpdateBatchRowEditForm.LoadData(provider, recordId)
 		Return data
 
 	End Function

@@ -21,7 +21,7 @@ Public NotInheritable Class InteractionBatchRowEditFormLoad
 	''' straight back to the EditFormLoad base.
 	''' </summary>
 	Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As InteractionBatchRowEditFormData
-		Return InteractionBatchRowEditForm.LoadData(provider, recordId)
+		Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.BatchInteraction.InteractionBatchRowEditForm.LoadData(provider, recordId)
 	End Function
 
 	Public Overrides ReadOnly Property CatalogSpecName As String

@@ -58,7 +58,7 @@ Namespace EditForms.Constituent
             ' This call is unqualified, unlike the other Load activities. It resolves to the
             ' client form only while no class named ConstituentSpouseRemoveEditForm is declared in
             ' this namespace, and adding one would redirect the call.
-            Return ConstituentSpouseRemoveEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Constituent.ConstituentSpouseRemoveEditForm.LoadData(provider, recordId)
         End Function
 
 #Region "Constituent Spouse Remove Edit Form"

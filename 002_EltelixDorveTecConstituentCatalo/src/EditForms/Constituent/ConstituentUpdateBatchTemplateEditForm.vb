@@ -58,7 +58,7 @@ Namespace EditForms.Constituent
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Global.Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, recordId As String) As Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Constituent.ConstituentUpdateBatchTemplateEditFormData
             ' Loading is handed entirely to the web-service client with the record id as received;
             ' nothing here checks for an empty or missing id.
-            Return ConstituentUpdateBatchTemplateEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Constituent.ConstituentUpdateBatchTemplateEditForm.LoadData(provider, recordId)
         End Function
 
         ''' <summary>

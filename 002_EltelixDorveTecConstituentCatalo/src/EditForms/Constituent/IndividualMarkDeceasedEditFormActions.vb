@@ -46,7 +46,7 @@ Namespace EditForms.Constituent
         ''' unqualified name resolves to the client class because no activity here has that name.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Constituent.IndividualMarkDeceasedEditFormData
-            Return IndividualMarkDeceasedEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Constituent.IndividualMarkDeceasedEditForm.LoadData(provider, recordId)
         End Function
         Public Overrides ReadOnly Property CatalogSpecName As String
             Get

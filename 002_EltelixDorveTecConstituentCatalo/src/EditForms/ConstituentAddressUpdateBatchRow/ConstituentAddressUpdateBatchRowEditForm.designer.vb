@@ -94,7 +94,7 @@ Namespace EditForms.ConstituentAddressUpdateBatchRow
         Inherits Workflow.CatalogActivities.EditFormLoad(Of ConstituentAddressUpdateBatchRowEditForm2Data)
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As ConstituentAddressUpdateBatchRowEditForm2Data
-            Return ConstituentAddressUpdateBatchRowEditForm2.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentAddressUpdateBatchRow.ConstituentAddressUpdateBatchRowEditForm2.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

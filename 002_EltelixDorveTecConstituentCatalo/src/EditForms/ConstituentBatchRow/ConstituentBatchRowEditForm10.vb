@@ -54,7 +54,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 	''' FuzzyDate values are passed through as given. Nothing here checks them against DECEASEDDATE
 	''' or any other date.
 	''' </summary>
-	Public Property BIRTHDATE As InArgument(Of Global.FuzzyDate)
+	Public Property BIRTHDATE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	Public Property GENDERCODE As InArgument(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm10Data.GENDERCODEVALUES)
 
@@ -125,9 +125,9 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 	''' ADDRESS_STARTDATE and ADDRESS_ENDDATE are assigned independently. This class never checks
 	''' that the start comes before the end.
 	''' </summary>
-	Public Property ADDRESS_STARTDATE As InArgument(Of Global.MonthDay)
+	Public Property ADDRESS_STARTDATE As InArgument(Of Global.Eltelix.DorveTec.MonthDay)
 
-	Public Property ADDRESS_ENDDATE As InArgument(Of Global.MonthDay)
+	Public Property ADDRESS_ENDDATE As InArgument(Of Global.Eltelix.DorveTec.MonthDay)
 
 	Public Property PRIMARYADDRESSEE_NAMEFORMATTYPECODEID As InArgument(Of System.Nullable(Of Global.System.Guid))
 
@@ -143,7 +143,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 	''' </summary>
 	Public Property ISDECEASED As InArgument(Of System.Nullable(Of System.Boolean))
 
-	Public Property DECEASEDDATE As InArgument(Of Global.FuzzyDate)
+	Public Property DECEASEDDATE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	Public Property EDUCATIONALHISTORY_EDUCATIONALINSTITUTIONID As InArgument(Of System.Nullable(Of Global.System.Guid))
 
@@ -159,7 +159,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 
 	Public Property EDUCATIONALHISTORY_EDUCATIONALDEGREECODEID As InArgument(Of System.Nullable(Of Global.System.Guid))
 
-	Public Property EDUCATIONALHISTORY_STARTDATE As InArgument(Of Global.FuzzyDate)
+	Public Property EDUCATIONALHISTORY_STARTDATE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	''' <summary>
 	''' SPOUSEID and the SPOUSE_ name fields are written independently. Setting one does not clear
@@ -187,7 +187,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 
 	Public Property SPOUSE_GENDERCODE As InArgument(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm10Data.SPOUSE_GENDERCODEVALUES)
 
-	Public Property SPOUSE_BIRTHDATE As InArgument(Of Global.FuzzyDate)
+	Public Property SPOUSE_BIRTHDATE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	Public Property SPOUSE_EMAILADDRESS_EMAILADDRESSTYPECODEID As InArgument(Of System.Nullable(Of Global.System.Guid))
 
@@ -275,13 +275,13 @@ Public NotInheritable Class ConstituentBatchRowEditForm10
 
 	Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCECODEID As InArgument(Of System.Nullable(Of Global.System.Guid))
 
-	Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE As InArgument(Of Global.FuzzyDate)
+	Public Property EDUCATIONALHISTORY_EDUCATIONALSOURCEDATE As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	Public Property EDUCATIONALHISTORY_COMMENT As InArgument(Of System.String)
 
-	Public Property EDUCATIONALHISTORY_DATEGRADUATED As InArgument(Of Global.FuzzyDate)
+	Public Property EDUCATIONALHISTORY_DATEGRADUATED As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
-	Public Property EDUCATIONALHISTORY_DATELEFT As InArgument(Of Global.FuzzyDate)
+	Public Property EDUCATIONALHISTORY_DATELEFT As InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
 	Public Property EDUCATIONALHISTORY_LEVELCODEID As InArgument(Of System.Nullable(Of Global.System.Guid))
 

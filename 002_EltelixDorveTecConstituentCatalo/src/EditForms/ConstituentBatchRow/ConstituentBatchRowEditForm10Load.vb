@@ -14,7 +14,7 @@ Namespace EditForms.ConstituentBatchRow
 		Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ConstituentBatchRowEditForm10Data
 			' Unlike in ConstituentBatchRowEditForm, no Global qualifier is needed here. The
 			' activity class carries a Load suffix, so it does not hide the web client class.
-			Return ConstituentBatchRowEditForm10.LoadData(provider, recordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm10.LoadData(provider, recordId)
 		End Function
 
 

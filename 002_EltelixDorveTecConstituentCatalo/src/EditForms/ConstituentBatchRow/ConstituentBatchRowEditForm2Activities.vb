@@ -54,7 +54,7 @@ Namespace EditForms.ConstituentBatchRow
 
             ' recordId goes to LoadData unchecked, so LoadData alone decides what an empty or
             ' unknown ID yields.
-            Dim result = ConstituentBatchRowEditForm2.LoadData(provider, recordId)
+            Dim result = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm2.LoadData(provider, recordId)
 
             Return result
         End Function

@@ -52,7 +52,7 @@ Namespace EditForms.ConstituentBatchRow
         '''<summary>
         '''BIRTHDATE: Set the birth date for this individual constituent.
         '''</summary>
-        Public Property BIRTHDATE() As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+        Public Property BIRTHDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
         
         '''<summary>
         '''GENDERCODE: Converts a gender value to this individual constituent&apos;s gender.
@@ -157,12 +157,12 @@ Namespace EditForms.ConstituentBatchRow
         '''<summary>
         '''ADDRESS_STARTDATE: The date (in MonthDay format) on which the address begins to be active.
         '''</summary>
-        Public Property ADDRESS_STARTDATE() As Global.System.Activities.InArgument(Of Global.MonthDay)
+        Public Property ADDRESS_STARTDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.MonthDay)
         
         '''<summary>
         '''ADDRESS_ENDDATE: The date (in MonthDay format) after which this address is no longer active.  If ADDRESS_DATEMEASUREDFROM is set to Final Date, the address is active until the end of the ADDRESS_ENDDATE month; otherwise, the address is active until the end of the ADDRESS_ENDDATE day.
         '''</summary>
-        Public Property ADDRESS_ENDDATE() As Global.System.Activities.InArgument(Of Global.MonthDay)
+        Public Property ADDRESS_ENDDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.MonthDay)
         
         '''<summary>
         '''PRIMARYADDRESSEE_NAMEFORMATTYPECODEID: The Name format type assigned to this primary addressee.
@@ -192,7 +192,7 @@ Namespace EditForms.ConstituentBatchRow
         '''<summary>
         '''DECEASEDDATE: Set the deceased date for this individual constituent.
         '''</summary>
-        Public Property DECEASEDDATE() As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+        Public Property DECEASEDDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
         
         '''<summary>
         '''EDUCATIONALHISTORY_EDUCATIONALINSTITUTIONID: The institution identifier to associate with this individual constituents social history.  If no social history matches a institution at the individual constituent, we create a new social history.  If there is no institution by that id, we create a new institution.
@@ -237,12 +237,12 @@ Namespace EditForms.ConstituentBatchRow
         '''<summary>
         '''EDUCATIONALHISTORY_STARTDATE: The date on which the social history and constituent association begins.
         '''</summary>
-        Public Property EDUCATIONALHISTORY_STARTDATE() As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+        Public Property EDUCATIONALHISTORY_STARTDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
         
         '''<summary>
         '''EDUCATIONALHISTORY_ENDDATE: The date on which the social history and constituent association ends.
         '''</summary>
-        Public Property EDUCATIONALHISTORY_ENDDATE() As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+        Public Property EDUCATIONALHISTORY_ENDDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
         
         '''<summary>
         '''EDUCATIONALHISTORY_KNOWNNAME: The known name as the constituent used for this social history.
@@ -312,7 +312,7 @@ Namespace EditForms.ConstituentBatchRow
         '''<summary>
         '''SPOUSE_BIRTHDATE: The birth date of the spouse.
         '''</summary>
-        Public Property SPOUSE_BIRTHDATE() As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+        Public Property SPOUSE_BIRTHDATE() As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
         
         '''<summary>
         '''SPOUSE_EMAILADDRESS_EMAILADDRESSTYPECODEID: The code ID that maps to the email address type code assigned to the spouse&apos;s email address.

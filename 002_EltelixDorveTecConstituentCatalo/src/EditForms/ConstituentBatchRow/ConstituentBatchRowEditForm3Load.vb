@@ -20,7 +20,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm3Load
 	''' ConstituentBatchRowEditForm3.LoadData and returns its result as is.
 	''' </summary>
 	Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ConstituentBatchRowEditForm3Data
-		Return ConstituentBatchRowEditForm3.LoadData(provider, recordId)
+		Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm3.LoadData(provider, recordId)
 	End Function
 
 	Public Overrides ReadOnly Property CatalogSpecName As String

@@ -26,7 +26,7 @@ Public NotInheritable Class ConstituentBatchRowEditForm4Load
     ''' checking either.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As ConstituentBatchRowEditForm4Data
-        Return ConstituentBatchRowEditForm4.LoadData(provider, recordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm4.LoadData(provider, recordId)
     End Function
 
 	''' <summary>Gets the name of the dataform template that this activity loads a dataform for.</summary>

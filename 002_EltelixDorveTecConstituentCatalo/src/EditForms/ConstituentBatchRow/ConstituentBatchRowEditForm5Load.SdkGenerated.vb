@@ -12,14 +12,14 @@ Namespace EditForms.ConstituentBatchRow
 ''' takes.
 ''' </summary>
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", "ConstituentBatchRowEditForm5 (Load)"), Designer(GetType(EditFormLoadDesigner)), GeneratedCodeAttribute("SyneTro", "2010.4.02.0")>  Public NotInheritable Class ConstituentBatchRowEditForm5Load
-    Inherits EditFormLoad(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data)
+    Inherits EditFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data)
 
     ''' <summary>
     ''' recordId is passed on as received. This override does not check it, so an empty or malformed
     ''' id reaches LoadData unchanged.
     ''' </summary>
-    Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data
-        Return Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5.LoadData(provider, recordId)
+    Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data
+        Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

@@ -10,7 +10,7 @@ Namespace EditForms.ConstituentBatchRow
 ''' halves of the form exchange one shape of data.
 ''' </summary>
 <Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute(GetType(Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentBatchRowEditForm5 (Save)"), GeneratedCodeAttribute("SyneTro", "2010.7.1.0"), Designer(GetType(EditFormSaveDesigner))>  Public NotInheritable Class ConstituentBatchRowEditForm5Save
-    Inherits EditFormSave(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data)
+    Inherits EditFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm5Data)
 
     Public Overrides ReadOnly Property CatalogSpecName As String
         Get

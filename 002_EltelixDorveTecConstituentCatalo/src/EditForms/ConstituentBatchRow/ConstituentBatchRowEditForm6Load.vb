@@ -23,7 +23,7 @@ Namespace EditForms.ConstituentBatchRow
         ''' exception is caught here, and whatever LoadData returns becomes this step's result.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As ConstituentBatchRowEditForm6Data
-            Return ConstituentBatchRowEditForm6.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm6.LoadData(provider, recordId)
         End Function
 
 		''' <summary>

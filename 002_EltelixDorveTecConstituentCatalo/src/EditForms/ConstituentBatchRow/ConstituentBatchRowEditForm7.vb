@@ -21,7 +21,7 @@ Namespace EditForms.ConstituentBatchRow
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ConstituentBatchRowEditForm7Data
             ' recordId is passed on unchecked, so what happens on a null or empty ID is decided by
             ' LoadData, not here.
-            Return ConstituentBatchRowEditForm7.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm7.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -57,7 +57,7 @@ Namespace EditForms.ConstituentBatchRow
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ConstituentBatchRowEditForm8Data
             Dim editformData As ConstituentBatchRowEditForm8Data
-            editformData = ConstituentBatchRowEditForm8.LoadData(provider, recordId)
+            editformData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm8.LoadData(provider, recordId)
             Return editformData
         End Function
 

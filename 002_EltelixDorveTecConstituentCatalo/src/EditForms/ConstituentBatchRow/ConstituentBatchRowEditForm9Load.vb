@@ -23,7 +23,7 @@ Namespace EditForms.ConstituentBatchRow
     ''' here, so any handling of an empty or null ID rests with LoadData.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As ConstituentBatchRowEditForm9Data
-      Return ConstituentBatchRowEditForm9.LoadData(provider, recordId)
+      Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm9.LoadData(provider, recordId)
     End Function
 
     ''' <summary>

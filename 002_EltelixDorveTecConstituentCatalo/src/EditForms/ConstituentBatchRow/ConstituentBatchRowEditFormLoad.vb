@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentBatchRow
 		''' on recordId is made here.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As ConstituentBatchRowEditFormData
-			Return ConstituentBatchRowEditForm.LoadData(provider, recordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentBatchRow.ConstituentBatchRowEditForm.LoadData(provider, recordId)
 		End Function
 
 		''' <summary>

@@ -313,7 +313,7 @@ Public NotInheritable Class ConstituentCorrespondenceEditForm3Load
 			' this short name binds to the class from the imported WebApiClient namespace.
 			' Declaring an activity with that name here would make this call resolve to it
 			' instead.
-			Return ConstituentCorrespondenceEditForm3.LoadData(provider, recordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3.LoadData(provider, recordId)
 	End Function
 	Public Overrides ReadOnly Property CatalogSpecName As String
         Get

@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentCorrespondence
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
     <Designer(GetType(EditFormDesigner))> _
     Public NotInheritable Class ConstituentCorrespondenceEditForm3
-        Inherits EditForm(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3Data)
+        Inherits EditForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3Data)
 
         ''' <summary>
         ''' Nullable, so a bound expression can yield Nothing, and that Nothing is then written into
@@ -46,7 +46,7 @@ Namespace EditForms.ConstituentCorrespondence
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3Data
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceEditForm3.LoadData(provider, recordId)
 
         End Function
 

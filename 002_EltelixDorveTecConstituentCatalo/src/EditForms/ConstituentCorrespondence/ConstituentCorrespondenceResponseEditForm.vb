@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentCorrespondence
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
     <Designer(GetType(EditFormDesigner))> _
     Public NotInheritable Class ConstituentCorrespondenceResponseEditForm
-        Inherits EditForm(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
+        Inherits EditForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
 
         ''' <summary>
         ''' No fields are assigned, so fd keeps whatever values it already holds.
@@ -31,7 +31,7 @@ Namespace EditForms.ConstituentCorrespondence
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditForm.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditForm.LoadData(provider, recordId)
 
         End Function
 

@@ -9,7 +9,7 @@ Namespace EditForms.ConstituentCorrespondence
      "ConstituentCorrespondenceResponseEditForm (Assign Values)")>
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")>
     Public NotInheritable Class ConstituentCorrespondenceResponseEditFormAssignValues
-        Inherits FormDataAssignValues(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
+        Inherits FormDataAssignValues(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
 
         ''' <summary>
         ''' The body is empty, so fd is neither read nor changed.

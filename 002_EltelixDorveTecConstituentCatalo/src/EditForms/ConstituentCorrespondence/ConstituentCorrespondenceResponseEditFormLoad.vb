@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentCorrespondence
      "ConstituentCorrespondenceResponseEditForm (Load)")>
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.4.02.0")>
     Public NotInheritable Class ConstituentCorrespondenceResponseEditFormLoad
-        Inherits EditFormLoad(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
+        Inherits EditFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
 
         ''' <summary>
         ''' recordId is passed on as a string without conversion. A lookup failure or exception from
@@ -25,7 +25,7 @@ Namespace EditForms.ConstituentCorrespondence
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditForm.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditForm.LoadData(provider, recordId)
 
         End Function
 

@@ -16,7 +16,7 @@ Namespace EditForms.ConstituentCorrespondence
      "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png",
      "ConstituentCorrespondenceResponseEditForm (Save)")>
     Public NotInheritable Class ConstituentCorrespondenceResponseEditFormSave
-        Inherits EditFormSave(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
+        Inherits EditFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentCorrespondence.ConstituentCorrespondenceResponseEditFormData)
 
         Public Overrides ReadOnly Property CatalogSpecName() As String
             Get

@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
     <Designer(GetType(EditFormDesigner))> _
     Public NotInheritable Class ConstituentDataReviewRollbackReasonEditForm
-        Inherits EditForm(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
+        Inherits EditForm(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
 
         Public Property CODE As InArgument(Of String)
 
@@ -40,7 +40,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditForm.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditForm.LoadData(provider, recordId)
 
         End Function
 

@@ -15,7 +15,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
      "ConstituentDataReviewRollbackReasonEditForm (Assign Values)")>
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")>
     Public NotInheritable Class ConstituentDataReviewRollbackReasonEditFormAssignValues
-        Inherits FormDataAssignValues(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
+        Inherits FormDataAssignValues(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
 
         Public Property CODE As InArgument(Of String)
 

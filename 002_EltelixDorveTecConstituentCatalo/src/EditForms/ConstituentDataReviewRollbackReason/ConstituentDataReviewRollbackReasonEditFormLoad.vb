@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
      "ConstituentDataReviewRollbackReasonEditForm (Load)")> _
     <CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.4.02.0")> _
     Public NotInheritable Class ConstituentDataReviewRollbackReasonEditFormLoad
-        Inherits EditFormLoad(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
+        Inherits EditFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
 
         ''' <summary>
         ''' recordId is forwarded unchanged. Any failure inside LoadData reaches the caller, because
@@ -25,7 +25,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditForm.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditForm.LoadData(provider, recordId)
 
         End Function
 

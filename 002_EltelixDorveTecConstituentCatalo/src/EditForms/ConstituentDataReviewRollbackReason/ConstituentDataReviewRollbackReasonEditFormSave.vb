@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentDataReviewRollbackReason
      "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
      "ConstituentDataReviewRollbackReasonEditForm (Save)")> _
     Public NotInheritable Class ConstituentDataReviewRollbackReasonEditFormSave
-        Inherits EditFormSave(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
+        Inherits EditFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDataReviewRollbackReason.ConstituentDataReviewRollbackReasonEditFormData)
 
         Public Overrides ReadOnly Property CatalogSpecName() As String
             Get

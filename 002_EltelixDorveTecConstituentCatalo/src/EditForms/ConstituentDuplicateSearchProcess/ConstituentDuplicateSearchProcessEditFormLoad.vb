@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
      "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", _
      "ConstituentDuplicateSearchProcessEditForm (Load)")> _
     Public NotInheritable Class ConstituentDuplicateSearchProcessEditFormLoad
-        Inherits EditFormLoad(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditFormData)
+        Inherits EditFormLoad(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditFormData)
 
         ''' <summary>
         ''' recordId is passed to LoadData as is. Any exception from the web service call propagates
@@ -25,7 +25,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditFormData
 
-            Return Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditForm.LoadData(provider, recordId)
+            Return Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditForm.LoadData(provider, recordId)
 
         End Function
 

@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentDuplicateSearchProcess
      "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
      "ConstituentDuplicateSearchProcessEditForm (Save)")> _
     Public NotInheritable Class ConstituentDuplicateSearchProcessEditFormSave
-        Inherits EditFormSave(Of Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditFormData)
+        Inherits EditFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchProcess.ConstituentDuplicateSearchProcessEditFormData)
 
         Public Overrides ReadOnly Property CatalogSpecName() As String
             Get

@@ -11,7 +11,7 @@ Namespace EditForms.ConstituentDuplicateSearchSettings
         Inherits EditFormLoad(Of AutoMatchConfigurationEditDataFormData)
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As AutoMatchConfigurationEditDataFormData
-            Return AutoMatchConfigurationEditDataForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentDuplicateSearchSettings.AutoMatchConfigurationEditDataForm.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -10,8 +10,8 @@ Namespace EditForms.ConstituentInteractionNote
   ''' </summary>
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
-   displayName:="ConstituentInteractionNoteEditForm2 (Assign Values)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
+   "ConstituentInteractionNoteEditForm2 (Assign Values)")> _
   Public NotInheritable Class ConstituentInteractionNoteEditForm2AssignValues
   Inherits FormDataAssignValues(Of ConstituentInteractionNoteEditForm2Data)
     

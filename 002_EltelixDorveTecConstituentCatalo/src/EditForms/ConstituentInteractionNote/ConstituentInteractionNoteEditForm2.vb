@@ -12,8 +12,8 @@ Namespace EditForms.ConstituentInteractionNote
   ''' </summary>
   <Designer(GetType(EditFormDesigner))> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName := "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
-   displayName := "ConstituentInteractionNoteEditForm2")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
+   "ConstituentInteractionNoteEditForm2")> _
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ConstituentInteractionNoteEditForm2
     Inherits EditForm(Of ConstituentInteractionNoteEditForm2Data)

@@ -13,8 +13,8 @@ Namespace EditForms.ConstituentInterest
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   <Designer(GetType(EditFormSaveDesigner))> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName := "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
-   displayName := "ConstituentInterestEditForm (Save)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
+   "ConstituentInterestEditForm (Save)")> _
   Public NotInheritable Class ConstituentInterestEditFormSave
   Inherits EditFormSave(Of ConstituentInterestEditFormData)
 
@@ -48,8 +48,8 @@ Namespace EditForms.ConstituentInterest
   ''' </summary>
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.4.02.0")> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", _
-   displayName:="ConstituentInterestEditForm (Load)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", _
+   "ConstituentInterestEditForm (Load)")> _
   <Designer(GetType(EditFormLoadDesigner))> _
   Public NotInheritable Class ConstituentInterestEditFormLoad
     Inherits EditFormLoad(Of ConstituentInterestEditFormData)
@@ -89,8 +89,8 @@ Namespace EditForms.ConstituentInterest
   ''' </summary>
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
-   displayName:="ConstituentInterestEditForm (Assign Values)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
+   "ConstituentInterestEditForm (Assign Values)")> _
   Public NotInheritable Class ConstituentInterestEditFormAssignValues
   Inherits FormDataAssignValues(Of ConstituentInterestEditFormData)
     
@@ -124,8 +124,8 @@ Namespace EditForms.ConstituentInterest
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   <Designer(GetType(EditFormDesigner))> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
-   displayName:="ConstituentInterestEditForm")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
+   "ConstituentInterestEditForm")> _
   Public NotInheritable Class ConstituentInterestEditForm
   Inherits EditForm(Of ConstituentInterestEditFormData)
   

@@ -22,7 +22,7 @@ Namespace EditForms.ConstituentMediaLink
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	<Designer(GetType(EditFormDesigner))> _
-	<ActivityToolboxInfo("ConstituentMediaLinkEditForm", "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMediaLinkEditForm")> _
 	Public NotInheritable Class ConstituentMediaLinkEditForm
 		Inherits EditForm(Of ConstituentMediaLinkEditFormData)
 

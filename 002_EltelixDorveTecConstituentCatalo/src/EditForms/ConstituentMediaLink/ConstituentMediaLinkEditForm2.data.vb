@@ -9,8 +9,8 @@ Namespace EditForms.ConstituentMediaLink
   ''' </summary>
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
-   displayName:="ConstituentMediaLinkEditForm (Assign Values)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", _
+   "ConstituentMediaLinkEditForm (Assign Values)")> _
   Public NotInheritable Class ConstituentMediaLinkEditFormAssignValues
   Inherits FormDataAssignValues(Of ConstituentMediaLinkEditFormData)
     

@@ -11,8 +11,8 @@ Namespace EditForms.ConstituentMediaLink
   ''' </summary>
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.4.02.0")> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-    imageResourceName:="Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", _
-    displayName:="ConstituentMediaLinkEditForm (Load)")> _
+    "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", _
+    "ConstituentMediaLinkEditForm (Load)")> _
   <Designer(GetType(EditFormLoadDesigner))> _
   Public NotInheritable Class ConstituentMediaLinkEditFormLoad
   Inherits EditFormLoad(Of ConstituentMediaLinkEditFormData)

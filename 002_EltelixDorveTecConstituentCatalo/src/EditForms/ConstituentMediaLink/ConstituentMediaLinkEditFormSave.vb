@@ -12,8 +12,8 @@ Namespace EditForms.ConstituentMediaLink
   ''' </summary>
   <Designer(GetType(EditFormSaveDesigner))> _
   <ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), _
-   imageResourceName := "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
-   displayName := "ConstituentMediaLinkEditForm (Save)")> _
+   "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", _
+   "ConstituentMediaLinkEditForm (Save)")> _
   <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ConstituentMediaLinkEditFormSave
     Inherits EditFormSave(Of ConstituentMediaLinkEditFormData)

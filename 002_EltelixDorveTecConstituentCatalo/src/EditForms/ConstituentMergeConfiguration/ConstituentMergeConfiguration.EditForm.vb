@@ -22,7 +22,7 @@ Namespace EditForms.ConstituentMergeConfiguration
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	<Designer(GetType(EditFormDesigner))> _
-	<ActivityToolboxInfo("ConstituentMergeConfigurationEditForm", "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMergeConfigurationEditForm")> _
 	Public NotInheritable Class ConstituentMergeConfigurationEditForm
 		Inherits EditForm(Of ConstituentMergeConfigurationEditFormData)
 

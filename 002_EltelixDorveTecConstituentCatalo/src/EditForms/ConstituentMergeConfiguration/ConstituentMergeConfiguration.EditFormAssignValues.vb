@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentMergeConfiguration
 	'''
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
-	<ActivityToolboxInfo("ConstituentMergeConfigurationEditForm (Assign Values)", "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "ConstituentMergeConfigurationEditForm (Assign Values)")> _
 	Public NotInheritable Class ConstituentMergeConfigurationEditFormAssignValues
 		Inherits FormDataAssignValues(Of ConstituentMergeConfigurationEditFormData)
 

@@ -22,7 +22,7 @@ Namespace EditForms.ConstituentMergeConfiguration
 
 	<GeneratedCode("BBMetalWeb", "2010.4.02.0")> _
 	<Designer(GetType(EditFormLoadDesigner))> _
-	<ActivityToolboxInfo("ConstituentMergeConfigurationEditForm (Load)", "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", "ConstituentMergeConfigurationEditForm (Load)")> _
 	Public NotInheritable Class ConstituentMergeConfigurationEditFormLoad
 		Inherits EditFormLoad(Of ConstituentMergeConfigurationEditFormData)
 

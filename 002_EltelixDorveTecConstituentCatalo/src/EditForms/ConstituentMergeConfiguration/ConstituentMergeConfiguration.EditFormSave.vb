@@ -19,7 +19,7 @@ Namespace EditForms.ConstituentMergeConfiguration
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	<Designer(GetType(EditFormSaveDesigner))> _
-	<ActivityToolboxInfo("ConstituentMergeConfigurationEditForm (Save)", "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMergeConfigurationEditForm (Save)")> _
 	Public NotInheritable Class ConstituentMergeConfigurationEditFormSave
 		Inherits EditFormSave(Of ConstituentMergeConfigurationEditFormData)
 

@@ -22,7 +22,7 @@ Namespace EditForms.ConstituentMergeProcess
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	<Designer(GetType(EditFormSaveDesigner))> _
-	<ActivityToolboxInfo("ConstituentMergePreprocessEditForm (Save)", "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ConstituentMergePreprocessEditForm (Save)")> _
 	Public NotInheritable Class ConstituentMergePreprocessEditFormSave
 		Inherits EditFormSave(Of ConstituentMergePreprocessEditFormData)
 

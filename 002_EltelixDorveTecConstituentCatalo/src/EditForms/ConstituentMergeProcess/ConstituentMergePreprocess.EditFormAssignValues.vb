@@ -17,7 +17,7 @@ Namespace EditForms.ConstituentMergeProcess
 	'''
 
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
-	<ActivityToolboxInfo("ConstituentMergePreprocessEditForm (Assign Values)", "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "ConstituentMergePreprocessEditForm (Assign Values)")> _
 	Public NotInheritable Class ConstituentMergePreprocessEditFormAssignValues
 		Inherits FormDataAssignValues(Of ConstituentMergePreprocessEditFormData)
 

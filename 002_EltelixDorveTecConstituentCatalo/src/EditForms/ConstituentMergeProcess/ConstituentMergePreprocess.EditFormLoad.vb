@@ -22,7 +22,7 @@ Namespace EditForms.ConstituentMergeProcess
 
 	<GeneratedCode("BBMetalWeb", "2010.4.02.0")> _
 	<Designer(GetType(EditFormLoadDesigner))> _
-	<ActivityToolboxInfo("ConstituentMergePreprocessEditForm (Load)", "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", GetType(ActivityToolboxInfoAttribute))> _
+	<ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.editdataformtemplatespecToolbox.png", "ConstituentMergePreprocessEditForm (Load)")> _
 	Public NotInheritable Class ConstituentMergePreprocessEditFormLoad
 		Inherits EditFormLoad(Of ConstituentMergePreprocessEditFormData)
 

@@ -587,7 +587,7 @@ Namespace EditForms.ConstituentMergeProcess
             ' ConstituentMergeProcessEditForm2 is declared in this namespace. The two classes here
             ' only share it as a prefix, so the name resolves through the Imports to the web API
             ' client class.
-            Dim formData = ConstituentMergeProcessEditForm2.LoadData(provider, recordId)
+            Dim formData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentMergeProcess.ConstituentMergeProcessEditForm2.LoadData(provider, recordId)
             
             Return formData
         End Function

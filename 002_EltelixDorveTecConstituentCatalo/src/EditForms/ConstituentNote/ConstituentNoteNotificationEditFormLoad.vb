@@ -23,7 +23,7 @@ Namespace EditForms.ConstituentNote
               recordId As String) As ConstituentNoteNotificationEditFormData
           ' The bare name has to resolve to the imported web API client type. Declaring a class of
           ' the same name in this namespace would change what this call binds to.
-          Return ConstituentNoteNotificationEditForm.LoadData(provider, recordId)
+          Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.ConstituentNote.ConstituentNoteNotificationEditForm.LoadData(provider, recordId)
       End Function
 
       Public Overrides ReadOnly Property CatalogSpecName() As String

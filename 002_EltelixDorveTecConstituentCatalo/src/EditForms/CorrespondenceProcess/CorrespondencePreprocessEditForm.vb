@@ -57,7 +57,7 @@ Namespace EditForms.CorrespondenceProcess
             ' The bare name resolves to the imported web API client class because this namespace
             ' declares no class called exactly CorrespondencePreprocessEditForm. Adding a class
             ' with that name here would change what this call binds to.
-            instance = CorrespondencePreprocessEditForm.LoadData(provider, recordId)
+            instance = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.CorrespondenceProcess.CorrespondencePreprocessEditForm.LoadData(provider, recordId)
             Return instance
         End Function
 

@@ -23,7 +23,7 @@ Namespace EditForms.CorrespondenceProcess
         Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As CorrespondencePreprocessEditForm2Data
             ' No Global qualifier is needed here, because the client class name differs from this
             ' activity's name.
-            Dim res = CorrespondencePreprocessEditForm2.LoadData(provider, recordId)
+            Dim res = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.CorrespondenceProcess.CorrespondencePreprocessEditForm2.LoadData(provider, recordId)
             Return res
         End Function
 

@@ -150,7 +150,7 @@ Namespace EditForms.CorrespondenceProcess
             ' No Global prefix is needed because no class in this namespace is named
             ' CorrespondenceProcessEditForm3, so the name resolves through the imported client
             ' namespace.
-            Return CorrespondenceProcessEditForm3.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.CorrespondenceProcess.CorrespondenceProcessEditForm3.LoadData(provider, recordId)
         End Function
 
         ''' <summary>

@@ -17,7 +17,7 @@ Namespace EditForms.CorrespondenceProcess
 		''' returns them unchanged, so a later Assign Values step can overwrite only chosen fields.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As CorrespondenceProcessEditForm2Data
-			Dim data As CorrespondenceProcessEditForm2Data = CorrespondenceProcessEditForm2.LoadData(provider, recordId)
+			Dim data As CorrespondenceProcessEditForm2Data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.CorrespondenceProcess.CorrespondenceProcessEditForm2.LoadData(provider, recordId)
 			Return data
 		End Function
 

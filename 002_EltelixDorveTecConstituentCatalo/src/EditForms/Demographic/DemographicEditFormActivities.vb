@@ -59,7 +59,7 @@ Namespace EditForms.Demographic
       ''' </summary>
       Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As DemographicEditFormData
 
-         Dim formData As DemographicEditFormData = DemographicEditForm.LoadData(provider, recordId)
+         Dim formData As DemographicEditFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Demographic.DemographicEditForm.LoadData(provider, recordId)
 
 
          Return formData

@@ -41,10 +41,10 @@ Public NotInheritable Class EducationalHistoryEditForm
     Public Property [EDUCATIONALDEGREECODEID] As Global.System.Activities.InArgument(Of Global.System.Nullable(Of System.Guid))
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Public Property [STARTDATE] As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+    Public Property [STARTDATE] As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Public Property [ENDDATE] As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+    Public Property [ENDDATE] As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Public Property [GPA] As Global.System.Activities.InArgument(Of Global.System.Decimal)
@@ -184,10 +184,10 @@ Public NotInheritable Class EducationalHistoryEditFormAssignValues
     Public Property [EDUCATIONALDEGREECODEID] As Global.System.Activities.InArgument(Of Global.System.Nullable(Of System.Guid))
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Public Property [STARTDATE] As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+    Public Property [STARTDATE] As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Public Property [ENDDATE] As Global.System.Activities.InArgument(Of Global.FuzzyDate)
+    Public Property [ENDDATE] As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.FuzzyDate)
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Public Property [GPA] As Global.System.Activities.InArgument(Of Global.System.Decimal)

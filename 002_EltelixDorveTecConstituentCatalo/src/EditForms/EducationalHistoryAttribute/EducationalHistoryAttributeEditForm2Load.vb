@@ -24,7 +24,7 @@ Namespace EditForms.EducationalHistoryAttribute
 
             ' No Global path is needed here because EducationalHistoryAttributeEditForm2 differs
             ' from this class's name, so it resolves through the WebApiClient import.
-            Return EducationalHistoryAttributeEditForm2.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.EducationalHistoryAttribute.EducationalHistoryAttributeEditForm2.LoadData(provider, recordId)
 
         End Function
 

@@ -18,7 +18,7 @@ Public NotInheritable Class EducationalHistoryAttributeEditFormLoad
     ''' client.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, recordId As String) As EducationalHistoryAttributeEditFormData
-        Return EducationalHistoryAttributeEditForm.LoadData(provider, recordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.EducationalHistoryAttribute.EducationalHistoryAttributeEditForm.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

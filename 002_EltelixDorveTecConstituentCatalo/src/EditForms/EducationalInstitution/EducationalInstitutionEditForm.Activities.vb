@@ -68,7 +68,7 @@ Public NotInheritable Class EducationalInstitutionEditFormLoad
         ' This call is unqualified, unlike the one in the history attribute activity, because none
         ' of the classes here is named EducationalInstitutionEditForm. Adding such a class would
         ' make this call bind to it.
-        Return EducationalInstitutionEditForm.LoadData(provider, recordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.EducationalInstitution.EducationalInstitutionEditForm.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

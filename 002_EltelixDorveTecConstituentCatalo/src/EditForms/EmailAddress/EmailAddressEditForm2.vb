@@ -45,7 +45,7 @@ Public NotInheritable Class EmailAddressEditForm2Load
         ' The short name works here because no class named EmailAddressEditForm2 is declared in
         ' this namespace. Adding an activity with that name would make this call bind to it
         ' instead of the web API client.
-        Return EmailAddressEditForm2.LoadData(provider, recordId)
+        Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.EmailAddress.EmailAddressEditForm2.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -11,7 +11,7 @@ Namespace EditForms.FinancialInstitution
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "FinancialInstitutionEditForm (Save)")>
     <System.ComponentModel.Designer(GetType(EditFormSaveDesigner))>
     Public NotInheritable Class FinancialInstitutionEditFormSave
-        Inherits EditFormSave(Of Constituent.Catalog.WebApiClient.EditForms.FinancialInstitution.FinancialInstitutionEditFormData)
+        Inherits EditFormSave(Of Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.FinancialInstitution.FinancialInstitutionEditFormData)
 
         ''' <exclude />
         Overrides ReadOnly Property CatalogSpecName As String
@@ -54,7 +54,7 @@ Namespace EditForms.FinancialInstitution
             ' The bare name resolves to the imported web API client class because no activity in
             ' this namespace shares it. Adding one would require the Global-qualified form used in
             ' the email form.
-            Return FinancialInstitutionEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.FinancialInstitution.FinancialInstitutionEditForm.LoadData(provider, recordId)
         End Function
 
         ''' <exclude />

@@ -15,7 +15,7 @@ Namespace EditForms.FundraiserDateRange
 		''' from the client class name, so the imported name needs no Global qualifier.
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As FundraiserConstituencyEditFormData
-			Dim fd As FundraiserConstituencyEditFormData = FundraiserConstituencyEditForm.LoadData(provider, recordId)
+			Dim fd As FundraiserConstituencyEditFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.FundraiserDateRange.FundraiserConstituencyEditForm.LoadData(provider, recordId)
 			Return fd
 		End Function
 		

@@ -240,7 +240,7 @@ Namespace EditForms.Interaction
             ' The short name works only because no activity class in this namespace is named
             ' InteractionMoveEditForm2. Adding one would shadow the imported client class and
             ' break this call.
-            Return InteractionMoveEditForm2.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Interaction.InteractionMoveEditForm2.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName() As String

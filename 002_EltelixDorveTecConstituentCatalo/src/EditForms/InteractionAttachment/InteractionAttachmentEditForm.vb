@@ -49,7 +49,7 @@ Namespace EditForms.InteractionAttachment
         ''' to LoadData unchanged.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As InteractionAttachmentEditFormData
-            Return InteractionAttachmentEditForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.InteractionAttachment.InteractionAttachmentEditForm.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName() As String

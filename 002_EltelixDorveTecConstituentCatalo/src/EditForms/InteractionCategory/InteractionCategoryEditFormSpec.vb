@@ -209,7 +209,7 @@ Namespace EditForms.InteractionCategory
 			' The short name resolves to the imported client class. A class of that name declared
 			' in this namespace would take precedence, and this call would then need the
 			' Global-qualified form used above.
-			Return InteractionSubcategoryOrderEditForm.LoadData(provider, recordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.InteractionCategory.InteractionSubcategoryOrderEditForm.LoadData(provider, recordId)
 
 		End Function
 

@@ -24,7 +24,7 @@ Namespace EditForms.MatchingGiftCondition
 			' The unqualified name resolves through the import to the client class. An activity
 			' named MatchingGiftConditionEditForm2 in this namespace would shadow it, as happens
 			' for the first form, and would then need Global.
-			Dim data As MatchingGiftConditionEditForm2Data = MatchingGiftConditionEditForm2.LoadData( provider, recordId )
+			Dim data As MatchingGiftConditionEditForm2Data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.MatchingGiftCondition.MatchingGiftConditionEditForm2.LoadData( provider, recordId )
 			Return data
 		End Function
 

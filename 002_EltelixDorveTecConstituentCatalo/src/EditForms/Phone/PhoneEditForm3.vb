@@ -53,7 +53,7 @@ Namespace EditForms.Phone
         ''' returns the loaded data unchanged.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As PhoneEditForm3Data
-            Dim fd = PhoneEditForm3.LoadData(provider, recordId)
+            Dim fd = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Phone.PhoneEditForm3.LoadData(provider, recordId)
             Return fd
         End Function
 

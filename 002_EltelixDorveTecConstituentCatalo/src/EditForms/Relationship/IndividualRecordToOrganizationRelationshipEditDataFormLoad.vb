@@ -22,7 +22,7 @@ Namespace EditForms.Relationship
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As IndividualRecordToOrganizationRelationshipEditDataFormData
       ' The loaded data is returned as is, with no check on recordId or on the result. The context
       ' parameter is not used.
-      Dim fd As IndividualRecordToOrganizationRelationshipEditDataFormData = IndividualRecordToOrganizationRelationshipEditDataForm.LoadData(provider, recordId)
+      Dim fd As IndividualRecordToOrganizationRelationshipEditDataFormData = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.IndividualRecordToOrganizationRelationshipEditDataForm.LoadData(provider, recordId)
       Return fd
     End Function
 

@@ -22,7 +22,7 @@ Namespace EditForms.Relationship
 		Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext,
 			provider As DorveTecWebServiceProvider, recordId As String) As OrganizationRecordToIndividualRelationshipEditDataFormData
 
-			Return OrganizationRecordToIndividualRelationshipEditDataForm.LoadData(provider, recordId)
+			Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.OrganizationRecordToIndividualRelationshipEditDataForm.LoadData(provider, recordId)
 
 		End Function
 

@@ -45,7 +45,7 @@ Namespace EditForms.Relationship
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, recordId As String) As RelationshipIndividualToIndividualEditForm2Data
             ' The unqualified name reaches the imported client class because no class in this file
             ' shares it; the Load and Save activities carry suffixes.
-            Return RelationshipIndividualToIndividualEditForm2.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.RelationshipIndividualToIndividualEditForm2.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -286,7 +286,7 @@ Namespace EditForms.Relationship
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As RelationshipIndividualToOrganizationEditForm2Data
       ' The short name works because no class of this name is declared in this namespace here.
       ' Adding one would make this call bind to it instead.
-      Return RelationshipIndividualToOrganizationEditForm2.LoadData(provider, recordId)
+      Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.RelationshipIndividualToOrganizationEditForm2.LoadData(provider, recordId)
     End Function
 
 #Region "ICatalogSpec"

@@ -19,7 +19,7 @@ Namespace EditForms.Relationship
 		''' </summary>
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As RelationshipIndividualToOrganizationEditForm3Data
 			' recordId is not checked here; a null or empty ID goes to LoadData as is.
-			Dim formData As RelationshipIndividualToOrganizationEditForm3Data = RelationshipIndividualToOrganizationEditForm3.LoadData(provider, recordId)
+			Dim formData As RelationshipIndividualToOrganizationEditForm3Data = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.RelationshipIndividualToOrganizationEditForm3.LoadData(provider, recordId)
 			Return formData
 		End Function
 

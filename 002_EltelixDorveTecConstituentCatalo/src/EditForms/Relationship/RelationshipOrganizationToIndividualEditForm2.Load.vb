@@ -17,7 +17,7 @@ Namespace EditForms.Relationship
     ''' left to LoadData.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As RelationshipOrganizationToIndividualEditForm2Data
-      Return RelationshipOrganizationToIndividualEditForm2.LoadData(provider, recordId)
+      Return Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.EditForms.Relationship.RelationshipOrganizationToIndividualEditForm2.LoadData(provider, recordId)
     End Function
 
     ''' <summary>

@@ -23,10 +23,8 @@ Imports Eltelix.DorveTec.WebAPI
 Namespace RecordOperations.ConstituentCorrespondence
     ''' <summary>
     ''' Workflow activity that runs the ConstituentCorrespondenceDelete record operation on the
-    ''' record whose ID is bound to RecordId. The operation ID is looked up by name once, when the
-    ''' shared field is initialized, so the name string must match the catalog entry exactly. If
-    ''' that lookup throws, first use of the class raises a TypeInitializationException, and the
-    ''' class stays unusable for the life of the AppDomain.
+    ''' record whose ID is bound to RecordId. The operation ID is read once from
+    ''' ConstituentCorrespondenceDelete.SpecId, when the shared field is initialized.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentCorrespondenceDelete (Execute)")> _
@@ -38,7 +36,7 @@ Namespace RecordOperations.ConstituentCorrespondence
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentCorrespondenceDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentCorrespondenceLookup.Instance.GetRecordOperationByName("ConstituentCorrespondenceDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentCorrespondenceDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -61,7 +59,7 @@ Namespace RecordOperations.ConstituentCorrespondence
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property RecordOperationId As Guid
             Get
-                ' Every instance returns the same cached ID. The lookup is not repeated per call
+                ' Every instance returns the same cached ID. The SpecId is not read again per call
                 ' or per workflow run.
                 Return _recordOperationId
             End Get
@@ -89,8 +87,8 @@ End Namespace
 
 Namespace RecordOperations.ConstituentDataReviewRollbackReason
     ''' <summary>
-    ''' Deletes a data review rollback reason. This class and the two after it resolve their IDs
-    ''' through ConstituentDataReviewRollbackReasonLookup, each by its own operation name.
+    ''' Deletes a data review rollback reason. This class and the two after it read their IDs
+    ''' from the SpecId of their own operation class.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
      <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentDataReviewRollbackReasonDelete (Execute)")> _
@@ -101,7 +99,7 @@ Namespace RecordOperations.ConstituentDataReviewRollbackReason
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDataReviewRollbackReasonDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonLookup.Instance.GetRecordOperationByName("ConstituentDataReviewRollbackReasonDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonDelete.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -138,7 +136,7 @@ Namespace RecordOperations.ConstituentDataReviewRollbackReason
 
     ''' <summary>
     ''' The MarkActive counterpart. It differs from the Delete and MarkInactive classes only in the
-    ''' operation name. A copied class must change both the lookup name and the ExecuteOperation
+    ''' operation name. A copied class must change both the SpecId class and the ExecuteOperation
     ''' target, or it will report one RecordOperationId while running another operation.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
@@ -150,7 +148,7 @@ Namespace RecordOperations.ConstituentDataReviewRollbackReason
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDataReviewRollbackReasonMarkActive operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonLookup.Instance.GetRecordOperationByName("ConstituentDataReviewRollbackReasonMarkActive").Id
+        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonMarkActive.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -186,7 +184,7 @@ Namespace RecordOperations.ConstituentDataReviewRollbackReason
 
 
     ''' <summary>
-    ''' The MarkInactive counterpart. Its lookup name and its ExecuteOperation target must name the
+    ''' The MarkInactive counterpart. Its SpecId class and its ExecuteOperation target must name the
     ''' same operation.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
@@ -198,7 +196,7 @@ Namespace RecordOperations.ConstituentDataReviewRollbackReason
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDataReviewRollbackReasonMarkInactive operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonLookup.Instance.GetRecordOperationByName("ConstituentDataReviewRollbackReasonMarkInactive").Id
+        Private Shared _recordOperationId As Guid = ConstituentDataReviewRollbackReasonMarkInactive.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -234,8 +232,8 @@ End Namespace
 
 Namespace RecordOperations.Constituent
     ''' <summary>
-    ''' Deletes a constituent through the ConstituentDelete operation, whose ID is resolved through
-    ''' ConstituentLookup.
+    ''' Deletes a constituent through the ConstituentDelete operation, whose ID is read from
+    ''' ConstituentDelete.SpecId.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentDelete (Execute)")> _
@@ -247,7 +245,7 @@ Namespace RecordOperations.Constituent
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentLookup.Instance.GetRecordOperationByName("ConstituentDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -308,7 +306,7 @@ Namespace RecordOperations.ConstituentRelationship
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDoNotMergeRemoveUpdate operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentRelationshipLookup.Instance.GetRecordOperationByName("ConstituentDoNotMergeRemoveUpdate").Id
+        Private Shared _recordOperationId As Guid = ConstituentDoNotMergeRemoveUpdate.SpecId
 #End Region
 
 #Region "properties"
@@ -350,9 +348,8 @@ Namespace RecordOperations.ConstituentRelationship
     End Class
 
     ''' <summary>
-    ''' Adds a do-not-merge relationship. It resolves its ID through the same
-    ''' ConstituentRelationshipLookup as the removal class above, so only the name string separates
-    ''' the two.
+    ''' Adds a do-not-merge relationship. It reads its ID from ConstituentDoNotMergeUpdate.SpecId,
+    ''' as the removal class above reads the SpecId of its own operation class.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentDoNotMergeUpdate (Execute)")> _
@@ -364,7 +361,7 @@ Namespace RecordOperations.ConstituentRelationship
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDoNotMergeUpdate operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentRelationshipLookup.Instance.GetRecordOperationByName("ConstituentDoNotMergeUpdate").Id
+        Private Shared _recordOperationId As Guid = ConstituentDoNotMergeUpdate.SpecId
 #End Region
 
 #Region "properties"
@@ -409,8 +406,8 @@ End Namespace
 
 Namespace RecordOperations.ConstituentDuplicateSearchProcess
     ''' <summary>
-    ''' Updates the last-run date of a duplicate search process. The ID is resolved through
-    ''' ConstituentDuplicateSearchProcessLookup.
+    ''' Updates the last-run date of a duplicate search process. The ID is read from
+    ''' ConstituentDuplicateSearchProcessLastRunOnRecordOperationUpdate.SpecId.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentDuplicateSearchProcessLastRunOnRecordOperationUpdate (Execute)")> _
@@ -422,7 +419,7 @@ Namespace RecordOperations.ConstituentDuplicateSearchProcess
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDuplicateSearchProcessLastRunOnRecordOperationUpdate operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentDuplicateSearchProcessLookup.Instance.GetRecordOperationByName("ConstituentDuplicateSearchProcessLastRunOnRecordOperationUpdate").Id
+        Private Shared _recordOperationId As Guid = ConstituentDuplicateSearchProcessLastRunOnRecordOperationUpdate.SpecId
 #End Region
 
 #Region "properties"
@@ -468,9 +465,9 @@ End Namespace
 
 Namespace RecordOperations.BusinessProcessStatus
     ''' <summary>
-    ''' This class is in the BusinessProcessStatus namespace and resolves its ID through
-    ''' BusinessProcessStatusLookup, not the duplicate search process lookup. Moving it to another
-    ''' namespace must keep that lookup.
+    ''' This class is in the BusinessProcessStatus namespace and reads its ID from
+    ''' ConstituentDuplicateSearchProcessStatusDelete of the BusinessProcessStatus client namespace. Moving it to another
+    ''' namespace must keep that import.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentDuplicateSearchProcessStatusDelete (Execute)")> _
@@ -482,7 +479,7 @@ Namespace RecordOperations.BusinessProcessStatus
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentDuplicateSearchProcessStatusDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = BusinessProcessStatusLookup.Instance.GetRecordOperationByName("ConstituentDuplicateSearchProcessStatusDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentDuplicateSearchProcessStatusDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -523,8 +520,8 @@ End Namespace
 
 Namespace RecordOperations.ConstituentFinancialAccount
     ''' <summary>
-    ''' Deletes a constituent financial account. The ID is resolved through
-    ''' ConstituentFinancialAccountLookup.
+    ''' Deletes a constituent financial account. The ID is read from
+    ''' ConstituentFinancialAccountDelete.SpecId.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentFinancialAccountDelete (Execute)")> _
@@ -536,7 +533,7 @@ Namespace RecordOperations.ConstituentFinancialAccount
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentFinancialAccountDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentFinancialAccountLookup.Instance.GetRecordOperationByName("ConstituentFinancialAccountDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentFinancialAccountDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -579,8 +576,8 @@ End Namespace
 
 Namespace RecordOperations.ConstituentInactivityReasonCode
     ''' <summary>
-    ''' Deletes an inactivity reason code. This class and the next two share
-    ''' ConstituentInactivityReasonCodeLookup and differ only in operation name.
+    ''' Deletes an inactivity reason code. This class and the next two read
+    ''' the SpecId of their own operation class.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentInactivityReasonCodeDelete (Execute)")> _
@@ -591,7 +588,7 @@ Namespace RecordOperations.ConstituentInactivityReasonCode
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInactivityReasonCodeDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeLookup.Instance.GetRecordOperationByName("ConstituentInactivityReasonCodeDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeDelete.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -638,7 +635,7 @@ Namespace RecordOperations.ConstituentInactivityReasonCode
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInactivityReasonCodeMarkActive operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeLookup.Instance.GetRecordOperationByName("ConstituentInactivityReasonCodeMarkActive").Id
+        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeMarkActive.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -673,7 +670,7 @@ Namespace RecordOperations.ConstituentInactivityReasonCode
 
 
     ''' <summary>
-    ''' The MarkInactive counterpart. Its lookup name and its ExecuteOperation target must both name
+    ''' The MarkInactive counterpart. Its SpecId class and its ExecuteOperation target must both name
     ''' the MarkInactive operation.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
@@ -685,7 +682,7 @@ Namespace RecordOperations.ConstituentInactivityReasonCode
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInactivityReasonCodeMarkInactive operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeLookup.Instance.GetRecordOperationByName("ConstituentInactivityReasonCodeMarkInactive").Id
+        Private Shared _recordOperationId As Guid = ConstituentInactivityReasonCodeMarkInactive.SpecId
 
         ''' <inheritdoc/>
         Public Overrides ReadOnly Property CatalogSpecName As String
@@ -734,7 +731,7 @@ Namespace RecordOperations.ConstituentInteractionAttachment
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInteractionAttachmentDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInteractionAttachmentLookup.Instance.GetRecordOperationByName("ConstituentInteractionAttachmentDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentInteractionAttachmentDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -779,7 +776,7 @@ End Namespace
 Namespace RecordOperations.ConstituentInteractionAttribute
     ''' <summary>
     ''' The operation name itself ends in RecordOperation, and the class name appends Operation as
-    ''' every class here does, which doubles the suffix. The lookup string must keep the full
+    ''' every class here does, which doubles the suffix. The SpecId class keeps the full
     ''' operation name.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
@@ -792,7 +789,7 @@ Namespace RecordOperations.ConstituentInteractionAttribute
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInteractionAttributeDeleteRecordOperation operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInteractionAttributeLookup.Instance.GetRecordOperationByName("ConstituentInteractionAttributeDeleteRecordOperation").Id
+        Private Shared _recordOperationId As Guid = ConstituentInteractionAttributeDeleteRecordOperation.SpecId
 #End Region
 
 #Region "properties"
@@ -834,7 +831,7 @@ End Namespace
 
 Namespace RecordOperations.ConstituentInteraction
     ''' <summary>
-    ''' Deletes a constituent interaction. The ID is resolved through ConstituentInteractionLookup.
+    ''' Deletes a constituent interaction. The ID is read from ConstituentInteractionDelete.SpecId.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentInteractionDelete (Execute)")> _
@@ -846,7 +843,7 @@ Namespace RecordOperations.ConstituentInteraction
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInteractionDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInteractionLookup.Instance.GetRecordOperationByName("ConstituentInteractionDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentInteractionDelete.SpecId
 #End Region
 
 #Region "properties"
@@ -889,8 +886,8 @@ End Namespace
 
 Namespace RecordOperations.ConstituentInteractionMediaLink
     ''' <summary>
-    ''' Deletes an interaction media link. The ID is resolved through
-    ''' ConstituentInteractionMediaLinkLookup.
+    ''' Deletes an interaction media link. The ID is read from
+    ''' ConstituentInteractionMediaLinkDelete.SpecId.
     ''' </summary>
     <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
     <ActivityToolboxInfoAttribute(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.recordoperationspecToolbox.png", "ConstituentInteractionMediaLinkDelete (Execute)")> _
@@ -902,7 +899,7 @@ Namespace RecordOperations.ConstituentInteractionMediaLink
         ''' <summary>
         ''' The <see cref="Guid"/> ID of the ConstituentInteractionMediaLinkDelete operation.
         ''' </summary>
-        Private Shared _recordOperationId As Guid = ConstituentInteractionMediaLinkLookup.Instance.GetRecordOperationByName("ConstituentInteractionMediaLinkDelete").Id
+        Private Shared _recordOperationId As Guid = ConstituentInteractionMediaLinkDelete.SpecId
 #End Region
 
 #Region "properties"

@@ -51,10 +51,9 @@ Namespace AddForms.Batch
 		Inherits AddFormLoad(Of BatchAddForm2Data)
 
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As BatchAddForm2Data
-			' Unqualified, BatchAddForm2 resolves through the imported client namespace. An
-			' activity class of that name in this namespace would take precedence, as BatchAddForm
-			' does, and would then need the Global prefix.
-			Dim form As BatchAddForm2Data = BatchAddForm2.LoadData(provider)
+			' Unqualified, BatchAddForm2 would name the activity class of this namespace, so the
+			' client class takes the Global prefix.
+			Dim form As BatchAddForm2Data = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.Batch.BatchAddForm2.LoadData(provider)
 			Return form
 		End Function
 

@@ -22,7 +22,7 @@ Public NotInheritable Class BatchNumberingSchemeAddForm2Load
 		' Resolves to the web API client class through the imports. An activity class named
 		' BatchNumberingSchemeAddForm2 in this namespace would shadow it. contextRecordId is not
 		' used.
-		Return BatchNumberingSchemeAddForm2.LoadData(provider)
+		Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchNumberingScheme.BatchNumberingSchemeAddForm2.LoadData(provider)
 	End Function
 
 	Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -28,7 +28,7 @@ Namespace AddForms.BatchNumberingScheme
             ' resolves to the imported Web API client class without a Global qualifier.
             ' contextRecordId is ignored, so an empty or missing id does not change what is
             ' loaded.
-            Dim ourFormData As BatchNumberingSchemeAddFormData = BatchNumberingSchemeAddForm.LoadData(provider)
+            Dim ourFormData As BatchNumberingSchemeAddFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchNumberingScheme.BatchNumberingSchemeAddForm.LoadData(provider)
 
             Return ourFormData
 

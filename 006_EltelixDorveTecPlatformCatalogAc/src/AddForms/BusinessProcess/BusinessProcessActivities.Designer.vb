@@ -61,7 +61,7 @@ Namespace AddForms.BusinessProcess
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, _
       provider As DorveTecWebServiceProvider, contextRecordId As String) As BusinessProcessExportGroupFilesAddFormData
 
-      Dim fd As BusinessProcessExportGroupFilesAddFormData = BusinessProcessExportGroupFilesAddForm.LoadData(provider)
+      Dim fd As BusinessProcessExportGroupFilesAddFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BusinessProcess.BusinessProcessExportGroupFilesAddForm.LoadData(provider)
 
       Return fd
 

@@ -62,10 +62,9 @@ Public NotInheritable Class ExportProcessAddFormLoad
     ''' contextRecordId is not used, consistent with the empty context record type.
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ExportProcessAddFormData
-        ' The short name resolves through the imported web service client namespace because no
-        ' activity class named ExportProcessAddForm is declared in this namespace. Adding one here
-        ' would change what this call binds to.
-        Dim fd As ExportProcessAddFormData = ExportProcessAddForm.LoadData(provider)
+        ' The activity class of the same name in this namespace would capture the short name,
+        ' so the client class is named in full.
+        Dim fd As ExportProcessAddFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.ExportProcess.ExportProcessAddForm.LoadData(provider)
         Return fd
     End Function
 

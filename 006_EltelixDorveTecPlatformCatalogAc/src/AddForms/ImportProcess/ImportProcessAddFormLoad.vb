@@ -15,7 +15,7 @@ Namespace AddForms.ImportProcess
 		Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ImportProcessAddFormData
 			' contextRecordId is not passed on, because the form has no context record type and
 			' LoadData takes only the provider.
-			Dim retVal As ImportProcessAddFormData = ImportProcessAddForm.LoadData(provider)
+			Dim retVal As ImportProcessAddFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.ImportProcess.ImportProcessAddForm.LoadData(provider)
 			Return retVal
 		End Function
 		Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -23,7 +23,7 @@ Public NotInheritable Class ImportProcessFromBatchTemplateAddFormLoad
 	''' is passed on as given, with no check here for an empty or malformed value.
 	''' </summary>
 	Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ImportProcessFromBatchTemplateAddFormData
-		Dim fd As ImportProcessFromBatchTemplateAddFormData = ImportProcessFromBatchTemplateAddForm.LoadData(provider, contextRecordId)
+		Dim fd As ImportProcessFromBatchTemplateAddFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.ImportProcess.ImportProcessFromBatchTemplateAddForm.LoadData(provider, contextRecordId)
 		Return fd
 	End Function
 	

@@ -22,7 +22,7 @@ Namespace AddForms.ImportSelectionProcess
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As ImportSelectionAddFormData
       ' No qualification is needed because this class is named differently from
       ' ImportSelectionAddForm, so the name resolves to the imported WebApiClient type.
-      Return ImportSelectionAddForm.LoadData(provider)
+      Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.ImportSelectionProcess.ImportSelectionAddForm.LoadData(provider)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName As String

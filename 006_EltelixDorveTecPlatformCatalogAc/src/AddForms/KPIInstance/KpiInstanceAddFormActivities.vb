@@ -73,7 +73,7 @@ Public NotInheritable Class KpiInstanceAddFormLoad
 
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, contextRecordId As String) As KpiInstanceAddFormData
 
-        Return KpiInstanceAddForm.LoadData(provider, contextRecordId)
+        Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.KPIInstance.KpiInstanceAddForm.LoadData(provider, contextRecordId)
 
     End Function
 

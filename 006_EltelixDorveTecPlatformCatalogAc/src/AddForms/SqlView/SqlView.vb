@@ -49,7 +49,7 @@ Public NotInheritable Class SQLViewSpecAddDataFormLoad
 		
         ' contextRecordId is required by the override signature but ignored, because LoadData
         ' takes only the provider.
-        FormData = SQLViewSpecAddDataForm.LoadData(provider)
+        FormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.SqlView.SQLViewSpecAddDataForm.LoadData(provider)
 
 		Return FormData
 	End Function

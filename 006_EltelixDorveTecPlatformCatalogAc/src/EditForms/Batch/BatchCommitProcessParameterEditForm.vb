@@ -49,9 +49,9 @@ Namespace EditForms.Batch
 
     'Function that is called when the form data needs to be loaded back into the form.
     Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, recordId As String) As BatchCommitProcessParameterEditFormData
-      ' This unqualified name resolves through the WebApiClient Imports, because none of the
-      ' activity classes in this file has that name.
-      Dim returnValue As BatchCommitProcessParameterEditFormData = BatchCommitProcessParameterEditForm.LoadData(provider, recordId)
+      ' The activity class of the same name in this namespace would capture the short name,
+      ' so the client class is named in full.
+      Dim returnValue As BatchCommitProcessParameterEditFormData = Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.Batch.BatchCommitProcessParameterEditForm.LoadData(provider, recordId)
 
       Return returnValue
     End Function

@@ -53,10 +53,9 @@ Namespace EditForms.Batch
         Inherits EditFormLoad(Of BatchEditForm2Data)
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As BatchEditForm2Data
-            ' Not qualified, so it resolves through the Imports to the web API client class. That
-            ' holds only while no type named BatchEditForm2 is declared in this namespace; such a
-            ' type would capture this call.
-            Return BatchEditForm2.LoadData(provider, recordId)
+            ' The activity class of the same name in this namespace would capture the short name,
+            ' so the client class is named in full.
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.Batch.BatchEditForm2.LoadData(provider, recordId)
         End Function
 
         ''' <summary>

@@ -64,7 +64,7 @@ Public NotInheritable Class BatchPropertiesEditDataForm
     ''' expression leaves that field as it already was on fd, so a step can set one property and
     ''' keep the rest.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As webApiClient.Batch.BatchPropertiesEditDataFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As WebApiClient.EditForms.Batch.BatchPropertiesEditDataFormData)
         Dim a As System.Activities.Activity
 
         ' The check is on the bound expression, not on its value. A binding that evaluates to
@@ -110,8 +110,8 @@ Public NotInheritable Class BatchPropertiesEditDataForm
     Protected Overloads Overrides Function ExecuteDataFormLoad( _
         ByVal context As atv.CodeActivityContext _
         , ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String _
-    ) As webApiClient.Batch.BatchPropertiesEditDataFormData
-        Return webApiClient.Batch.BatchPropertiesEditDataForm.LoadData(provider, recordId)
+    ) As WebApiClient.EditForms.Batch.BatchPropertiesEditDataFormData
+        Return WebApiClient.EditForms.Batch.BatchPropertiesEditDataForm.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -66,8 +66,8 @@ Public NotInheritable Class BatchStatusEditFormLoad
         Function ExecuteDataFormLoad( _
             ByVal context As atv.CodeActivityContext _
             , ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String _
-        ) As webApiClient.Batch.BatchStatusEditFormData
-        Return webApiClient.Batch.BatchStatusEditForm.LoadData(provider, recordId)
+        ) As WebApiClient.EditForms.Batch.BatchStatusEditFormData
+        Return WebApiClient.EditForms.Batch.BatchStatusEditForm.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String
@@ -94,7 +94,7 @@ End Class
 ''' </summary>
 <GeneratedCode("BBMetalWeb", "2010.7.1.0"), ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "BatchStatusEditForm (Assign Values)")> _
 Public NotInheritable Class BatchStatusEditFormAssignValues
-    Inherits FormDataAssignValues(Of webApiClient.Batch.BatchStatusEditFormData)
+    Inherits FormDataAssignValues(Of WebApiClient.EditForms.Batch.BatchStatusEditFormData)
 
     ''' <summary>
     ''' These three arguments mirror the ones on BatchStatusEditForm, and the two classes copy the
@@ -110,7 +110,7 @@ Public NotInheritable Class BatchStatusEditFormAssignValues
     ''' Writes onto fd only the arguments that carry an expression. Unbound ones leave the value
     ''' already on fd untouched.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As webApiClient.Batch.BatchStatusEditFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As WebApiClient.EditForms.Batch.BatchStatusEditFormData)
         Dim a As System.Activities.Activity
 
         a = Me.OWNERID.Expression
@@ -162,7 +162,7 @@ Public NotInheritable Class BatchStatusEditForm
     ''' Same copy rule as BatchStatusEditFormAssignValues: only bound arguments overwrite fd, and a
     ''' bound Nothing clears the field.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As webApiClient.Batch.BatchStatusEditFormData)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As WebApiClient.EditForms.Batch.BatchStatusEditFormData)
         Dim a As System.Activities.Activity
 
         a = Me.OWNERID.Expression
@@ -189,8 +189,8 @@ Public NotInheritable Class BatchStatusEditForm
     Protected Overloads Overrides Function ExecuteDataFormLoad( _
         ByVal context As atv.CodeActivityContext _
         , ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String _
-    ) As webApiClient.Batch.BatchStatusEditFormData
-        Return webApiClient.Batch.BatchStatusEditForm.LoadData(provider, recordId)
+    ) As WebApiClient.EditForms.Batch.BatchStatusEditFormData
+        Return WebApiClient.EditForms.Batch.BatchStatusEditForm.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -68,8 +68,8 @@ Public NotInheritable Class BatchStatusEditForm2Load
         Function ExecuteDataFormLoad( _
             ByVal context As atv.CodeActivityContext _
             , ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String _
-        ) As webApiClient.Batch.BatchStatusEditForm2Data
-        Return webApiClient.Batch.BatchStatusEditForm2.LoadData(provider, recordId)
+        ) As WebApiClient.EditForms.Batch.BatchStatusEditForm2Data
+        Return WebApiClient.EditForms.Batch.BatchStatusEditForm2.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String
@@ -96,7 +96,7 @@ End Class
 ''' </summary>
 <GeneratedCode("BBMetalWeb", "2010.7.1.0"), ActivityToolboxInfo(GetType(ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "BatchStatusEditForm2 (Assign Values)")> _
 Public NotInheritable Class BatchStatusEditForm2AssignValues
-    Inherits FormDataAssignValues(Of webApiClient.Batch.BatchStatusEditForm2Data)
+    Inherits FormDataAssignValues(Of WebApiClient.EditForms.Batch.BatchStatusEditForm2Data)
 
     ''' <summary>
     ''' These three arguments mirror the ones on BatchStatusEditForm2, and both classes copy the
@@ -112,7 +112,7 @@ Public NotInheritable Class BatchStatusEditForm2AssignValues
     ''' Writes onto fd only the arguments that carry an expression. Unbound ones leave the value
     ''' already on fd untouched.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As webApiClient.Batch.BatchStatusEditForm2Data)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As WebApiClient.EditForms.Batch.BatchStatusEditForm2Data)
         Dim a As System.Activities.Activity
 
         a = Me.OWNERID.Expression
@@ -164,7 +164,7 @@ Public NotInheritable Class BatchStatusEditForm2
     ''' Same copy rule as BatchStatusEditForm2AssignValues: only bound arguments overwrite fd, and a
     ''' bound Nothing clears the field.
     ''' </summary>
-    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As webApiClient.Batch.BatchStatusEditForm2Data)
+    Protected Overrides Sub AssignValuesToFormData(context As System.Activities.CodeActivityContext, fd As WebApiClient.EditForms.Batch.BatchStatusEditForm2Data)
         Dim a As System.Activities.Activity
 
         a = Me.OWNERID.Expression
@@ -191,8 +191,8 @@ Public NotInheritable Class BatchStatusEditForm2
     Protected Overloads Overrides Function ExecuteDataFormLoad( _
         ByVal context As atv.CodeActivityContext _
         , ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String _
-    ) As webApiClient.Batch.BatchStatusEditForm2Data
-        Return webApiClient.Batch.BatchStatusEditForm2.LoadData(provider, recordId)
+    ) As WebApiClient.EditForms.Batch.BatchStatusEditForm2Data
+        Return WebApiClient.EditForms.Batch.BatchStatusEditForm2.LoadData(provider, recordId)
     End Function
 
     Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -31,7 +31,7 @@ Namespace EditForms.CalendarCatalog
             ' An unqualified name works here because this activity is named
             ' CalendarDataListColorEditDataFormLoad, so CalendarDataListColorEditDataForm resolves
             ' to the imported client class.
-            Return CalendarDataListColorEditDataForm.LoadData(provider, recordId)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.CalendarCatalog.CalendarDataListColorEditDataForm.LoadData(provider, recordId)
         End Function
 
         ''' <summary>

@@ -16,7 +16,7 @@ Namespace EditForms.CommitMultipleBatchesProcess
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As CommitMultipleBatchesEditFormData
       ' Unqualified, this name resolves to the imported client class only while no type of the
       ' same name exists in this namespace. The sibling forms qualify it with Global.
-      Return CommitMultipleBatchesEditForm.LoadData(provider, recordId)
+      Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.CommitMultipleBatchesProcess.CommitMultipleBatchesEditForm.LoadData(provider, recordId)
     End Function
     Public Overrides ReadOnly Property CatalogSpecName As String
       Get

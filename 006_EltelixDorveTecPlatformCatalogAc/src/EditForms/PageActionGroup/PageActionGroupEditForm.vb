@@ -37,10 +37,9 @@ End Class
 Public NotInheritable Class PageActionGroupEditFormLoad
     Inherits EditFormLoad(Of PageActionGroupEditFormData)
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As PageActionGroupEditFormData
-        ' This name is unqualified and resolves through the imported client namespace. If a class
-        ' named PageActionGroupEditForm is declared in this namespace, as the other forms declare
-        ' theirs, the call binds to it instead.
-        Return PageActionGroupEditForm.LoadData(provider, recordId)
+        ' The activity class of the same name in this namespace would capture the short name,
+        ' so the client class is named in full.
+        Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.PageActionGroup.PageActionGroupEditForm.LoadData(provider, recordId)
     End Function
     Public Overrides ReadOnly Property CatalogSpecName As String
         Get

@@ -58,10 +58,9 @@ Namespace EditForms.PageTab
         ''' Loads the form data.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(context As System.Activities.CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As PageTabSectionsEditFormData
-            ' Resolves through the imported web API client namespace. A PageTabSectionsEditForm
-            ' declared in this namespace would win over the import, as happens for the other
-            ' forms, and the Global path would then be needed.
-            Return PageTabSectionsEditForm.LoadData(provider, recordId)
+            ' The activity class of the same name in this namespace would capture the short name,
+            ' so the client class is named in full.
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.PageTab.PageTabSectionsEditForm.LoadData(provider, recordId)
         End Function
 
         Public Overrides ReadOnly Property CatalogSpecName As String

@@ -22,7 +22,7 @@ Namespace EditForms.TopLevel
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As AdHocQueryHierarchyEditFormData
             ' The recordId parameter is not used here; only the provider decides what is loaded.
-            Return AdHocQueryHierarchyEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.AdHocQueryHierarchyEditForm.LoadData(provider)
         End Function
 
 #Region "CatalogSpecInfo"
@@ -83,7 +83,7 @@ Namespace EditForms.TopLevel
         ''' changes.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As AdHocQueryHierarchyEditFormData
-            Return AdHocQueryHierarchyEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.AdHocQueryHierarchyEditForm.LoadData(provider)
         End Function
         #End Region
 

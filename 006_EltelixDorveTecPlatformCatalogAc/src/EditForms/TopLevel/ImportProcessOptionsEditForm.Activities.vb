@@ -20,7 +20,7 @@ Namespace EditForms.TopLevel
         Inherits EditFormLoad(Of ImportProcessOptionsEditFormData)
 
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ImportProcessOptionsEditFormData
-            Return ImportProcessOptionsEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.ImportProcessOptionsEditForm.LoadData(provider)
         End Function
 
 #Region "CatalogSpecInfo"
@@ -110,7 +110,7 @@ Namespace EditForms.TopLevel
         ''' The recordId parameter is not used; the options load through the provider alone.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As ImportProcessOptionsEditFormData
-            Return ImportProcessOptionsEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.ImportProcessOptionsEditForm.LoadData(provider)
         End Function
         #End Region
 

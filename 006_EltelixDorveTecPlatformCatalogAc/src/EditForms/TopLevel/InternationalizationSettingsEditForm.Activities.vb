@@ -23,7 +23,7 @@ Namespace EditForms.TopLevel
         ''' The recordId parameter is not used; the settings load through the provider alone.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As InternationalizationSettingsEditFormData
-            Return InternationalizationSettingsEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.InternationalizationSettingsEditForm.LoadData(provider)
         End Function
 
 #Region "CatalogSpecInfo"
@@ -103,7 +103,7 @@ Namespace EditForms.TopLevel
         ''' ID.
         ''' </summary>
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As InternationalizationSettingsEditFormData
-            Return InternationalizationSettingsEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.InternationalizationSettingsEditForm.LoadData(provider)
         End Function
         #End Region
 

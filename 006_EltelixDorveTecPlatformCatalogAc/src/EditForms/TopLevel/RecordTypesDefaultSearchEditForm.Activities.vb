@@ -22,7 +22,7 @@ Namespace EditForms.TopLevel
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As RecordTypesDefaultSearchEditFormData
             ' The recordId parameter is not used; the default search list loads through the
             ' provider alone.
-            Return RecordTypesDefaultSearchEditForm.LoadData(provider)
+            Return Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.EditForms.TopLevel.RecordTypesDefaultSearchEditForm.LoadData(provider)
         End Function
 
 #Region "CatalogSpecInfo"
