@@ -196,7 +196,7 @@ Public NotInheritable Class PagePageExpressionFormsList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of PagePageExpressionFormsListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of PagePageExpressionFormsListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>list of the expression forms that apply to this page or page-derived type</summary>
@@ -331,7 +331,7 @@ Public NotInheritable Class QueryViewOutputList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of QueryViewOutputListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of QueryViewOutputListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Data list which returns the column definitions for each column that a query view supports.</summary>
@@ -476,7 +476,7 @@ Public NotInheritable Class RecordOperationPageReferencesList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordOperationPageReferencesListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordOperationPageReferencesListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Datalist that returns a list of pages associated with this record operation. </summary>
@@ -616,7 +616,7 @@ Public NotInheritable Class RecordOperationTaskReferencesList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordOperationTaskReferencesListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordOperationTaskReferencesListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Datalist that returns a list of process entities associated with tasks referenced in the record operation.</summary>
@@ -799,7 +799,7 @@ Public NotInheritable Class RecordTypeBusinessProcessesList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeBusinessProcessesListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeBusinessProcessesListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Datalist that returns a list of process entities with process entity definition record types that match the provided record's record type.</summary>
@@ -952,7 +952,7 @@ Public NotInheritable Class RecordTypeDashboardsList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeDashboardsListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeDashboardsListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Datalist that returns a list of dashboard instances of the provided record's record type.</summary>
@@ -1105,7 +1105,7 @@ Public NotInheritable Class RecordTypeDataFormInstancesList
 	End Function
 
 	''' <summary>Prototype for the create row method.</summary>
-	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeDataFormInstancesListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RecordTypeDataFormInstancesListRow) = AddressOf CreateListRow
 End Class
 
 ''' <summary>Datalist that returns a list of data forms that are associated with the record type of the provided record</summary>

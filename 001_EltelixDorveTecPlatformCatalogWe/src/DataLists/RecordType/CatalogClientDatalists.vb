@@ -100,7 +100,7 @@ Namespace DataLists.RecordType
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class SelectionMergeSelectionsDataList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of SelectionMergeSelectionsDataListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of SelectionMergeSelectionsDataListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -187,7 +187,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportDataRetrievalObjectsList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportDataRetrievalObjectsListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportDataRetrievalObjectsListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -262,7 +262,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportLinkedReportsDataList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportLinkedReportsDataListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportLinkedReportsDataListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -357,7 +357,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportPageReferencesList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportPageReferencesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportPageReferencesListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -458,7 +458,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportParametersList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportParametersListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportParametersListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -630,7 +630,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportSelectionFiltersList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportSelectionFiltersListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportSelectionFiltersListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -732,7 +732,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportSnapshotsList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportSnapshotsListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportSnapshotsListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid
@@ -888,7 +888,7 @@ Namespace DataLists.Report
   <GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
   Public NotInheritable Class ReportTaskReferencesList
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportTaskReferencesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebApi.DataListRowFactoryDelegate(Of ReportTaskReferencesListRow) = AddressOf CreateListRow
     Private Sub New()
     End Sub
     Public Shared ReadOnly Property SpecId() As Guid

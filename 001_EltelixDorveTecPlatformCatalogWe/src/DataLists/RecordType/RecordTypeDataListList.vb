@@ -56,7 +56,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeDataListListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeDataListListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeDataListListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

@@ -53,7 +53,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeKPIsListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeKPIsListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeKPIsListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

@@ -54,7 +54,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypePagesListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypePagesListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypePagesListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

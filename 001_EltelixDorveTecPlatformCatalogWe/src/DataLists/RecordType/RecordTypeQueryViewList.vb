@@ -54,7 +54,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeQueryViewListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeQueryViewListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeQueryViewListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

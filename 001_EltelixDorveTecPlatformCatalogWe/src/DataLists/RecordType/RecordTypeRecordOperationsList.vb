@@ -53,7 +53,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeRecordOperationsListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeRecordOperationsListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeRecordOperationsListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

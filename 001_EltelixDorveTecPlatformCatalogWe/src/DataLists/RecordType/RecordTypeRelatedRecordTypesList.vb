@@ -53,7 +53,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeRelatedRecordTypesListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeRelatedRecordTypesListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeRelatedRecordTypesListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

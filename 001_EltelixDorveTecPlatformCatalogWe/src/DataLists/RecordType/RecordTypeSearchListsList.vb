@@ -53,7 +53,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeSearchListsListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeSearchListsListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeSearchListsListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

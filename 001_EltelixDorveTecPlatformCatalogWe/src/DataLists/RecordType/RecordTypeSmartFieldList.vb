@@ -53,7 +53,7 @@ Namespace DataLists.RecordType
             Return DataListServices.GetListRows(Of RecordTypeSmartFieldListRow)(provider, _rowFactoryDelegate, request)
         End Function
 
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeSmartFieldListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RecordTypeSmartFieldListRow) = AddressOf CreateListRow
     End Class
 
     ''' <summary>

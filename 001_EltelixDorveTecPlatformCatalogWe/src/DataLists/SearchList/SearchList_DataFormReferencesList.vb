@@ -18,7 +18,7 @@ Namespace DataLists.SearchList
 	Public NotInheritable Class SearchListDataFormReferencesList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListDataFormReferencesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListDataFormReferencesListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

@@ -18,7 +18,7 @@ Namespace DataLists.SearchList
 	Public NotInheritable Class SearchListFiltersList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListFiltersListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListFiltersListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

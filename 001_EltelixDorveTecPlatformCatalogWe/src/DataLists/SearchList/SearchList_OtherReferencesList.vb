@@ -18,7 +18,7 @@ Namespace DataLists.SearchList
 	Public NotInheritable Class SearchListOtherReferencesList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListOtherReferencesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListOtherReferencesListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

@@ -18,7 +18,7 @@ Namespace DataLists.SearchList
 	Public NotInheritable Class SearchListOutputList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListOutputListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListOutputListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

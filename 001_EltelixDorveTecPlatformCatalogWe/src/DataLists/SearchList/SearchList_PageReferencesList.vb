@@ -18,7 +18,7 @@ Namespace DataLists.SearchList
 	Public NotInheritable Class SearchListPageReferencesList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListPageReferencesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SearchListPageReferencesListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

@@ -18,7 +18,7 @@ Namespace DataLists.SimpleDataList
 	Public NotInheritable Class SimpleDataListDataFormReferencesList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SimpleDataListDataFormReferencesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SimpleDataListDataFormReferencesListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

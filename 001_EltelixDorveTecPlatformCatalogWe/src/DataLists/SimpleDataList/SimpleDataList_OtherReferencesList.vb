@@ -18,7 +18,7 @@ Namespace DataLists.SimpleDataList
 	Public NotInheritable Class SimpleDataListOtherReferencesList
 
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SimpleDataListOtherReferencesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of SimpleDataListOtherReferencesListRow) = AddressOf CreateListRow
 
 		Private Sub New()
 		End Sub

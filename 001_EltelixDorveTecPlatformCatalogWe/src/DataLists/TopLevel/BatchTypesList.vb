@@ -65,7 +65,7 @@ Namespace DataLists.TopLevel
       MyBase.New
     End Sub
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchTypesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchTypesListRow) = AddressOf CreateListRow
   End Class
   ''' <summary>
   ''' Represents a row in the DataList.

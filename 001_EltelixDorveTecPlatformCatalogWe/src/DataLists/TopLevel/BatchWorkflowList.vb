@@ -58,7 +58,7 @@ Namespace DataLists.TopLevel
       MyBase.New
     End Sub
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchWorkflowListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchWorkflowListRow) = AddressOf CreateListRow
   End Class
   ''' <summary>
   ''' Represents a row in the DataList.
@@ -155,7 +155,7 @@ Namespace DataLists.TopLevel
       MyBase.New
     End Sub
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchWorkflowList2Row)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BatchWorkflowList2Row) = AddressOf CreateListRow
   End Class
   <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")>
   <Global.System.SerializableAttribute()>

@@ -60,7 +60,7 @@ Namespace DataLists.TopLevel
       MyBase.New
     End Sub
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BusinessProcessExportMultipleFilesPreviewListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BusinessProcessExportMultipleFilesPreviewListRow) = AddressOf CreateListRow
   End Class
   ''' <summary>
   ''' Represents a row in the DataList.

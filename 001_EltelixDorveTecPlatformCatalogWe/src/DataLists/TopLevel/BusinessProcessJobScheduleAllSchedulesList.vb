@@ -59,7 +59,7 @@ Namespace DataLists.TopLevel
       MyBase.New
     End Sub
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BusinessProcessJobScheduleAllSchedulesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of BusinessProcessJobScheduleAllSchedulesListRow) = AddressOf CreateListRow
   End Class
   ''' <summary>
   ''' Represents a row in the DataList.

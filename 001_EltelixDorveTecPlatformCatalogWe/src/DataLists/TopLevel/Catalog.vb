@@ -182,7 +182,7 @@ Public NotInheritable Class CodeTableList
     ''' type that GetListRows produces.
     ''' </summary>
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CodeTableListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CodeTableListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' Constructor
@@ -440,7 +440,7 @@ Public NotInheritable Class CommitMultipleBatchesProcessList
     ''' the delegate.
     ''' </summary>
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommitMultipleBatchesProcessListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommitMultipleBatchesProcessListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' Constructor
@@ -664,7 +664,7 @@ Public NotInheritable Class CommitMultipleBatchesProcessStatusList
     ''' fixed by the delegate.
     ''' </summary>
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommitMultipleBatchesProcessStatusListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommitMultipleBatchesProcessStatusListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' Constructor
@@ -1021,7 +1021,7 @@ Public NotInheritable Class CommittedBatchesList
     ''' fixed by the delegate.
     ''' </summary>
     Private Shared ReadOnly _specId As Guid
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommittedBatchesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CommittedBatchesListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' Constructor

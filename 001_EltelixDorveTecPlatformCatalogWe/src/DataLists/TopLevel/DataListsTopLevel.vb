@@ -324,7 +324,7 @@ Namespace DataLists.TopLevel
       End Get
     End Property
 
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of BusinessProcessStatusListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of BusinessProcessStatusListRow) = AddressOf CreateListRow
 
     Private Shared Function CreateListRow(ByVal rowValues As String()) As BusinessProcessStatusListRow
       Return New BusinessProcessStatusListRow(rowValues)

@@ -102,7 +102,7 @@ Public NotInheritable Class ExportProcessList
     ''' <summary>
     ''' delegate method for creating a ExportProcessListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ExportProcessListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ExportProcessListRow) = AddressOf CreateListRow
     
 End Class
 

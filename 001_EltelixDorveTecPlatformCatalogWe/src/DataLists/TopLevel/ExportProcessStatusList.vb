@@ -100,7 +100,7 @@ Public NotInheritable Class ExportProcessStatusList
     ''' <summary>
     ''' delegate method for creating a ExportProcessStatusListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ExportProcessStatusListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ExportProcessStatusListRow) = AddressOf CreateListRow
     
 End Class
 

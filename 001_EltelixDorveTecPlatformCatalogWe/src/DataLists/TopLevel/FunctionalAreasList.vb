@@ -92,7 +92,7 @@ Public NotInheritable Class FunctionalAreasList
     ''' <summary>
     ''' delegate method for creating a FunctionalAreasListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of FunctionalAreasListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of FunctionalAreasListRow) = AddressOf CreateListRow
     
 End Class
 

@@ -98,7 +98,7 @@ Public NotInheritable Class GlobalChangeList
     ''' <summary>
     ''' delegate method for creating a GlobalChangeListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of GlobalChangeListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of GlobalChangeListRow) = AddressOf CreateListRow
     
 End Class
 

@@ -98,7 +98,7 @@ Public NotInheritable Class GlobalChangeProcessStatusList
     ''' <summary>
     ''' delegate method for creating a GlobalChangeProcessStatusListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of GlobalChangeProcessStatusListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of GlobalChangeProcessStatusListRow) = AddressOf CreateListRow
     
 End Class
 

@@ -94,7 +94,7 @@ Public NotInheritable Class ImportProcessList
     ''' <summary>
     ''' delegate method for creating a ImportProcessListRow
     ''' </summary>
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ImportProcessListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ImportProcessListRow) = AddressOf CreateListRow
     
 End Class
 End Namespace

@@ -31,7 +31,7 @@ Namespace DataLists.TopLevel
         Private Shared ReadOnly _specId As System.Guid
 
         ' XxxList
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of NewSmartQueriesListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of NewSmartQueriesListRow) = AddressOf CreateListRow
         ''' <summary>
         ''' Private so the class cannot be instantiated; all of its members are shared.
         ''' </summary>

@@ -13,7 +13,7 @@ Namespace DataLists.TopLevel
         
         Private Shared ReadOnly _specId As System.Guid
         
-        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SelectionsByGroupNameDataListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SelectionsByGroupNameDataListRow) = AddressOf CreateListRow
         
         ''' <summary>
         ''' The constructor is private so the class is used only through its Shared members.

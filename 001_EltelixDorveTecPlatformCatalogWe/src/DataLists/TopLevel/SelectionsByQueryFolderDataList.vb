@@ -13,7 +13,7 @@ Namespace DataLists.TopLevel
         
         Private Shared ReadOnly _specId As System.Guid
         
-        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SelectionsByQueryFolderDataListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SelectionsByQueryFolderDataListRow) = AddressOf CreateListRow
         
         ''' <summary>
         ''' Private, so only the Shared members can be used.

@@ -13,7 +13,7 @@ Namespace DataLists.TopLevel
         
         Private Shared ReadOnly _specId As System.Guid
         
-        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SiteListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SiteListRow) = AddressOf CreateListRow
         
         Private Sub New()
             

@@ -12,7 +12,7 @@ Namespace DataLists.TopLevel
         
         Private Shared ReadOnly _specId As System.Guid
         
-        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SmartFieldListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of SmartFieldListRow) = AddressOf CreateListRow
         
         Private Sub New()
             

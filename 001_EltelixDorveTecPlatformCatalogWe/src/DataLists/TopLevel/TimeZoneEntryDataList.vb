@@ -28,7 +28,7 @@ Namespace DataLists.TopLevel
 		Private Shared ReadOnly _specId As Global.System.Guid
 
 		''' <summary>The delegate for creating list row object of the proper DataList type.</summary>
-		Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.TimeZoneEntryDataListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As Global.Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of Global.Eltelix.DorveTec.Platform.Catalog.WebApiClient.DataLists.TopLevel.TimeZoneEntryDataListRow) = AddressOf CreateListRow
 
 #End Region
 

@@ -215,7 +215,7 @@ Namespace DataLists.Constituent
 		End Sub
     
 		Private Shared ReadOnly _specId As System.Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipApplicableToStudentsListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipApplicableToStudentsListRow) = AddressOf CreateListRow
     
 		Public Shared ReadOnly Property SpecId() As System.Guid
 			Get
@@ -609,7 +609,7 @@ Namespace DataLists.Constituent
 		End Sub
     
 		Private Shared ReadOnly _specId As System.Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipGroupToGroupListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipGroupToGroupListRow) = AddressOf CreateListRow
     
 		Public Shared ReadOnly Property SpecId() As System.Guid
 			Get
@@ -842,7 +842,7 @@ Namespace DataLists.Constituent
 		End Sub
     
 		Private Shared ReadOnly _specId As System.Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipIndividualToConstituentGroupListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipIndividualToConstituentGroupListRow) = AddressOf CreateListRow
     
 		Public Shared ReadOnly Property SpecId() As System.Guid
 			Get
@@ -1072,7 +1072,7 @@ Namespace DataLists.Constituent
 		End Sub
     
 		Private Shared ReadOnly _specId As System.Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipIndividualToIndividualListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of RelationshipIndividualToIndividualListRow) = AddressOf CreateListRow
     
 		Public Shared ReadOnly Property SpecId() As System.Guid
 			Get

@@ -306,7 +306,7 @@ Namespace DataLists.Constituent
   Public NotInheritable Class RelationshipToAllConstituentTypesList
 
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipToAllConstituentTypesListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipToAllConstituentTypesListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' The class has only shared members, so instances are not allowed.

@@ -176,7 +176,7 @@ Namespace DataLists.Constituent
   Public NotInheritable Class RelationshipTreeConstituentGroupMemberList
 
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipTreeConstituentGroupMemberListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of RelationshipTreeConstituentGroupMemberListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' The class has only shared members, so instances are not allowed.

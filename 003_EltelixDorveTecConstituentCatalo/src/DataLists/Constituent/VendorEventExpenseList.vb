@@ -180,7 +180,7 @@ Namespace DataLists.Constituent
   Public NotInheritable Class VendorEventExpenseList
 
     Private Shared ReadOnly _specId As System.Guid
-    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of VendorEventExpenseListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of VendorEventExpenseListRow) = AddressOf CreateListRow
 
     ''' <summary>
     ''' The class has only shared members, so instances are not allowed.

@@ -24,7 +24,7 @@ Public NotInheritable Class AddressList
     
     Private Shared ReadOnly _specId As Guid
     
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressListRow) = AddressOf CreateListRow
     
     Public Shared ReadOnly Property SpecId() As Guid
         Get
@@ -174,7 +174,7 @@ Public NotInheritable Class AddressList2
     
     Private Shared ReadOnly _specId As Guid
     
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressList2Row)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressList2Row) = AddressOf CreateListRow
     
     Public Shared ReadOnly Property SpecId() As Guid
         Get
@@ -368,7 +368,7 @@ Public NotInheritable Class AffiliatedEducationHistoryList
     
     Private Shared ReadOnly _specId As Guid
     
-    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AffiliatedEducationHistoryListRow)
+    Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AffiliatedEducationHistoryListRow) = AddressOf CreateListRow
     
     Public Shared ReadOnly Property SpecId() As Guid
         Get

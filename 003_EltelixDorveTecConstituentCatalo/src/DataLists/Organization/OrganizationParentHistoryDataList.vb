@@ -10,7 +10,7 @@ Namespace DataLists.Organization
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class OrganizationParentHistoryDataList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of OrganizationParentHistoryDataListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of OrganizationParentHistoryDataListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so no instance can be created. Only the Shared members are used.

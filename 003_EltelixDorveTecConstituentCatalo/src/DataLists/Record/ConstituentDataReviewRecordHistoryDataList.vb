@@ -10,7 +10,7 @@ Namespace DataLists.Record
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class ConstituentDataReviewRecordHistoryDataList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDataReviewRecordHistoryDataListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDataReviewRecordHistoryDataListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so the class is never instantiated.

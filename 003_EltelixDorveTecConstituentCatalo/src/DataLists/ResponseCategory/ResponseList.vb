@@ -10,7 +10,7 @@ Namespace DataLists.ResponseCategory
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class ResponseList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ResponseListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ResponseListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so the class cannot be instantiated.

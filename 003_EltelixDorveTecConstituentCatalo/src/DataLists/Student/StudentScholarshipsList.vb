@@ -10,7 +10,7 @@ Namespace DataLists.Student
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class StudentScholarshipsList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of StudentScholarshipsListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of StudentScholarshipsListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so no instance can be made.

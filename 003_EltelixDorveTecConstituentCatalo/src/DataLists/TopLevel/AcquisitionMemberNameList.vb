@@ -11,7 +11,7 @@ Namespace DataLists.TopLevel
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class AcquisitionMemberNameList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AcquisitionMemberNameListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AcquisitionMemberNameListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so the class cannot be instantiated.

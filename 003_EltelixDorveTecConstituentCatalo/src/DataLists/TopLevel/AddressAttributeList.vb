@@ -11,7 +11,7 @@ Namespace DataLists.TopLevel
 	<GeneratedCode("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class AddressAttributeList
 		Private Shared ReadOnly _specId As Guid
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressAttributeListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of AddressAttributeListRow) = AddressOf CreateListRow
 
 		''' <summary>
 		''' Private so no instance can be created.

@@ -35,7 +35,7 @@ Namespace DataLists.TopLevel
 		Private Shared Function CreateListRow(ByVal rowValues As String()) As ConstituentDataReviewRollbackReasonsListRow
 			Return New ConstituentDataReviewRollbackReasonsListRow(rowValues)
 		End Function
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDataReviewRollbackReasonsListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDataReviewRollbackReasonsListRow) = AddressOf CreateListRow
 		
 		''' <summary>
 		''' Creates an DorveTecWebService request to load <see cref="ConstituentDataReviewRollbackReasonsListRow"/> rows.

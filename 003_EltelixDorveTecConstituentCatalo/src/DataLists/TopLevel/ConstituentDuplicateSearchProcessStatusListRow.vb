@@ -33,7 +33,7 @@ Namespace DataLists.TopLevel
 		Private Shared Function CreateListRow(ByVal rowValues As String()) As ConstituentDuplicateSearchProcessStatusListRow
 			Return New ConstituentDuplicateSearchProcessStatusListRow(rowValues)
 		End Function
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDuplicateSearchProcessStatusListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentDuplicateSearchProcessStatusListRow) = AddressOf CreateListRow
 		
 		''' <summary>
 		''' Creates an DorveTecWebService request to load <see cref="ConstituentDuplicateSearchProcessStatusListRow"/> rows.

@@ -32,7 +32,7 @@ Namespace DataLists.TopLevel
 		Private Shared Function CreateListRow(ByVal rowValues As String()) As ConstituentFormatAddressListRow
 			Return New ConstituentFormatAddressListRow(rowValues)
 		End Function
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentFormatAddressListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentFormatAddressListRow) = AddressOf CreateListRow
 		
 		''' <summary>
 		''' Creates an DorveTecWebService request to load <see cref="ConstituentFormatAddressListRow"/> rows.

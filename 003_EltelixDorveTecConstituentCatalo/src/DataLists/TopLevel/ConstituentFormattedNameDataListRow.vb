@@ -32,7 +32,7 @@ Namespace DataLists.TopLevel
 		Private Shared Function CreateListRow(ByVal rowValues As String()) As ConstituentFormattedNameDataListRow
 			Return New ConstituentFormattedNameDataListRow(rowValues)
 		End Function
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentFormattedNameDataListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentFormattedNameDataListRow) = AddressOf CreateListRow
 		
 		''' <summary>
 		''' Creates an DorveTecWebService request to load <see cref="ConstituentFormattedNameDataListRow"/> rows.

@@ -35,7 +35,7 @@ Namespace DataLists.TopLevel
 		Private Shared Function CreateListRow(ByVal rowValues As String()) As ConstituentInactivityReasonCodesListRow
 			Return New ConstituentInactivityReasonCodesListRow(rowValues)
 		End Function
-		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentInactivityReasonCodesListRow)
+		Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentInactivityReasonCodesListRow) = AddressOf CreateListRow
 		
 		''' <summary>
 		''' Creates an DorveTecWebService request to load <see cref="ConstituentInactivityReasonCodesListRow"/> rows.

@@ -44,7 +44,7 @@ Namespace DataLists.TopLevel
       ''' <summary>
       ''' Handed to GetListRows, which uses it to turn each returned string array into a typed row.
       ''' </summary>
-      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardConstituenciesDatalistRow)
+      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardConstituenciesDatalistRow) = AddressOf CreateListRow
 
       ''' <summary>
       ''' Create a ConstituentProfileDashboardConstituenciesDatalist request.

@@ -43,7 +43,7 @@ Namespace DataLists.TopLevel
       ''' <summary>
       ''' GetListRows calls this once for each returned row.
       ''' </summary>
-      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardConstituentChronologyDatalistRow)
+      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardConstituentChronologyDatalistRow) = AddressOf CreateListRow
 
       ''' <summary>
       ''' Create a ConstituentProfileDashboardConstituentChronologyDatalist request.

@@ -44,7 +44,7 @@ Namespace DataLists.TopLevel
       ''' <summary>
       ''' Passed to GetListRows to build one typed row for each returned string array.
       ''' </summary>
-      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEducationalHistoryDatalistRow)
+      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEducationalHistoryDatalistRow) = AddressOf CreateListRow
 
       ''' <summary>
       ''' Create a ConstituentProfileDashboardEducationalHistoryDatalist request.

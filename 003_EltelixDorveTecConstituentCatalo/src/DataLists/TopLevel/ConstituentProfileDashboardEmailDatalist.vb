@@ -41,7 +41,7 @@ Namespace DataLists.TopLevel
       ''' <summary>
       ''' GetListRows uses this to build each typed row.
       ''' </summary>
-      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEmailDatalistRow)
+      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEmailDatalistRow) = AddressOf CreateListRow
 
       ''' <summary>
       ''' Create a ConstituentProfileDashboardEmailDatalist request.

@@ -42,7 +42,7 @@ Namespace DataLists.TopLevel
       ''' <summary>
       ''' Passed to GetListRows to build one row for each returned string array.
       ''' </summary>
-      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEventsDatalistRow)
+      Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardEventsDatalistRow) = AddressOf CreateListRow
 
       ''' <summary>
       ''' Create a ConstituentProfileDashboardEventsDatalist request.

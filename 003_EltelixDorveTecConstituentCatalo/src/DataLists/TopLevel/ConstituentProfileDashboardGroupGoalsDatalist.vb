@@ -33,7 +33,7 @@ Public NotInheritable Class ConstituentProfileDashboardGroupGoalsDatalist
 	''' This row factory is handed to GetListRows by the request overload of GetRows to build typed
 	''' rows.
 	''' </summary>
-	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupGoalsDatalistRow)
+	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupGoalsDatalistRow) = AddressOf CreateListRow
 
 	#End Region
 

@@ -33,7 +33,7 @@ Public NotInheritable Class ConstituentProfileDashboardGroupMemberGivingSummaryD
 	''' GetListRows uses this row factory to turn each returned row into a
 	''' ConstituentProfileDashboardGroupMemberGivingSummaryDatalistRow.
 	''' </summary>
-	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMemberGivingSummaryDatalistRow)
+	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMemberGivingSummaryDatalistRow) = AddressOf CreateListRow
 
 	#End Region
 

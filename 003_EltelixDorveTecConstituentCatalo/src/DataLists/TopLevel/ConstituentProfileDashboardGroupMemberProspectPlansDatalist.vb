@@ -33,7 +33,7 @@ Public NotInheritable Class ConstituentProfileDashboardGroupMemberProspectPlansD
 	''' This row factory is passed to GetListRows to turn each returned row into a
 	''' ConstituentProfileDashboardGroupMemberProspectPlansDatalistRow.
 	''' </summary>
-	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMemberProspectPlansDatalistRow)
+	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMemberProspectPlansDatalistRow) = AddressOf CreateListRow
 
 	#End Region
 

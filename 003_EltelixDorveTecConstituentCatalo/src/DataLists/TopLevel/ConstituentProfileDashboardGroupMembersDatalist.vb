@@ -32,7 +32,7 @@ Public NotInheritable Class ConstituentProfileDashboardGroupMembersDatalist
 	''' <summary>
 	''' GetListRows uses this row factory to build a typed row from each row the service returns.
 	''' </summary>
-	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMembersDatalistRow)
+	Private ReadOnly Shared _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardGroupMembersDatalistRow) = AddressOf CreateListRow
 
 	#End Region
 

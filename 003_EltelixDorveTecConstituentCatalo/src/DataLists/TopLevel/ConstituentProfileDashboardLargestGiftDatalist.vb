@@ -42,7 +42,7 @@ Public NotInheritable Class ConstituentProfileDashboardLargestGiftDatalist
 	Private Shared Function CreateListRow(ByVal rowValues() As String) As ConstituentProfileDashboardLargestGiftDatalistRow
 		Return New ConstituentProfileDashboardLargestGiftDatalistRow(rowValues)
 	End Function
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLargestGiftDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLargestGiftDatalistRow) = AddressOf CreateListRow
 
 	''' <summary>
 	''' Returns a bare request for this list's spec, so a caller can adjust it before passing it to

@@ -38,7 +38,7 @@ Public NotInheritable Class ConstituentProfileDashboardLargestRecognitionDatalis
 	Private Shared Function CreateListRow(ByVal rowValues() As String) As ConstituentProfileDashboardLargestRecognitionDatalistRow
 		Return New ConstituentProfileDashboardLargestRecognitionDatalistRow(rowValues)
 	End Function
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLargestRecognitionDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLargestRecognitionDatalistRow) = AddressOf CreateListRow
 
 	''' <summary>
 	''' Returns a bare request for this list's spec, so a caller can adjust it before passing it to

@@ -42,7 +42,7 @@ Public NotInheritable Class ConstituentProfileDashboardLatestGiftDatalist
 	Private Shared Function CreateListRow(ByVal rowValues() As String) As ConstituentProfileDashboardLatestGiftDatalistRow
 		Return New ConstituentProfileDashboardLatestGiftDatalistRow(rowValues)
 	End Function
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLatestGiftDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLatestGiftDatalistRow) = AddressOf CreateListRow
 
 	''' <summary>
 	''' Returns a bare request for this list's spec, so a caller can adjust it before passing it to

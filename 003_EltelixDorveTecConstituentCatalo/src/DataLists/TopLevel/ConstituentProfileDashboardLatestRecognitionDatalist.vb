@@ -38,7 +38,7 @@ Public NotInheritable Class ConstituentProfileDashboardLatestRecognitionDatalist
 	Private Shared Function CreateListRow(ByVal rowValues() As String) As ConstituentProfileDashboardLatestRecognitionDatalistRow
 		Return New ConstituentProfileDashboardLatestRecognitionDatalistRow(rowValues)
 	End Function
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLatestRecognitionDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardLatestRecognitionDatalistRow) = AddressOf CreateListRow
 
 	''' <summary>
 	''' Returns a bare request for this list's spec, so a caller can adjust it before passing it to

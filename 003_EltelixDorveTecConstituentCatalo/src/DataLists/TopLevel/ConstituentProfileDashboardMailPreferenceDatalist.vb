@@ -46,7 +46,7 @@ Public NotInheritable Class ConstituentProfileDashboardMailPreferenceDatalist
 	Private Shared Function CreateListRow(ByVal rowValues() As String) As ConstituentProfileDashboardMailPreferenceDatalistRow
 		Return New ConstituentProfileDashboardMailPreferenceDatalistRow(rowValues)
 	End Function
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMailPreferenceDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMailPreferenceDatalistRow) = AddressOf CreateListRow
 
 	''' <summary>
 	''' Returns a bare request for this list's spec, so a caller can adjust it before passing it to

@@ -406,7 +406,7 @@ Namespace DataLists.TopLevel
         Private Shared ReadOnly _specId As Global.System.Guid
         
         '''<summary>List row factory delegate.</summary>
-        Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardRecogitionSummaryDatalistRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardRecogitionSummaryDatalistRow) = AddressOf CreateListRow
         
         '''<summary>This class contains only static members and does not need to be instantiated.</summary>
         Private Sub New()

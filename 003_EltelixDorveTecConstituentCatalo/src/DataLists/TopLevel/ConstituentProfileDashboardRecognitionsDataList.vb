@@ -254,7 +254,7 @@ Namespace DataLists.TopLevel
         Private Shared ReadOnly _specId As Global.System.Guid
         
         '''<summary>List row factory delegate.</summary>
-        Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardRecognitionsDataListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of ConstituentProfileDashboardRecognitionsDataListRow) = AddressOf CreateListRow
         
         '''<summary>This class contains only static members and does not need to be instantiated.</summary>
         Private Sub New()

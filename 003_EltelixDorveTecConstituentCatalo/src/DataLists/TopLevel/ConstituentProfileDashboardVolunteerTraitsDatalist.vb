@@ -83,7 +83,7 @@ Public NotInheritable Class ConstituentProfileDashboardVolunteerTraitsDatalist
   End Sub
 
 	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTraitsDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTraitsDatalistRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

@@ -82,7 +82,7 @@ Public NotInheritable Class ConstituentProfileDashboardVolunteerTypesDatalist
   End Sub
 
 	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTypesDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardVolunteerTypesDatalistRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

@@ -87,7 +87,7 @@ Public NotInheritable Class ConstituentProfileEducationalInvolvementDataList
   End Sub
 
 	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileEducationalInvolvementDataListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileEducationalInvolvementDataListRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

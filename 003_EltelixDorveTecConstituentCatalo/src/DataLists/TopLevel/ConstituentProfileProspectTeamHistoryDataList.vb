@@ -82,7 +82,7 @@ Public NotInheritable Class ConstituentProfileProspectTeamHistoryDataList
   End Sub
 
 	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileProspectTeamHistoryDataListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileProspectTeamHistoryDataListRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

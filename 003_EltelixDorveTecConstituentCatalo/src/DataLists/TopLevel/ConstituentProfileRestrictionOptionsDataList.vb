@@ -74,7 +74,7 @@ Public NotInheritable Class ConstituentProfileRestrictionOptionsDataList
   End Sub
 
 	Private Shared ReadOnly _specId As Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileRestrictionOptionsDataListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileRestrictionOptionsDataListRow) = AddressOf CreateListRow
 
 	Public Shared ReadOnly Property SpecId As Guid
 		Get

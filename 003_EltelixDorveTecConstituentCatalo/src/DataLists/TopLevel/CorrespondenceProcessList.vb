@@ -12,7 +12,7 @@ Namespace DataLists.TopLevel
         
         Private Shared ReadOnly _specId As System.Guid
         
-        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CorrespondenceProcessListRow)
+        Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of CorrespondenceProcessListRow) = AddressOf CreateListRow
         
         Private Sub New()
             MyBase.New

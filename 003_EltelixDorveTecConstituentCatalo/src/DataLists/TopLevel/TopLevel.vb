@@ -21,7 +21,7 @@ Public NotInheritable Class ConstituentProfileDashboardMatchingGiftConditionsDat
 	''' builds every request from it, so both GetRows overloads load the same list.
 	''' </summary>
 	Private Shared ReadOnly _specId As System.Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMatchingGiftConditionsDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMatchingGiftConditionsDatalistRow) = AddressOf CreateListRow
 
 #End Region
 	
@@ -347,7 +347,7 @@ Public NotInheritable Class ConstituentProfileDashboardMediaDatalist
 	''' it.
 	''' </summary>
 	Private Shared ReadOnly _specId As System.Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMediaDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMediaDatalistRow) = AddressOf CreateListRow
 
 #End Region
 	
@@ -599,7 +599,7 @@ Public NotInheritable Class ConstituentProfileDashboardMembershipsDataList
 	''' targets it.
 	''' </summary>
 	Private Shared ReadOnly _specId As System.Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMembershipsDataListRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardMembershipsDataListRow) = AddressOf CreateListRow
 
 #End Region
 	
@@ -929,7 +929,7 @@ Public NotInheritable Class ConstituentProfileDashboardNameFormatsDatalist
 	''' targets it.
 	''' </summary>
 	Private Shared ReadOnly _specId As System.Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardNameFormatsDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardNameFormatsDatalistRow) = AddressOf CreateListRow
 
 #End Region
 	
@@ -1180,7 +1180,7 @@ Public NotInheritable Class ConstituentProfileDashboardNotesDatalist
 	''' it.
 	''' </summary>
 	Private Shared ReadOnly _specId As System.Guid
-	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardNotesDatalistRow)
+	Private Shared ReadOnly _rowFactoryDelegate As DataListRowFactoryDelegate(Of ConstituentProfileDashboardNotesDatalistRow) = AddressOf CreateListRow
 
 #End Region
 	
