@@ -9,14 +9,6 @@ Imports Eltelix.DorveTec.Platform.Catalog.WebApiClient
 ''' </summary>
 Public Class Part001Tests
 
-    Private Shared Function SeedRecord(ByVal formID As Guid, ByVal ParamArray fields As Object()) As String
-        Dim item As New DataFormItem()
-        For i As Integer = 0 To fields.Length - 1 Step 2
-            item.SetValue(CStr(fields(i)), fields(i + 1))
-        Next
-        Return StandInService.Store.SaveRecord(Guid.NewGuid().ToString(), formID, Nothing, 0, item)
-    End Function
-
     <Fact>
     Public Sub AddFormDataSavedLoadsBackThroughTheEditForm()
         Dim provider = StandInService.CreateProvider()
@@ -31,7 +23,7 @@ Public Class Part001Tests
 
     <Fact>
     Public Sub EditFormSavesItsDefaultFlag()
-        Dim id As String = SeedRecord(EditForms.Country.CountryEditForm4.SpecId, "DESCRIPTION", "Norway", "DEFAULT", False)
+        Dim id As String = StandInService.SeedRecord(EditForms.Country.CountryEditForm4.SpecId, "DESCRIPTION", "Norway", "DEFAULT", False)
         Dim provider = StandInService.CreateProvider()
         Dim country = EditForms.Country.CountryEditForm4.LoadData(provider, id)
         country.DEFAULT = True
@@ -44,7 +36,7 @@ Public Class Part001Tests
 
     <Fact>
     Public Sub ViewFormLoadsItsRecord()
-        Dim id As String = SeedRecord(ViewForms.KPI.KPIViewForm.SpecId, "DESCRIPTION", "Retention rate", "INSTALLED", True)
+        Dim id As String = StandInService.SeedRecord(ViewForms.KPI.KPIViewForm.SpecId, "DESCRIPTION", "Retention rate", "INSTALLED", True)
 
         Dim kpi = ViewForms.KPI.KPIViewForm.LoadData(StandInService.CreateProvider(), id)
         Assert.Equal("Retention rate", kpi.DESCRIPTION)
@@ -82,7 +74,7 @@ Public Class Part001Tests
     Public Sub RecordOperationIsPerformedOnItsRecord()
         Dim operationID = Guid.NewGuid()
         StandInService.Store.RegisterRecordOperation(operationID, "Delete page {0}?", True)
-        Dim pageID As String = SeedRecord(Guid.NewGuid(), "NAME", "Old page")
+        Dim pageID As String = StandInService.SeedRecord(Guid.NewGuid(), "NAME", "Old page")
         Dim provider = StandInService.CreateProvider()
         Dim request = RecordOpServices.CreateRecordOperationPerformRequest(provider, operationID)
         request.ID = pageID

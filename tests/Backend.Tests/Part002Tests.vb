@@ -11,46 +11,26 @@ Imports Client = Eltelix.DorveTec.Constituent.Catalog.WebApiClient
 ''' </summary>
 Public Class Part002Tests
 
-    Private Shared Function Run(ByVal activity As Activity, Optional ByVal inputs As IDictionary(Of String, Object) = Nothing) As IDictionary(Of String, Object)
-        Dim invoker As New WorkflowInvoker(activity)
-        invoker.Extensions.Add(StandInService.CreateProvider())
-        Return invoker.Invoke(inputs)
-    End Function
-
-    Private Shared Function Stored(ByVal recordID As String, ByVal field As String) As String
-        Dim value As String = Nothing
-        StandInService.Store.GetRecord(recordID).TryGetValue(field, value)
-        Return value
-    End Function
-
-    Private Shared Function SeedRecord(ByVal formID As Guid, ByVal ParamArray fields As Object()) As String
-        Dim item As New DataFormItem()
-        For i As Integer = 0 To fields.Length - 1 Step 2
-            item.SetValue(CStr(fields(i)), fields(i + 1))
-        Next
-        Return StandInService.Store.SaveRecord(Guid.NewGuid().ToString(), formID, Nothing, 0, item)
-    End Function
-
     <Fact>
     Public Sub IndividualAddedByLoadAssignAndSaveIsChangedByTheEditForm()
-        Dim loaded = Run(New AddForms.Constituent.IndividualRecordAddDataFormLoad())("Result")
-        Dim assigned = Run(New AddForms.Constituent.IndividualRecordAddDataFormAssignValues With {.LASTNAME = "Hartley", .FIRSTNAME = "Ann"},
+        Dim loaded = StandInService.Run(New AddForms.Constituent.IndividualRecordAddDataFormLoad())("Result")
+        Dim assigned = StandInService.Run(New AddForms.Constituent.IndividualRecordAddDataFormAssignValues With {.LASTNAME = "Hartley", .FIRSTNAME = "Ann"},
                            New Dictionary(Of String, Object) From {{"FormData", loaded}})("FormData")
-        Dim id = CStr(Run(New AddForms.Constituent.IndividualRecordAddDataFormSave With {
+        Dim id = CStr(StandInService.Run(New AddForms.Constituent.IndividualRecordAddDataFormSave With {
             .FormData = New InArgument(Of Client.AddForms.Constituent.IndividualRecordAddDataFormData)(DirectCast(assigned, Client.AddForms.Constituent.IndividualRecordAddDataFormData))})("Result"))
-        Assert.Equal("Hartley", Stored(id, "LASTNAME"))
+        Assert.Equal("Hartley", StandInService.Stored(id, "LASTNAME"))
 
         ' An unbound argument (LASTNAME) keeps the loaded value; a bound one overwrites it.
-        Run(New EditForms.Constituent.IndividualBiographicalEditForm3 With {.RecordId = id, .FIRSTNAME = "Anna"})
-        Assert.Equal("Anna", Stored(id, "FIRSTNAME"))
-        Assert.Equal("Hartley", Stored(id, "LASTNAME"))
+        StandInService.Run(New EditForms.Constituent.IndividualBiographicalEditForm3 With {.RecordId = id, .FIRSTNAME = "Anna"})
+        Assert.Equal("Anna", StandInService.Stored(id, "FIRSTNAME"))
+        Assert.Equal("Hartley", StandInService.Stored(id, "LASTNAME"))
     End Sub
 
     <Fact>
     Public Sub ViewFormLoadReturnsTheRecord()
-        Dim id = SeedRecord(Client.ViewForms.EmailAddress.EmailDataReviewNewViewForm.SpecId, "EMAILADDRESS", "ann@example.org", "ISPRIMARY", True)
+        Dim id = StandInService.SeedRecord(Client.ViewForms.EmailAddress.EmailDataReviewNewViewForm.SpecId, "EMAILADDRESS", "ann@example.org", "ISPRIMARY", True)
 
-        Dim view = DirectCast(Run(New ViewForms.EmailAddress.EmailDataReviewNewViewFormLoad With {.RecordId = id})("Result"),
+        Dim view = DirectCast(StandInService.Run(New ViewForms.EmailAddress.EmailDataReviewNewViewFormLoad With {.RecordId = id})("Result"),
                               Client.ViewForms.EmailAddress.EmailDataReviewNewViewFormData)
         Assert.Equal("ann@example.org", view.EMAILADDRESS)
         Assert.True(view.ISPRIMARY)
@@ -64,7 +44,7 @@ Public Class Part002Tests
         StandInService.Store.AddDataListRow(listID, organizationID, relatedID.ToString(), Guid.NewGuid().ToString(), "Subsidiary", "Hartley Foods", "2020-05-01T00:00:00", "")
         StandInService.Store.AddDataListRow(listID, Guid.NewGuid().ToString(), Guid.NewGuid().ToString(), Guid.NewGuid().ToString(), "Parent", "Other Corp", "", "")
 
-        Dim rows = DirectCast(Run(New DataLists.Constituent.RelationshipOrganizationToOrganizationListLoad With {.ContextRecordId = organizationID})("Result"),
+        Dim rows = DirectCast(StandInService.Run(New DataLists.Constituent.RelationshipOrganizationToOrganizationListLoad With {.ContextRecordId = organizationID})("Result"),
                               Client.DataLists.Constituent.RelationshipOrganizationToOrganizationListRow())
         Dim row = Assert.Single(rows)
         Assert.Equal(relatedID, row.ID)
@@ -75,9 +55,9 @@ Public Class Part002Tests
     Public Sub ConstituentDeleteOperationRemovesTheRecord()
         Dim operationID = Client.RecordOperations.Constituent.ConstituentDelete.SpecId
         StandInService.Store.RegisterRecordOperation(operationID, "Delete constituent {0}?", True)
-        Dim id = SeedRecord(Guid.NewGuid(), "KEYNAME", "Hartley")
+        Dim id = StandInService.SeedRecord(Guid.NewGuid(), "KEYNAME", "Hartley")
 
-        Run(New RecordOperations.Constituent.ConstituentDeleteOperation With {.RecordId = id})
+        StandInService.Run(New RecordOperations.Constituent.ConstituentDeleteOperation With {.RecordId = id})
         Assert.Contains(StandInService.Store.RecordOperationLog, Function(c) c.RecordOperationID = operationID AndAlso c.RecordID = id)
         Assert.Null(StandInService.Store.GetRecord(id))
     End Sub
@@ -90,13 +70,13 @@ Public Class Part002Tests
         Dim entryID = CodeTableServices.Add(StandInService.CreateProvider(), activity.CodeTableId, description)
 
         activity.CodeTableEntryDescription = description
-        Assert.Equal(entryID, Run(activity)("Result"))
+        Assert.Equal(entryID, StandInService.Run(activity)("Result"))
     End Sub
 
     <Fact>
     Public Sub EditFormLoadOfAMissingRecordRaisesTheServiceFault()
         Dim ex = Assert.Throws(Of DorveTecWebServiceException)(
-            Sub() Run(New EditForms.Constituent.IndividualBiographicalEditForm3Load With {.RecordId = Guid.NewGuid().ToString()}))
+            Sub() StandInService.Run(New EditForms.Constituent.IndividualBiographicalEditForm3Load With {.RecordId = Guid.NewGuid().ToString()}))
         Assert.Equal(ServiceProxy.DataFormErrorCode.RecordNotFound, ex.DataFormErrorInfo.ErrorCode)
     End Sub
 

@@ -8,14 +8,6 @@ Imports Eltelix.DorveTec.Constituent.Catalog.WebApiClient
 ''' </summary>
 Public Class Part003Tests
 
-    Private Shared Function SeedRecord(ByVal formID As Guid, ByVal ParamArray fields As Object()) As String
-        Dim item As New DataFormItem()
-        For i As Integer = 0 To fields.Length - 1 Step 2
-            item.SetValue(CStr(fields(i)), fields(i + 1))
-        Next
-        Return StandInService.Store.SaveRecord(Guid.NewGuid().ToString(), formID, Nothing, 0, item)
-    End Function
-
     <Fact>
     Public Sub IndividualAddedIsReadChangedAndSavedThroughTheEditForm()
         Dim provider = StandInService.CreateProvider()
@@ -37,7 +29,7 @@ Public Class Part003Tests
 
     <Fact>
     Public Sub ViewFormLoadsItsRecordIncludingDates()
-        Dim id As String = SeedRecord(ViewForms.EmailAddress.EmailDataReviewNewViewForm.SpecId,
+        Dim id As String = StandInService.SeedRecord(ViewForms.EmailAddress.EmailDataReviewNewViewForm.SpecId,
             "EMAILADDRESS", "ann@example.org", "ISPRIMARY", True, "STARTDATE", New Date(2026, 2, 1))
 
         Dim view = ViewForms.EmailAddress.EmailDataReviewNewViewForm.LoadData(StandInService.CreateProvider(), id)
@@ -81,7 +73,7 @@ Public Class Part003Tests
     <Fact>
     Public Sub ConstituentDeleteRemovesItsRecord()
         StandInService.Store.RegisterRecordOperation(RecordOperations.Constituent.ConstituentDelete.SpecId, "Delete constituent {0}?", True)
-        Dim id As String = SeedRecord(Guid.NewGuid(), "KEYNAME", "Hartley")
+        Dim id As String = StandInService.SeedRecord(Guid.NewGuid(), "KEYNAME", "Hartley")
 
         RecordOperations.Constituent.ConstituentDelete.ExecuteOperation(StandInService.CreateProvider(), id)
         Assert.Contains(StandInService.Store.RecordOperationLog,

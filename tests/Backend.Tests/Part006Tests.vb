@@ -11,55 +11,35 @@ Imports Client = Eltelix.DorveTec.Platform.Catalog.WebApiClient
 ''' </summary>
 Public Class Part006Tests
 
-    Private Shared Function Run(ByVal activity As Activity, Optional ByVal inputs As IDictionary(Of String, Object) = Nothing) As IDictionary(Of String, Object)
-        Dim invoker As New WorkflowInvoker(activity)
-        invoker.Extensions.Add(StandInService.CreateProvider())
-        Return invoker.Invoke(inputs)
-    End Function
-
-    Private Shared Function Stored(ByVal recordID As String, ByVal field As String) As String
-        Dim value As String = Nothing
-        StandInService.Store.GetRecord(recordID).TryGetValue(field, value)
-        Return value
-    End Function
-
-    Private Shared Function SeedRecord(ByVal formID As Guid, ByVal ParamArray fields As Object()) As String
-        Dim item As New DataFormItem()
-        For i As Integer = 0 To fields.Length - 1 Step 2
-            item.SetValue(CStr(fields(i)), fields(i + 1))
-        Next
-        Return StandInService.Store.SaveRecord(Guid.NewGuid().ToString(), formID, Nothing, 0, item)
-    End Function
-
     <Fact>
     Public Sub ImportProcessAddFormLoadAssignAndSaveStoresTheRecord()
-        Dim loaded = Run(New AddForms.ImportProcess.ImportProcessAddFormLoad())("Result")
-        Dim assigned = Run(New AddForms.ImportProcess.ImportProcessAddFormAssignValues With {.NAME = "Gift import"},
+        Dim loaded = StandInService.Run(New AddForms.ImportProcess.ImportProcessAddFormLoad())("Result")
+        Dim assigned = StandInService.Run(New AddForms.ImportProcess.ImportProcessAddFormAssignValues With {.NAME = "Gift import"},
                            New Dictionary(Of String, Object) From {{"FormData", loaded}})("FormData")
-        Dim id = CStr(Run(New AddForms.ImportProcess.ImportProcessAddFormSave With {
+        Dim id = CStr(StandInService.Run(New AddForms.ImportProcess.ImportProcessAddFormSave With {
             .FormData = New InArgument(Of Client.AddForms.ImportProcess.ImportProcessAddFormData)(DirectCast(assigned, Client.AddForms.ImportProcess.ImportProcessAddFormData))})("Result"))
-        Assert.Equal("Gift import", Stored(id, "NAME"))
+        Assert.Equal("Gift import", StandInService.Stored(id, "NAME"))
     End Sub
 
     <Fact>
     Public Sub FunctionalAreaEditFormLoadThenSaveStoresTheChange()
-        Dim id = SeedRecord(Client.EditForms.FunctionalArea.FunctionalAreaEditForm.SpecId, "FUNCTIONALAREASPECXML", "<FunctionalAreaSpec Name=""Gifts"" />")
+        Dim id = StandInService.SeedRecord(Client.EditForms.FunctionalArea.FunctionalAreaEditForm.SpecId, "FUNCTIONALAREASPECXML", "<FunctionalAreaSpec Name=""Gifts"" />")
 
-        Dim data = DirectCast(Run(New EditForms.FunctionalArea.FunctionalAreaEditFormLoad With {.RecordId = id})("Result"),
+        Dim data = DirectCast(StandInService.Run(New EditForms.FunctionalArea.FunctionalAreaEditFormLoad With {.RecordId = id})("Result"),
                               Client.EditForms.FunctionalArea.FunctionalAreaEditFormData)
         Assert.Equal("<FunctionalAreaSpec Name=""Gifts"" />", data.FUNCTIONALAREASPECXML)
         data.FUNCTIONALAREASPECXML = "<FunctionalAreaSpec Name=""Events"" />"
-        Dim savedID = Run(New EditForms.FunctionalArea.FunctionalAreaEditFormSave With {
+        Dim savedID = StandInService.Run(New EditForms.FunctionalArea.FunctionalAreaEditFormSave With {
             .FormData = New InArgument(Of Client.EditForms.FunctionalArea.FunctionalAreaEditFormData)(data)})("Result")
         Assert.Equal(id, savedID)
-        Assert.Equal("<FunctionalAreaSpec Name=""Events"" />", Stored(id, "FUNCTIONALAREASPECXML"))
+        Assert.Equal("<FunctionalAreaSpec Name=""Events"" />", StandInService.Stored(id, "FUNCTIONALAREASPECXML"))
     End Sub
 
     <Fact>
     Public Sub ExportProcessViewFormLoadReturnsTheRecord()
-        Dim id = SeedRecord(Client.ViewForms.ExportProcess.ExportProcessViewForm.SpecId, "NAME", "Monthly export", "QUERYNAME", "Donors")
+        Dim id = StandInService.SeedRecord(Client.ViewForms.ExportProcess.ExportProcessViewForm.SpecId, "NAME", "Monthly export", "QUERYNAME", "Donors")
 
-        Dim view = DirectCast(Run(New ViewForms.ExportProcess.ExportProcessViewFormLoad With {.RecordId = id})("Result"),
+        Dim view = DirectCast(StandInService.Run(New ViewForms.ExportProcess.ExportProcessViewFormLoad With {.RecordId = id})("Result"),
                               Client.ViewForms.ExportProcess.ExportProcessViewFormData)
         Assert.Equal("Monthly export", view.NAME)
         Assert.Equal("Donors", view.QUERYNAME)
@@ -71,7 +51,7 @@ Public Class Part006Tests
         StandInService.Store.AddDataListRow(Client.DataLists.TopLevel.NewDashboardsList.SpecId, Nothing,
             dashboardID.ToString(), "Giving", "Gifts by month", "Finance", "Constituent", "2026-04-01T00:00:00", "1")
 
-        Dim rows = DirectCast(Run(New DataLists.TopLevel.NewDashboardsListLoad())("Result"), Client.DataLists.TopLevel.NewDashboardsListRow())
+        Dim rows = DirectCast(StandInService.Run(New DataLists.TopLevel.NewDashboardsListLoad())("Result"), Client.DataLists.TopLevel.NewDashboardsListRow())
         Dim row = Assert.Single(rows, Function(r) r.ID = dashboardID)
         Assert.Equal("Giving", row.NAME)
         Assert.Equal(New Date(2026, 4, 1), row.DATEADDED.Value)
@@ -87,7 +67,7 @@ Public Class Part006Tests
         StandInService.Store.AddSearchListRow(listID, northID, "North campus " & northID)
         StandInService.Store.AddSearchListRow(listID, Guid.NewGuid().ToString(), "South campus")
 
-        Dim ids = DirectCast(Run(New SearchLists.Site.SiteSearchLoad With {.NAME = "north campus " & northID})("Result"), String())
+        Dim ids = DirectCast(StandInService.Run(New SearchLists.Site.SiteSearchLoad With {.NAME = "north campus " & northID})("Result"), String())
         Assert.Equal(New String() {northID}, ids)
     End Sub
 
@@ -95,16 +75,16 @@ Public Class Part006Tests
     Public Sub FunctionalAreaDeleteOperationIsRefusedWithoutAnOperationID()
         ' Part 001 holds no spec ID for this operation, so the web API refuses to build the request
         ' and the record stays.
-        Dim id = SeedRecord(Guid.NewGuid(), "NAME", "Old area")
+        Dim id = StandInService.SeedRecord(Guid.NewGuid(), "NAME", "Old area")
 
         Assert.Throws(Of ArgumentException)(
-            Sub() Run(New RecordOperations.FunctionalArea.FunctionalAreaDeleteOperation With {.RecordId = id}))
+            Sub() StandInService.Run(New RecordOperations.FunctionalArea.FunctionalAreaDeleteOperation With {.RecordId = id}))
         Assert.NotNull(StandInService.Store.GetRecord(id))
     End Sub
 
     <Fact>
     Public Sub TagGetIdFindsTheEntryOfItsTable()
-        Dim outputs = Run(New CodeTables.TagGetId With {.CodeTableEntryDescription = "Donor"})
+        Dim outputs = StandInService.Run(New CodeTables.TagGetId With {.CodeTableEntryDescription = "Donor"})
         Assert.Equal(New Guid("46d0daa5-2fac-4d65-a0a9-c1d9fde0c36f"), outputs("Result"))
         Assert.False(CBool(outputs("CodeTableEntryAdded")))
     End Sub

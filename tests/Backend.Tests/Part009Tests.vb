@@ -107,30 +107,4 @@ Public Class Part009Tests
         Assert.Equal(entry.WorkflowInstanceInfoId.ToString(), entry.Message)
     End Sub
 
-    ' Its implementation builds a WaitForTaskCompletion, whose body is XAML: under Mono the schema context cannot load
-    ' the WPF assemblies it lists, and the System.Activities stand-in has no XAML loader for Implementation.
-    <Fact(Skip:="WaitForTaskCompletion's XAML body cannot be loaded on the stand-in runtime")>
-    Public Sub BusinessActivityWithErrorHandling_RecordsAFailingChildAsAnError()
-        Dim db As WorkflowDatabase = Nothing
-        Run(New BusinessActivityWithErrorHandling With {
-            .TaskInboxName = "Ops", .TaskSubject = "Import failed", .TaskDescription = "Import",
-            .Activity = New FailsOnce()}, db)
-
-        Dim errorEntry = db.LogEntries.First()
-        Assert.Equal(WorkflowLogMessageType.Error, errorEntry.MessageType)
-        Assert.Equal("Import: " & vbCrLf & "no file", errorEntry.Message)
-        Assert.Equal("Exception", db.Tasks.Single().TaskData.Category)
-        Assert.True(Row(db, "FailsOnce").EndedAt.HasValue)
-    End Sub
-
-    ''' <summary>A child that throws on its first run and succeeds on the retry.</summary>
-    Private Class FailsOnce
-        Inherits CodeActivity
-        Private _runs As Integer
-        Protected Overrides Sub Execute(ByVal context As CodeActivityContext)
-            _runs += 1
-            If _runs = 1 Then Throw New InvalidOperationException("no file")
-        End Sub
-    End Class
-
 End Class

@@ -1,5 +1,7 @@
+Imports System.Activities
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.WebService.StandIn
+Imports Eltelix.DorveTec.XmlTypes.DataForms
 
 ''' <summary>
 ''' Test helper: one in-process stand-in web service (stubs/DorveTecWebService) per test run, started
@@ -49,6 +51,29 @@ Public NotInheritable Class StandInService
     ''' <summary>A new provider for the server and its first database.</summary>
     Public Shared Function CreateProvider() As DorveTecWebServiceProvider
         Return New DorveTecWebServiceProvider(ServiceUrl, Database, "Backend.Tests")
+    End Function
+
+    ''' <summary>Stores a record of the form under a new ID from field name and value pairs; returns the ID.</summary>
+    Public Shared Function SeedRecord(ByVal formID As Guid, ByVal ParamArray fields As Object()) As String
+        Dim item As New DataFormItem()
+        For i As Integer = 0 To fields.Length - 1 Step 2
+            item.SetValue(CStr(fields(i)), fields(i + 1))
+        Next
+        Return Store.SaveRecord(Guid.NewGuid().ToString(), formID, Nothing, 0, item)
+    End Function
+
+    ''' <summary>A stored record's field value as text.</summary>
+    Public Shared Function Stored(ByVal recordID As String, ByVal field As String) As String
+        Dim value As String = Nothing
+        Store.GetRecord(recordID).TryGetValue(field, value)
+        Return value
+    End Function
+
+    ''' <summary>Runs an activity as the workflow host does, with a provider for the server as an extension.</summary>
+    Public Shared Function Run(ByVal activity As Activity, Optional ByVal inputs As IDictionary(Of String, Object) = Nothing) As IDictionary(Of String, Object)
+        Dim invoker As New WorkflowInvoker(activity)
+        invoker.Extensions.Add(CreateProvider())
+        Return invoker.Invoke(inputs)
     End Function
 
 End Class
