@@ -24,8 +24,25 @@ Namespace System.Activities
 
     End Class
 
-    Public NotInheritable Class InArgument(Of T)
+    ''' <summary>What every in argument shares, whatever its type: its expression.</summary>
+    Public MustInherit Class InArgument
         Inherits Argument
+
+        Friend Sub New()
+        End Sub
+
+        Public ReadOnly Property Expression As Activity
+            Get
+                Return ExpressionActivity
+            End Get
+        End Property
+
+        Friend MustOverride ReadOnly Property ExpressionActivity As Activity
+
+    End Class
+
+    Public NotInheritable Class InArgument(Of T)
+        Inherits InArgument
 
         Private _value As T
 
@@ -40,7 +57,13 @@ Namespace System.Activities
             Me.Expression = New LambdaValue(Of T)(expression)
         End Sub
 
-        Public Property Expression As Activity(Of T)
+        Public Shadows Property Expression As Activity(Of T)
+
+        Friend Overrides ReadOnly Property ExpressionActivity As Activity
+            Get
+                Return Expression
+            End Get
+        End Property
 
         ''' <summary>The evaluated value; default(T) when nothing is bound.</summary>
         Public Function [Get](context As ActivityContext) As T

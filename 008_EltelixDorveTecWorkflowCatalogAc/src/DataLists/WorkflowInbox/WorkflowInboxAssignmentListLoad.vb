@@ -6,7 +6,7 @@ Imports System.Activities
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports System.Windows.Forms.Design
-Imports Eltelix.DorveTec.Workflow.CatalogActivities.CrmDataFormDetailActivityDesigner
+Imports Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoadDesigner
 #End Region
 
 Namespace DataLists.WorkflowInbox

@@ -22,7 +22,7 @@ Public NotInheritable Class FeedAlertInstanceWorkflowTriggerEditDataFormLoad
         ' The short name binds to the imported client class only while no class of that name
         ' exists in this namespace. Adding one would break this call unless it is qualified as in
         ' the data form Load.
-        Dim returnValue As FeedAlertInstanceWorkflowTriggerEditDataFormData = FeedAlertInstanceWorkflowTriggerEditDataForm.LoadData(provider, recordId)
+        Dim returnValue As FeedAlertInstanceWorkflowTriggerEditDataFormData = Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.FeedAlertInstanceWorkflowTrigger.FeedAlertInstanceWorkflowTriggerEditDataForm.LoadData(provider, recordId)
         Return returnValue
     End Function
 

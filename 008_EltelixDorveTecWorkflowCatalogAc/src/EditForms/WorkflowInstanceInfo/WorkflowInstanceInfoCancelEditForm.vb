@@ -19,7 +19,7 @@ Public NotInheritable Class WorkflowInstanceInfoCancelEditFormLoad
   ''' LoadData call, so both start from identical data.
   ''' </summary>
   Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstanceInfoCancelEditFormData
-    Return WorkflowInstanceInfoCancelEditForm.LoadData(provider, recordId)
+    Return Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.WorkflowInstanceInfo.WorkflowInstanceInfoCancelEditForm.LoadData(provider, recordId)
   End Function
 
   ''' <summary>
@@ -65,7 +65,7 @@ Public NotInheritable Class WorkflowInstanceInfoCancelEditForm
   End Sub
 
   Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstanceInfoCancelEditFormData
-    Return WorkflowInstanceInfoCancelEditForm.LoadData(provider, recordId)
+    Return Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.WorkflowInstanceInfo.WorkflowInstanceInfoCancelEditForm.LoadData(provider, recordId)
   End Function
 
   Public Overrides ReadOnly Property CatalogSpecName() As String

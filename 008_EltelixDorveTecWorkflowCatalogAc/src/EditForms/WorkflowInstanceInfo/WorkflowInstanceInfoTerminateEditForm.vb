@@ -53,7 +53,7 @@ Public NotInheritable Class WorkflowInstanceInfoTerminateEditFormLoad
   ''' same data for one recordId.
   ''' </summary>
   Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstanceInfoTerminateEditFormData
-    Return WorkflowInstanceInfoTerminateEditForm.LoadData(provider, recordId)
+    Return Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.WorkflowInstanceInfo.WorkflowInstanceInfoTerminateEditForm.LoadData(provider, recordId)
   End Function
 
   Public Overrides ReadOnly Property CatalogSpecName() As String
@@ -95,7 +95,7 @@ Public NotInheritable Class WorkflowInstanceInfoTerminateEditForm
   End Sub
 
   Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstanceInfoTerminateEditFormData
-    Return WorkflowInstanceInfoTerminateEditForm.LoadData(provider, recordId)
+    Return Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.WorkflowInstanceInfo.WorkflowInstanceInfoTerminateEditForm.LoadData(provider, recordId)
   End Function
 
   Public Overrides ReadOnly Property CatalogSpecName() As String

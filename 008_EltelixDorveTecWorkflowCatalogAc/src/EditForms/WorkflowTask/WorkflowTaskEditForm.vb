@@ -59,7 +59,7 @@ Public NotInheritable Class WorkflowTaskEditFormLoad
   ''' WorkflowTaskEditFormAssignValues.
   ''' </summary>
   Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowTaskEditFormData
-    Return WorkflowTaskEditForm.LoadData(provider, recordId)
+    Return Global.Eltelix.DorveTec.Workflow.Catalog.WebApiClient.EditForms.WorkflowTask.WorkflowTaskEditForm.LoadData(provider, recordId)
   End Function
 
   Public Overrides ReadOnly Property CatalogSpecName() As String

@@ -27,7 +27,7 @@ Namespace RecordOperations.WorkflowTask
         ''' </summary>
         Protected Overrides Sub ExecuteRecordOperation(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider)
             Dim recordIdValue As String = Me.RecordId.Get(context)
-            RecordOperations.WorkflowTask.WorkflowTaskMarkComplete.ExecuteOperation(provider, recordIdValue)
+            WebApiClient.RecordOperations.WorkflowTask.WorkflowTaskMarkComplete.ExecuteOperation(provider, recordIdValue)
         End Sub
 
 #End Region

@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.SearchLists.Workflow
 
 #End Region
 
@@ -38,7 +38,7 @@ Namespace SearchLists.Workflow
       Me.AssignValuesToFilterData(activityContext, filterData)
 
       ' Initiate the search and return the result that was obtained.
-      Dim result As String() = SearchLists.Workflow.WorkflowSearch.GetIDs(provider, filterData)
+      Dim result As String() = WebApiClient.SearchLists.Workflow.WorkflowSearch.GetIDs(provider, filterData)
 
       ' Returned exactly as GetIDs gave it, with no check here for Nothing or an empty array.
       Return result

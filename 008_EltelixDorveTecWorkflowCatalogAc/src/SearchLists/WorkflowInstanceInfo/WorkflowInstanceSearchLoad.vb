@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.SearchLists.WorkflowInstanceInfo
 
 #End Region
 
@@ -54,7 +54,7 @@ Namespace SearchLists.WorkflowInstanceInfo
       Me.AssignValuesToFilterData(activityContext, filterData)
 
       ' Initiate the search and return the result that was obtained.
-      Dim result As String() = SearchLists.WorkflowInstanceInfo.WorkflowInstanceSearch.GetIDs(provider, filterData)
+      Dim result As String() = WebApiClient.SearchLists.WorkflowInstanceInfo.WorkflowInstanceSearch.GetIDs(provider, filterData)
 
       ' Returned exactly as GetIDs gave it, with no check here for Nothing or an empty array.
       Return result

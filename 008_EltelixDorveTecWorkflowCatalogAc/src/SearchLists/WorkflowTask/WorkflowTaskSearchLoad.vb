@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.SearchLists.WorkflowTask
 
 #End Region
 
@@ -35,7 +35,7 @@ Namespace SearchLists.WorkflowTask
       Me.AssignValuesToFilterData(activityContext, filterData)
 
       ' Initiate the search and return the result that was obtained.
-      Dim result As String() = SearchLists.WorkflowTask.WorkflowTaskSearch.GetIDs(provider, filterData)
+      Dim result As String() = WebApiClient.SearchLists.WorkflowTask.WorkflowTaskSearch.GetIDs(provider, filterData)
 
       ' Returned exactly as GetIDs gave it, with no check here for Nothing or an empty array.
       Return result

@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.ViewForms.WorkflowInbox
 
 #End Region
 
@@ -25,7 +25,7 @@ Namespace ViewForms.WorkflowInbox
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInboxViewFormData
 
-      Dim result As WorkflowInboxViewFormData = ViewForms.WorkflowInbox.WorkflowInboxViewForm.LoadData(provider, recordId)
+      Dim result As WorkflowInboxViewFormData = WebApiClient.ViewForms.WorkflowInbox.WorkflowInboxViewForm.LoadData(provider, recordId)
 
       ' The loaded inbox data is returned as is, with no check here for Nothing.
       Return result

@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.ViewForms.WorkflowInstanceInfo
 
 #End Region
 
@@ -24,7 +24,7 @@ Namespace ViewForms.WorkflowInstanceInfo
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowConfigurationTestParametersViewFormData
 
       ' recordId comes from the base class and is passed on unchanged.
-      Dim result As WorkflowConfigurationTestParametersViewFormData = ViewForms.WorkflowInstanceInfo.WorkflowConfigurationTestParametersViewForm.LoadData(provider, recordId)
+      Dim result As WorkflowConfigurationTestParametersViewFormData = WebApiClient.ViewForms.WorkflowInstanceInfo.WorkflowConfigurationTestParametersViewForm.LoadData(provider, recordId)
 
       ' The loaded form data is returned as is, with no check here for Nothing.
       Return result

@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.ViewForms.WorkflowInstanceInfo
 
 #End Region
 
@@ -23,7 +23,7 @@ Namespace ViewForms.WorkflowInstanceInfo
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstancePageSummaryViewFormData
 
       ' recordId comes from the base class and is passed on unchanged.
-      Dim result As WorkflowInstancePageSummaryViewFormData = ViewForms.WorkflowInstanceInfo.WorkflowInstancePageSummaryViewForm.LoadData(provider, recordId)
+      Dim result As WorkflowInstancePageSummaryViewFormData = WebApiClient.ViewForms.WorkflowInstanceInfo.WorkflowInstancePageSummaryViewForm.LoadData(provider, recordId)
 
       ' The loaded form data is returned as is, with no check here for Nothing.
       Return result

@@ -3,7 +3,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.ViewForms.WorkflowInstanceTrackingRecord
 
 #End Region 'Common Usings
 
@@ -23,7 +23,7 @@ Namespace ViewForms.WorkflowInstanceTrackingRecord
         Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowInstanceTrackingRecordViewFormData
 
             ' recordId comes from the base class and is passed on unchanged.
-            Dim result As WorkflowInstanceTrackingRecordViewFormData = ViewForms.WorkflowInstanceTrackingRecord.WorkflowInstanceTrackingRecordViewForm.LoadData(provider, recordId)
+            Dim result As WorkflowInstanceTrackingRecordViewFormData = WebApiClient.ViewForms.WorkflowInstanceTrackingRecord.WorkflowInstanceTrackingRecordViewForm.LoadData(provider, recordId)
 
             ' The loaded form data is returned as is, with no check here for Nothing.
             Return result

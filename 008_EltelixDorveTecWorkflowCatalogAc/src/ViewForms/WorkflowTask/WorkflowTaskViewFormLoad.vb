@@ -1,7 +1,7 @@
 Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.Workflow.CatalogActivities
 
-Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient
+Imports Eltelix.DorveTec.Workflow.Catalog.WebApiClient.ViewForms.WorkflowTask
 
 Namespace ViewForms.WorkflowTask
 
@@ -21,7 +21,7 @@ Namespace ViewForms.WorkflowTask
     ''' </summary>
     Protected Overrides Function ExecuteDataFormLoad(ByVal context As System.Activities.CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal recordId As String) As WorkflowTaskViewFormData
 
-      Dim result As WorkflowTaskViewFormData = ViewForms.WorkflowTask.WorkflowTaskViewForm.LoadData(provider, recordId)
+      Dim result As WorkflowTaskViewFormData = WebApiClient.ViewForms.WorkflowTask.WorkflowTaskViewForm.LoadData(provider, recordId)
 
       ' The loaded task data is returned as is, with no check here for Nothing.
       Return result

@@ -1,0 +1,123 @@
+Option Strict Off
+
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.XmlTypes.DataForms
+
+Namespace AddForms.FeedAlertInstanceWorkflowTrigger
+
+    ''' <summary>
+    ''' Loads the add form of a workflow trigger on a feed alert instance.
+    ''' The private constructor blocks instances, so every member is shared.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class FeedAlertInstanceWorkflowTriggerAddForm
+
+        Private Shared ReadOnly _specId As System.Guid = New System.Guid("13a72063-db52-4d01-92ee-d36062006447")
+
+        Private Sub New()
+            MyBase.New
+        End Sub
+
+        Public Shared ReadOnly Property SpecId() As System.Guid
+            Get
+                Return _specId
+            End Get
+        End Property
+
+        Public Shared Function CreateLoadRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+        End Function
+
+        ''' <summary>
+        ''' Returns the server's default values. The form has no context record.
+        ''' </summary>
+        Public Overloads Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As FeedAlertInstanceWorkflowTriggerAddFormData
+            Return FeedAlertInstanceWorkflowTriggerAddForm.LoadData(provider, FeedAlertInstanceWorkflowTriggerAddForm.CreateLoadRequest(provider))
+        End Function
+
+        Public Overloads Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest) As FeedAlertInstanceWorkflowTriggerAddFormData
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.GetFormData(Of FeedAlertInstanceWorkflowTriggerAddFormData)(provider, request)
+        End Function
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class FeedAlertInstanceWorkflowTriggerAddFormData
+        Inherits Eltelix.DorveTec.WebAPI.AddFormData
+
+        Private _WORKFLOWID As System.Nullable(Of System.Guid)
+        Private _FEEDALERTINSTANCEID As System.Nullable(Of System.Guid)
+
+        Public Property WORKFLOWID() As System.Nullable(Of System.Guid)
+            Get
+                Return Me._WORKFLOWID
+            End Get
+            Set
+                Me._WORKFLOWID = value
+            End Set
+        End Property
+
+        Public Property FEEDALERTINSTANCEID() As System.Nullable(Of System.Guid)
+            Get
+                Return Me._FEEDALERTINSTANCEID
+            End Get
+            Set
+                Me._FEEDALERTINSTANCEID = value
+            End Set
+        End Property
+
+        Public Sub New()
+            MyBase.New
+        End Sub
+
+        Public Sub New(ByVal dfi As DataFormItem)
+            MyBase.New
+            Me.SetValues(dfi)
+        End Sub
+
+        ''' <summary>
+        ''' Ties this data to FeedAlertInstanceWorkflowTriggerAddForm's spec id, so loads and saves go to that form.
+        ''' </summary>
+        Public Overrides ReadOnly Property DataFormInstanceID() As System.Guid
+            Get
+                Return FeedAlertInstanceWorkflowTriggerAddForm.SpecId
+            End Get
+        End Property
+
+        Public Overrides Function ToDataFormItem() As DataFormItem
+            Return Me.BuildDataFormItemForSave
+        End Function
+
+        ''' <summary>
+        ''' A null item changes nothing. Each field is assigned only when the item holds it.
+        ''' </summary>
+        Friend Overloads Sub SetValues(ByVal dfi As DataFormItem)
+            If (dfi Is Nothing) Then
+                Return
+            End If
+            Dim guidValue As System.Guid
+            guidValue = System.Guid.Empty
+            If dfi.TryGetValueForPropertyAssignment("WORKFLOWID", guidValue) Then
+                Me.WORKFLOWID = guidValue
+            End If
+            guidValue = System.Guid.Empty
+            If dfi.TryGetValueForPropertyAssignment("FEEDALERTINSTANCEID", guidValue) Then
+                Me.FEEDALERTINSTANCEID = guidValue
+            End If
+        End Sub
+
+        Private Function BuildDataFormItemForSave() As DataFormItem
+            Dim dfi As DataFormItem = New DataFormItem
+            Dim objValue As Object = Nothing
+            objValue = Me.WORKFLOWID
+            dfi.SetValueIfNotNull("WORKFLOWID", objValue)
+            objValue = Me.FEEDALERTINSTANCEID
+            dfi.SetValueIfNotNull("FEEDALERTINSTANCEID", objValue)
+            Return dfi
+        End Function
+
+        Public Overrides Sub SetValuesFromDataFormItem(ByVal dataFormItem As DataFormItem)
+            Me.SetValues(dataFormItem)
+        End Sub
+
+    End Class
+End Namespace

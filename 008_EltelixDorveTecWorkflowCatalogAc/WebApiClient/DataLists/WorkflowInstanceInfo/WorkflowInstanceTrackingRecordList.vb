@@ -1,0 +1,74 @@
+Option Strict Off
+
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.XmlTypes.DataForms
+
+Namespace DataLists.WorkflowInstanceInfo
+
+    ''' <summary>
+    ''' Wrapper for the tracking records of one workflow instance.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class WorkflowInstanceTrackingRecordList
+
+        Private Shared ReadOnly _specId As System.Guid = New System.Guid("ac5fe517-85a4-46a5-8e10-aad7c0c46c40")
+
+        Private Shared ReadOnly _rowFactoryDelegate As Eltelix.DorveTec.WebAPI.DataListRowFactoryDelegate(Of WorkflowInstanceTrackingRecordListRow) = AddressOf CreateListRow
+
+        Private Sub New()
+        End Sub
+
+        Public Shared ReadOnly Property SpecId() As System.Guid
+            Get
+                Return _specId
+            End Get
+        End Property
+
+        Private Shared Function CreateListRow(ByVal rowValues() As String) As WorkflowInstanceTrackingRecordListRow
+            Return New WorkflowInstanceTrackingRecordListRow(rowValues)
+        End Function
+
+        Public Shared Function CreateRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest
+            Return Eltelix.DorveTec.WebAPI.DataListServices.CreateDataListLoadRequest(provider, SpecId)
+        End Function
+
+        Public Overloads Shared Function GetRows(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordID As String) As WorkflowInstanceTrackingRecordListRow()
+            If String.IsNullOrEmpty(recordID) Then
+                Throw New ArgumentException("recordID is required for this datalist.", "recordID")
+            End If
+            Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest = WorkflowInstanceTrackingRecordList.CreateRequest(provider)
+            request.ContextRecordID = recordID
+            Return WorkflowInstanceTrackingRecordList.GetRows(provider, request)
+        End Function
+
+        Public Overloads Shared Function GetRows(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataListLoadRequest) As WorkflowInstanceTrackingRecordListRow()
+            Return Eltelix.DorveTec.WebAPI.DataListServices.GetListRows(Of WorkflowInstanceTrackingRecordListRow)(provider, _rowFactoryDelegate, request)
+        End Function
+    End Class
+
+    <System.Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class WorkflowInstanceTrackingRecordListRow
+
+        Private _ID As System.Guid
+
+        Public Sub New()
+            MyBase.New
+        End Sub
+
+        Friend Sub New(ByVal dataListRowValues() As String)
+            MyBase.New
+            Eltelix.DorveTec.WebAPI.DataListServices.ValidateDataListOutputColumnCount(0, dataListRowValues, WorkflowInstanceTrackingRecordList.SpecId)
+            _ID = Eltelix.DorveTec.DataListUtility.DataListStringValueToGuid(dataListRowValues(0))
+        End Sub
+
+        Public Property ID() As System.Guid
+            Get
+                Return _ID
+            End Get
+            Set
+                _ID = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,79 @@
+Option Strict Off
+
+Imports Eltelix.DorveTec.WebAPI
+Imports Eltelix.DorveTec.XmlTypes.DataForms
+
+Namespace ViewForms.WorkflowInstanceInfo
+
+    ''' <summary>
+    ''' Loads the view form of a configuration test's parameters.
+    ''' The private constructor blocks instances, so every member is shared.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class WorkflowConfigurationTestParametersViewForm
+
+        Private Shared ReadOnly _specId As System.Guid = New System.Guid("6b862e12-983f-4b2a-bec4-878377adbbe6")
+
+        Private Sub New()
+            MyBase.New
+        End Sub
+
+        Public Shared ReadOnly Property SpecId() As System.Guid
+            Get
+                Return _specId
+            End Get
+        End Property
+
+        Public Shared Function CreateLoadRequest(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider) As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.CreateDataFormLoadRequest(provider, _specId)
+        End Function
+
+        Public Overloads Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal recordID As String) As WorkflowConfigurationTestParametersViewFormData
+            Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest = WorkflowConfigurationTestParametersViewForm.CreateLoadRequest(provider)
+            request.RecordID = recordID
+            Return WorkflowConfigurationTestParametersViewForm.LoadData(provider, request)
+        End Function
+
+        Public Overloads Shared Function LoadData(ByVal provider As Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal request As Eltelix.DorveTec.WebAPI.ServiceProxy.DataFormLoadRequest) As WorkflowConfigurationTestParametersViewFormData
+            Return Eltelix.DorveTec.WebAPI.DataFormServices.GetFormData(Of WorkflowConfigurationTestParametersViewFormData)(provider, request)
+        End Function
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+    Public NotInheritable Class WorkflowConfigurationTestParametersViewFormData
+        Inherits Eltelix.DorveTec.WebAPI.ViewFormData
+
+
+        Public Sub New()
+            MyBase.New
+        End Sub
+
+        Public Sub New(ByVal dfi As DataFormItem)
+            MyBase.New
+            Me.SetValues(dfi)
+        End Sub
+
+        ''' <summary>
+        ''' Ties this data to WorkflowConfigurationTestParametersViewForm's spec id, so loads and saves go to that form.
+        ''' </summary>
+        Public Overrides ReadOnly Property DataFormInstanceID() As System.Guid
+            Get
+                Return WorkflowConfigurationTestParametersViewForm.SpecId
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' A null item changes nothing. Each field is assigned only when the item holds it.
+        ''' </summary>
+        Friend Overloads Sub SetValues(ByVal dfi As DataFormItem)
+            If (dfi Is Nothing) Then
+                Return
+            End If
+        End Sub
+
+        Public Overrides Sub SetValuesFromDataFormItem(ByVal dataFormItem As DataFormItem)
+            Me.SetValues(dataFormItem)
+        End Sub
+
+    End Class
+End Namespace
