@@ -72,14 +72,14 @@ Public Class Part006Tests
     End Sub
 
     <Fact>
-    Public Sub FunctionalAreaDeleteOperationIsRefusedWithoutAnOperationID()
-        ' Part 001 holds no spec ID for this operation, so the web API refuses to build the request
-        ' and the record stays.
-        Dim id = StandInService.SeedRecord(Guid.NewGuid(), "NAME", "Old area")
+    Public Sub ExportProcessDeleteOperationRemovesTheRecord()
+        Dim operationID = Client.RecordOperations.ExportProcess.ExportProcessDelete.SpecId
+        StandInService.Store.RegisterRecordOperation(operationID, "Delete export {0}?", True)
+        Dim id = StandInService.SeedRecord(Client.ViewForms.ExportProcess.ExportProcessViewForm.SpecId, "NAME", "Old export")
 
-        Assert.Throws(Of ArgumentException)(
-            Sub() StandInService.Run(New RecordOperations.FunctionalArea.FunctionalAreaDeleteOperation With {.RecordId = id}))
-        Assert.NotNull(StandInService.Store.GetRecord(id))
+        StandInService.Run(New RecordOperations.ExportProcess.ExportProcessDeleteOperation With {.RecordId = id})
+        Assert.Contains(StandInService.Store.RecordOperationLog, Function(c) c.RecordOperationID = operationID AndAlso c.RecordID = id)
+        Assert.Null(StandInService.Store.GetRecord(id))
     End Sub
 
     <Fact>

@@ -1,0 +1,36 @@
+#Region "Namespaces"
+
+Imports Eltelix.DorveTec.WebAPI
+
+#End Region
+
+Namespace RecordOperations.ExportDefinition
+	''' <summary>
+	''' Deletes the specified export definition.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+  Public NotInheritable Class ExportDefinitionDelete
+    Private Sub New()
+    End Sub
+
+#Region "SpecId"
+
+    Private Shared _specId As New System.Guid("124935d6-1d4e-40f4-858c-8eb4e683fb4a")
+    Public Shared ReadOnly Property SpecId() As System.Guid
+      Get
+        Return _specId
+      End Get
+    End Property
+
+#End Region
+
+    ''' <summary>
+    ''' Sends no parameters; the request carries SpecId and the record ID only.
+    ''' </summary>
+    Public Shared Sub ExecuteOperation(ByVal provider As DorveTecWebServiceProvider, ByVal recordID As String)
+      Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationPerformRequest = RecordOpServices.CreateRecordOperationPerformRequest(provider, SpecId)
+      request.ID = recordID
+      RecordOpServices.ExecuteOperation(provider, request)
+    End Sub
+  End Class
+End Namespace

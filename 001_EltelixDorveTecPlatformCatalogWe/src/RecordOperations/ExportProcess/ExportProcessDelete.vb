@@ -1,0 +1,36 @@
+#Region "Namespaces"
+
+Imports Eltelix.DorveTec.WebAPI
+
+#End Region
+
+Namespace RecordOperations.ExportProcess
+	''' <summary>
+	''' Deletes an export.
+	''' </summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
+  Public NotInheritable Class ExportProcessDelete
+    Private Sub New()
+    End Sub
+
+#Region "SpecId"
+
+    Private Shared _specId As New System.Guid("5ad5bb5f-90c0-41a1-9f3b-6445a8e69870")
+    Public Shared ReadOnly Property SpecId() As System.Guid
+      Get
+        Return _specId
+      End Get
+    End Property
+
+#End Region
+
+    ''' <summary>
+    ''' Sends no parameters; the request carries SpecId and the record ID only.
+    ''' </summary>
+    Public Shared Sub ExecuteOperation(ByVal provider As DorveTecWebServiceProvider, ByVal recordID As String)
+      Dim request As Eltelix.DorveTec.WebAPI.ServiceProxy.RecordOperationPerformRequest = RecordOpServices.CreateRecordOperationPerformRequest(provider, SpecId)
+      request.ID = recordID
+      RecordOpServices.ExecuteOperation(provider, request)
+    End Sub
+  End Class
+End Namespace
