@@ -111,13 +111,13 @@ Partial Public Structure FuzzyDate
       End While
 
       If c = "y"c AndAlso includeYear AndAlso run >= 2 Then
-        pattern.Append(If(run = 2, "(?<yy>\d{2})", "(?<y>\d{1,4})"))
+        pattern.Append(If(run = 2, "(?<yy>[0-9]{2})", "(?<y>[0-9]{1,4})"))
       ElseIf c = "M"c Then
         Select Case run
           Case 1
-            pattern.Append("(?<M>\d{1,2})")
+            pattern.Append("(?<M>[0-9]{1,2})")
           Case 2
-            pattern.Append("(?<M>\d{2})")
+            pattern.Append("(?<M>[0-9]{2})")
           Case 3
             pattern.Append("(?<MMM>" & NameAlternatives(dtfi.AbbreviatedMonthNames) & ")?")
           Case Else
@@ -126,9 +126,9 @@ Partial Public Structure FuzzyDate
       ElseIf c = "d"c Then
         Select Case run
           Case 1
-            pattern.Append("(?<d>\d{1,2})")
+            pattern.Append("(?<d>[0-9]{1,2})")
           Case 2
-            pattern.Append("(?<d>\d{2})")
+            pattern.Append("(?<d>[0-9]{2})")
           Case 3
             pattern.Append("(?:" & NameAlternatives(dtfi.AbbreviatedDayNames) & ")?")
           Case Else

@@ -17,6 +17,7 @@ Partial Public Structure HourMinute
   Public Shared Function TryParse(ByVal s As String, ByVal provider As IFormatProvider, ByRef result As HourMinute) As Boolean
     Dim dtfi As System.Globalization.DateTimeFormatInfo
     Dim parsed As DateTime
+    Dim hhmm As Integer
 
     If s Is Nothing Then
       Return False
@@ -27,9 +28,9 @@ Partial Public Structure HourMinute
       Return True
     End If
 
-    If s.Length = 4 AndAlso Char.IsDigit(s.Chars(0)) AndAlso Char.IsDigit(s.Chars(1)) AndAlso Char.IsDigit(s.Chars(2)) AndAlso Char.IsDigit(s.Chars(3)) Then
-      Dim hour As Integer = Integer.Parse(s.Substring(0, 2))
-      Dim minute As Integer = Integer.Parse(s.Substring(2, 2))
+    If s.Length = 4 AndAlso Integer.TryParse(s, System.Globalization.NumberStyles.None, System.Globalization.CultureInfo.InvariantCulture, hhmm) Then
+      Dim hour As Integer = hhmm \ 100
+      Dim minute As Integer = hhmm Mod 100
       If Not IsValidHour(hour) OrElse Not IsValidMinute(minute) Then
         Return False
       End If

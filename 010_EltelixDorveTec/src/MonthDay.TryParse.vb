@@ -42,7 +42,7 @@ Partial Public Structure MonthDay
         Return False
       End If
       For Each c As Char In s
-        If Not Char.IsDigit(c) Then
+        If c < "0"c OrElse c > "9"c Then
           Return False
         End If
       Next

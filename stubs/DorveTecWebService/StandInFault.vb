@@ -27,12 +27,6 @@ Public Class StandInFault
         _dataFormErrorCode = dataFormErrorCode
     End Sub
 
-    Public ReadOnly Property ErrorCode() As ServiceErrorCode
-        Get
-            Return _errorCode
-        End Get
-    End Property
-
     ''' <summary>
     ''' Builds the ResponseErrorHeader that goes back with the fault.
     ''' </summary>

@@ -24,14 +24,12 @@ Public NotInheritable Class StandInServer
     Private ReadOnly _listener As New HttpListener()
     Private ReadOnly _store As New StandInStore()
     Private ReadOnly _operations As StandInOperations
-    Private ReadOnly _port As Integer
     Private ReadOnly _url As String
 
     Private Sub New(ByVal port As Integer, ByVal dataFile As String)
         _store.LoadDataFile(dataFile)
         _operations = New StandInOperations(_store)
-        _port = If(port = 0, FreeLoopbackPort(), port)
-        _url = String.Format("http://127.0.0.1:{0}/", _port)
+        _url = String.Format("http://127.0.0.1:{0}/", If(port = 0, FreeLoopbackPort(), port))
         _listener.Prefixes.Add(_url)
     End Sub
 
@@ -56,12 +54,6 @@ Public NotInheritable Class StandInServer
     Public ReadOnly Property Url As String
         Get
             Return _url
-        End Get
-    End Property
-
-    Public ReadOnly Property Port As Integer
-        Get
-            Return _port
         End Get
     End Property
 

@@ -171,11 +171,11 @@ Public NotInheritable Class StandInStore
         End SyncLock
     End Sub
 
-    ''' <summary>The database names, all of them or those of one hosted site.</summary>
+    ''' <summary>The database names, all of them (no site, or Guid.Empty) or those of one hosted site.</summary>
     Public Function GetDatabaseNames(Optional ByVal siteInfoID As Nullable(Of Guid) = Nothing) As String()
         SyncLock _lock
             Return (From db In _databases
-                    Where Not siteInfoID.HasValue OrElse Nullable.Equals(db.SiteInfoID, siteInfoID)
+                    Where Not siteInfoID.HasValue OrElse siteInfoID.Value = Guid.Empty OrElse Nullable.Equals(db.SiteInfoID, siteInfoID)
                     Select db.Name).ToArray()
         End SyncLock
     End Function

@@ -117,7 +117,7 @@ Namespace System.Activities
         Public Sub New()
         End Sub
 
-        Public Sub New(variable As Variable(Of T))
+        Private Sub New(variable As Variable(Of T))
             _variable = variable
         End Sub
 
@@ -171,7 +171,7 @@ Namespace System.Activities
         Public Sub New()
         End Sub
 
-        Public Sub New(variable As Variable(Of T))
+        Private Sub New(variable As Variable(Of T))
             _variable = variable
         End Sub
 
@@ -186,8 +186,9 @@ Namespace System.Activities
             If _variable IsNot Nothing Then _variable.Value = value
         End Sub
 
-        ''' <summary>The value carries through from the host or the bound variable.</summary>
+        ''' <summary>Unbound, it starts at its type's default; bound, Get reads the variable.</summary>
         Friend Overrides Sub BeforeExecute(owner As ActivityInstance)
+            _value = Nothing
         End Sub
 
         Friend Overrides Function GetValue() As Object
@@ -226,9 +227,6 @@ Namespace System.Activities
     <AttributeUsage(AttributeTargets.Property, AllowMultiple:=True)>
     Public NotInheritable Class OverloadGroupAttribute
         Inherits Attribute
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(groupName As String)
             Me.GroupName = groupName

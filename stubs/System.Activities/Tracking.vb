@@ -13,12 +13,6 @@ Namespace System.Activities.Tracking
 
         Public Property Level As TraceLevel
 
-        ''' <summary>The run that emitted the record.</summary>
-        Public Property InstanceId As Guid
-
-        ''' <summary>When the record was emitted (UTC).</summary>
-        Public Property EventTime As DateTime
-
     End Class
 
     Public Class CustomTrackingRecord

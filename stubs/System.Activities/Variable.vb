@@ -23,10 +23,6 @@ Namespace System.Activities
         Public Sub New()
         End Sub
 
-        Public Sub New(name As String)
-            Me.Name = name
-        End Sub
-
         ''' <summary>Evaluated each time the scope starts; Nothing gives default(T).</summary>
         Public Property [Default] As Activity(Of T)
 
@@ -63,10 +59,6 @@ Namespace System.Activities
         Friend Value As T
 
         Public Sub New()
-        End Sub
-
-        Public Sub New(name As String)
-            Me.Name = name
         End Sub
 
         Public Function [Get](context As ActivityContext) As T

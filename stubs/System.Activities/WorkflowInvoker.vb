@@ -62,17 +62,9 @@ Namespace System.Activities
             Return New WorkflowInvoker(workflow).Invoke()
         End Function
 
-        Public Shared Function Invoke(workflow As Activity, inputs As IDictionary(Of String, Object)) As IDictionary(Of String, Object)
-            Return New WorkflowInvoker(workflow).Invoke(inputs)
-        End Function
-
-        Public Shared Function Invoke(Of TResult)(workflow As Activity(Of TResult)) As TResult
-            Return Invoke(workflow, New Dictionary(Of String, Object))
-        End Function
-
         ''' <summary>Runs the activity and gives back its Result.</summary>
-        Public Shared Function Invoke(Of TResult)(workflow As Activity(Of TResult), inputs As IDictionary(Of String, Object)) As TResult
-            Dim outputs = New WorkflowInvoker(workflow).Invoke(inputs)
+        Public Shared Function Invoke(Of TResult)(workflow As Activity(Of TResult)) As TResult
+            Dim outputs = New WorkflowInvoker(workflow).Invoke()
             Return DirectCast(outputs("Result"), TResult)
         End Function
 

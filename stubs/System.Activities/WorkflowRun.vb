@@ -42,8 +42,6 @@ Namespace System.Activities
         End Function
 
         Friend Sub Track(record As TrackingRecord)
-            record.InstanceId = InstanceId
-            record.EventTime = DateTime.UtcNow
             For Each extension In _extensions
                 Dim participant = TryCast(extension, TrackingParticipant)
                 If participant IsNot Nothing Then participant.Track(record, TimeSpan.FromSeconds(30))

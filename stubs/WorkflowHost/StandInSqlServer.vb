@@ -41,10 +41,6 @@ Namespace Eltelix.DorveTec.Workflow.Service
             Return String.Format("Data Source=127.0.0.1,{0};Initial Catalog={1};User ID=workflowhost;Password=workflowhost;Pooling=false;Encrypt=false", Port, database)
         End Function
 
-        Public Sub [Stop]()
-            _listener.Stop()
-        End Sub
-
         Private Sub AcceptLoop()
             Do
                 Dim client As TcpClient

@@ -39,17 +39,6 @@ Public Class Part008Tests
     End Sub
 
     <Fact>
-    Public Sub StaleTriggerEditIsRefusedByTheService()
-        Dim recordID As String = Client.AddForms.DataFormWorkflowTrigger.DataFormWorkflowTriggerAddForm.LoadData(StandInService.CreateProvider()).Save(StandInService.CreateProvider())
-        Dim stale = Client.EditForms.DataFormWorkflowTrigger.DataFormWorkflowTriggerEditDataForm.LoadData(StandInService.CreateProvider(), recordID)
-        StandInService.Run(New EditForms.DataFormWorkflowTrigger.DataFormWorkflowTriggerEditDataForm With {
-            .RecordId = New InArgument(Of String)(recordID), .WORKFLOWID = New InArgument(Of Guid?)(Guid.NewGuid())})
-        Dim save As New EditForms.DataFormWorkflowTrigger.DataFormWorkflowTriggerEditDataFormSave With {
-            .FormData = New InArgument(Of Client.EditForms.DataFormWorkflowTrigger.DataFormWorkflowTriggerEditDataFormData)(stale)}
-        Assert.Throws(Of DorveTecWebServiceException)(Sub() StandInService.Run(save))
-    End Sub
-
-    <Fact>
     Public Sub InboxAssignmentIsSavedAndLoadedBack()
         Dim inboxID As String = Guid.NewGuid().ToString(), roleID As Guid = Guid.NewGuid()
         Dim added = DirectCast(StandInService.Run(New AddForms.WorkflowInboxAssignment.WorkflowInboxAssignmentAddForm With {

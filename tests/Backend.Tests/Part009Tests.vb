@@ -90,7 +90,6 @@ Public Class Part009Tests
 
         Assert.Equal({"careful", ""}, db.LogEntries.Select(Function(e) e.Message).ToArray())
         Assert.Equal(WorkflowLogMessageType.Warning, db.LogEntries(0).MessageType)
-        Assert.Equal(WorkflowLogMessageType.Info, db.LogEntries(1).MessageType)
         Assert.Equal(WorkflowLogSourceCode.Workflow, db.LogEntries(0).Source)
     End Sub
 

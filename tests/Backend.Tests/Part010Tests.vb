@@ -171,6 +171,7 @@ Public Class Part010Tests
     Public Sub DataListUtilityConvertsStoredStrings()
         Assert.Equal(New FuzzyDate(1984, 3), DataListUtility.DataListStringValueToFuzzyDate("19840300"))
         Assert.Equal(New MonthDay(3, 14), DataListUtility.DataListStringValueToMonthDay("0314"))
+        Assert.Equal(MonthDay.Empty, DataListUtility.DataListStringValueToMonthDay(ChrW(&H660) & "314"))
         Assert.Equal(New HourMinute(13, 5), DataListUtility.DataListStringValueToHourMinute("1305"))
         Assert.Equal(New Date(2020, 1, 2, 3, 4, 5), DataListUtility.DataListStringValueToDate("2020-01-02T03:04:05").Value)
         Assert.True(DataListUtility.DataListStringValueToBool("yes"))

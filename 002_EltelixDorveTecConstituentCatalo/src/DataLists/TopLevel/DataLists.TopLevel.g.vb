@@ -233,4 +233,40 @@ Namespace DataLists.TopLevel
         End Sub
     End Class
     
+#If False Then ' ConstituentProfileDashboardNameFormatsDatalistLoad is built from ConstituentProfileDashboardNameFormatsDatalist.vb
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0"),  _
+     Global.System.ComponentModel.Designer(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoadDesigner)),  _
+     Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.datalistspecToolbox.png", "ConstituentProfileDashboardNameFormatsDatalist (Load)")>  _
+    Public NotInheritable Class ConstituentProfileDashboardNameFormatsDatalistLoad
+        Inherits Global.Eltelix.DorveTec.Workflow.CatalogActivities.DataListLoad(Of Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalistRow)
+        
+        Public Property FilterData As Global.System.Activities.InArgument(Of Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalistFilterData)
+        
+        Protected Overrides Function GetDataListRows(ByVal provider As Global.Eltelix.DorveTec.WebAPI.DorveTecWebServiceProvider, ByVal activityContext As Global.System.Activities.CodeActivityContext) As Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalistRow()
+            Dim filterData As Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalistFilterData = Me.FilterData.Get(activityContext)
+            Dim rows As Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalistRow() = Global.Eltelix.DorveTec.Constituent.Catalog.WebApiClient.DataLists.TopLevel.ConstituentProfileDashboardNameFormatsDatalist.GetRows(provider, filterData)
+            Return rows
+        End Function
+        
+        Public Overrides ReadOnly Property CatalogSpecName As String
+            Get
+                Return "Constituent Profile Dashboard Name Formats Datalist"
+            End Get
+        End Property
+        
+        Public Overrides ReadOnly Property CatalogSpecDescription As String
+            Get
+                Return "This datalist returns a constituent's name formats that are used by the constituent profile d"& _ 
+                    "ashboard."
+            End Get
+        End Property
+        
+        Public Overrides ReadOnly Property CatalogSpecContextRecordType As String
+            Get
+                Return ""
+            End Get
+        End Property
+    End Class
+#End If
+    
 End Namespace

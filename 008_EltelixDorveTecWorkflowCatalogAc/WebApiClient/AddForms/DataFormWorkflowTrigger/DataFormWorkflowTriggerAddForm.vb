@@ -69,11 +69,6 @@ Namespace AddForms.DataFormWorkflowTrigger
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to DataFormWorkflowTriggerAddForm's spec id, so loads and saves go to that form.
         ''' </summary>

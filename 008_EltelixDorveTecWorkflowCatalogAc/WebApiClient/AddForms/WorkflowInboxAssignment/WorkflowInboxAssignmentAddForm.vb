@@ -82,11 +82,6 @@ Namespace AddForms.WorkflowInboxAssignment
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowInboxAssignmentAddForm's spec id, so loads and saves go to that form.
         ''' </summary>

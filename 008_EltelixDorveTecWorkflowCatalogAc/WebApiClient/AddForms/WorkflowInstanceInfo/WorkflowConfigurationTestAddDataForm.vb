@@ -79,11 +79,6 @@ Namespace AddForms.WorkflowInstanceInfo
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowConfigurationTestAddDataForm's spec id, so loads and saves go to that form.
         ''' </summary>

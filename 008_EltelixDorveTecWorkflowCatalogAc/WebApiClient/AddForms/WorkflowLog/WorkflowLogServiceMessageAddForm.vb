@@ -79,11 +79,6 @@ Namespace AddForms.WorkflowLog
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowLogServiceMessageAddForm's spec id, so loads and saves go to that form.
         ''' </summary>

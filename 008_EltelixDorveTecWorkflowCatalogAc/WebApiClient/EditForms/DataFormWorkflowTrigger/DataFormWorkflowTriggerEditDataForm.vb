@@ -68,11 +68,6 @@ Namespace EditForms.DataFormWorkflowTrigger
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to DataFormWorkflowTriggerEditDataForm's spec id, so loads and saves go to that form.
         ''' </summary>

@@ -68,11 +68,6 @@ Namespace EditForms.FeedAlertInstanceWorkflowTrigger
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to FeedAlertInstanceWorkflowTriggerEditDataForm's spec id, so loads and saves go to that form.
         ''' </summary>

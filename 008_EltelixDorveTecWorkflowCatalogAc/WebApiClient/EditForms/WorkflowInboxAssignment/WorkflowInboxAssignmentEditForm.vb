@@ -88,11 +88,6 @@ Namespace EditForms.WorkflowInboxAssignment
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowInboxAssignmentEditForm's spec id, so loads and saves go to that form.
         ''' </summary>

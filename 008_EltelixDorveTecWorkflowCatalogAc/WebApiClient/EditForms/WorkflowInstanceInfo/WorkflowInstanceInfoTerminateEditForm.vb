@@ -58,11 +58,6 @@ Namespace EditForms.WorkflowInstanceInfo
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowInstanceInfoTerminateEditForm's spec id, so loads and saves go to that form.
         ''' </summary>

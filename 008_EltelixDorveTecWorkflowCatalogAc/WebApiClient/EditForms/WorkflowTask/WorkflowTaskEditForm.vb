@@ -138,11 +138,6 @@ Namespace EditForms.WorkflowTask
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowTaskEditForm's spec id, so loads and saves go to that form.
         ''' </summary>

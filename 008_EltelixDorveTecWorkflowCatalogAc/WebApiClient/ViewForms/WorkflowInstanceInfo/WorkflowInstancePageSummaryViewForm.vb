@@ -48,11 +48,6 @@ Namespace ViewForms.WorkflowInstanceInfo
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowInstancePageSummaryViewForm's spec id, so loads and saves go to that form.
         ''' </summary>

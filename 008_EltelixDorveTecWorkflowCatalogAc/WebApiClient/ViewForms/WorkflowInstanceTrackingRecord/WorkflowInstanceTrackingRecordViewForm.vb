@@ -48,11 +48,6 @@ Namespace ViewForms.WorkflowInstanceTrackingRecord
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowInstanceTrackingRecordViewForm's spec id, so loads and saves go to that form.
         ''' </summary>

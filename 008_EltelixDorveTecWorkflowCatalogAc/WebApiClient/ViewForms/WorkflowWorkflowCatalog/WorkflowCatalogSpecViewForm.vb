@@ -48,11 +48,6 @@ Namespace ViewForms.WorkflowWorkflowCatalog
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal dfi As DataFormItem)
-            MyBase.New
-            Me.SetValues(dfi)
-        End Sub
-
         ''' <summary>
         ''' Ties this data to WorkflowCatalogSpecViewForm's spec id, so loads and saves go to that form.
         ''' </summary>
