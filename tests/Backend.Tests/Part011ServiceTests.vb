@@ -100,7 +100,7 @@ Public Class Part011ServiceTests
         Dim red = CodeTableServices.Add(provider, tableID, "Red")
         CodeTableServices.Add(provider, tableID, "Blue", False)
         Assert.Equal(New String() {"Red"}, CodeTableServices.GetList(provider, tableName, CodeTableEntryIncludeOption.IncludeActiveOnly).Select(Function(e) e.Description))
-        Assert.Equal(2, CodeTableServices.GetList(provider, tableName, CodeTableEntryIncludeOption.IncludeActiveAndInactive).Length)
+        Assert.Equal(2, CodeTableServices.GetList(provider, tableName).Length)
         Assert.Equal(red, CodeTableServices.GetID(provider, tableName, "Red"))
 
         CodeTableServices.Update(provider, tableID, red, "Crimson")
