@@ -116,6 +116,7 @@ Public NotInheritable Class BusinessActivityWithErrorHandling
         ' the inner activity's name.
         outerActivity.DisplayName = Activity.DisplayName
         outerActivity.DetailLevel = Me.DetailLevel
+        outerActivity.Description = Me.Description
 
         'copy parameters
         outerActivity.StartMessage = New InArgument(Of String)(Function(ctx) Me.StartMessage.Get(ctx))

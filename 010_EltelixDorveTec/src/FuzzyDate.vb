@@ -709,7 +709,7 @@ Partial Public Structure FuzzyDate
 
     ' Reads the element text in storage form, the same form WriteXml writes. "00000000" or an
     ' empty element gives Empty.
-    Dim parsedDate As FuzzyDate = Parse(reader.ReadString(), FuzzyDateStyle.StorageFormat)
+    Dim parsedDate As FuzzyDate = Parse(reader.ReadElementContentAsString(), FuzzyDateStyle.StorageFormat)
     ' The parts are copied one by one into this instance.
     _year = parsedDate._year
     _month = parsedDate._month

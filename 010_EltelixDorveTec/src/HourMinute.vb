@@ -463,7 +463,7 @@ Partial Public Structure HourMinute
       Throw New ArgumentNullException("reader")
     End If
 
-    hm = HourMinute.Parse(reader.ReadString)
+    hm = HourMinute.Parse(reader.ReadElementContentAsString)
 
     ' All three fields are copied so that the HasValue state follows the parsed text.
     Me._hour = hm._hour

@@ -602,7 +602,7 @@ Partial Public Structure MonthDay
 
     ' The element text may be in display or storage format, because Parse tries both. The fields
     ' are then copied into this instance, since deserialization fills the value in place.
-    m = MonthDay.Parse(reader.ReadString)
+    m = MonthDay.Parse(reader.ReadElementContentAsString)
 
     Me._month = m._month
     Me._day = m._day

@@ -458,7 +458,7 @@ Public Structure YearValue
         End If
         ' The element text is stored as parsed, without the constructor. "0000" from WriteXml
         ' therefore reads back as Empty, and non-numeric text throws FormatException.
-        Me._value = Integer.Parse(reader.ReadString())
+        Me._value = Integer.Parse(reader.ReadElementContentAsString())
     End Sub
 
     ''' <summary>

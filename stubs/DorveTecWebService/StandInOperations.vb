@@ -19,6 +19,8 @@ Public NotInheritable Class StandInOperations
 
     Public Function SessionStart(ByVal request As SessionStartRequest) As SessionStartReply
         Dim reply As New SessionStartReply()
+        ' The session the request names (the provider's current key) is ended first, without saving settings.
+        _store.EndSession(request.ClientAppInfo.SessionKey)
         reply.SessionKey = _store.StartSession(request.ClientAppInfo.REDatabaseToUse)
         Return reply
     End Function

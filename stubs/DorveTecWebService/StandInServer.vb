@@ -25,6 +25,8 @@ Public NotInheritable Class StandInServer
     Private ReadOnly _store As New StandInStore()
     Private ReadOnly _operations As StandInOperations
     Private ReadOnly _url As String
+    ' Set by Stop: Mono's listener stays IsListening after Close.
+    Private _stopping As Boolean
 
     Private Sub New(ByVal port As Integer, ByVal dataFile As String)
         _store.LoadDataFile(dataFile)
@@ -64,6 +66,7 @@ Public NotInheritable Class StandInServer
     End Property
 
     Public Sub [Stop]()
+        _stopping = True
         _listener.Close()
     End Sub
 
@@ -76,11 +79,11 @@ Public NotInheritable Class StandInServer
     End Function
 
     Private Sub Listen()
-        While _listener.IsListening
+        While Not _stopping
             Dim context As HttpListenerContext
             Try
                 context = _listener.GetContext()
-            Catch ex As Exception When Not _listener.IsListening
+            Catch ex As Exception When _stopping
                 Return
             End Try
             ThreadPool.QueueUserWorkItem(Sub(state) Answer(DirectCast(state, HttpListenerContext)), context)

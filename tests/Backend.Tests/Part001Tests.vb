@@ -35,6 +35,19 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub EditFormWithSpecFileSavesAndLoadsBack()
+        Dim id As String = StandInService.SeedRecord(EditForms.BatchNumberingScheme.BatchNumberingSchemeEditForm.SpecId, "NAME", "Yearly", "STARTSEQUENCE", 1)
+        Dim provider = StandInService.CreateProvider()
+        Dim scheme = EditForms.BatchNumberingScheme.BatchNumberingSchemeEditForm.LoadData(provider, id)
+        scheme.STARTSEQUENCE = 500
+        scheme.Save(provider)
+
+        Dim saved = EditForms.BatchNumberingScheme.BatchNumberingSchemeEditForm.LoadData(provider, id)
+        Assert.Equal("Yearly", saved.NAME)
+        Assert.Equal(500, saved.STARTSEQUENCE)
+    End Sub
+
+    <Fact>
     Public Sub ViewFormLoadsItsRecord()
         Dim id As String = StandInService.SeedRecord(ViewForms.KPI.KPIViewForm.SpecId, "DESCRIPTION", "Retention rate", "INSTALLED", True)
 

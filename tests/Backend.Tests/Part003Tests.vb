@@ -83,8 +83,8 @@ Public Class Part003Tests
 
     <Fact>
     Public Sub CodeTableWrapperGetsTheIDOfAnAddedEntry()
-        ' No 003 wrapper holds its table's ID, so the entry is added by that ID through the 011
-        ' helper; the wrapper reaches the table by its database name.
+        ' The entry is added under a table ID of the test's own through the 011 helper; the
+        ' wrapper reaches the table by its database name.
         Dim tableID = Guid.NewGuid()
         StandInService.Store.RegisterCodeTable(tableID, CodeTables.Ethnicity.DBTableName)
         Dim provider = StandInService.CreateProvider()
@@ -93,6 +93,18 @@ Public Class Part003Tests
 
         Assert.Equal(entryID, CodeTables.Ethnicity.GetId(provider, description))
         Assert.Contains(CodeTables.Ethnicity.GetList(provider), Function(e) e.Description = description)
+    End Sub
+
+    <Fact>
+    Public Sub CodeTableWrapperAddsRenamesAndDeletesAnEntry()
+        StandInService.Store.RegisterCodeTable(CodeTables.AddressType.CodeTableId, CodeTables.AddressType.DBTableName)
+        Dim provider = StandInService.CreateProvider()
+        Dim entryID As Guid = CodeTables.AddressType.Add(provider, "Holiday")
+
+        CodeTables.AddressType.Update(provider, entryID, "Seasonal")
+        Assert.Equal("Seasonal", CodeTables.AddressType.GetDescription(provider, entryID))
+        CodeTables.AddressType.Delete(provider, entryID)
+        Assert.DoesNotContain(CodeTables.AddressType.GetList(provider), Function(e) e.EntryID = entryID)
     End Sub
 
     <Fact>

@@ -33,6 +33,44 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub DataFormItemWithSByteFieldRoundTripsThroughXml()
+        Dim item As New DataFormItem()
+        item.SetValue("OFFSET", CSByte(-5))
+
+        Dim back As DataFormItem = DataFormItem.CreateFromXml(item.ToXml())
+
+        Assert.Equal(CSByte(-5), back.Values("OFFSET").Value)
+    End Sub
+
+    <Fact>
+    Public Sub CollectionFieldXmlReadsBackThroughParse()
+        Dim field As New FormField With {.FieldID = "ADDRESSES", .Item = New CollectionFieldDescriptor With {
+            .Serialization = SerializationMode.Attribute, .Fields = {
+                New FormField With {.FieldID = "STREET"},
+                New FormField With {.FieldID = "ISPRIMARY", .DataType = FormFieldDataType.Boolean},
+                New FormField With {.FieldID = "SINCE", .DataType = FormFieldDataType.Date}}}}
+        Dim first As New DataFormItem()
+        first.SetValue("STREET", "1 High St")
+        first.SetValue("ISPRIMARY", True)
+        first.SetValue("SINCE", New Date(2001, 2, 3))
+        Dim second As New DataFormItem()
+        second.SetValue("STREET", "9 Low Rd")
+        second.SetValue("ISPRIMARY", False)
+        second.SetValue("SINCE", New Date(2010, 11, 12))
+
+        Dim xml = New DataFormItemArrayValue({first, second}).ToCollectionFieldXml(field)
+        Dim rows = DataFormItemArrayValue.Parse(xml, {field}).Items
+
+        Assert.Equal(2, rows.Length)
+        Assert.Equal("1 High St", rows(0).Values("STREET").Value)
+        Assert.Equal(True, rows(0).Values("ISPRIMARY").Value)
+        Assert.Equal(New Date(2001, 2, 3), rows(0).Values("SINCE").Value)
+        Assert.Equal("9 Low Rd", rows(1).Values("STREET").Value)
+        Assert.Equal(False, rows(1).Values("ISPRIMARY").Value)
+        Assert.Equal(New Date(2010, 11, 12), rows(1).Values("SINCE").Value)
+    End Sub
+
+    <Fact>
     Public Sub MalformedDataFormItemXmlIsRefused()
         Assert.ThrowsAny(Of InvalidOperationException)(Function() DataFormItem.CreateFromXml("<DataFormItem xmlns=""bb_dorvetec_dataforms""><Values>"))
     End Sub

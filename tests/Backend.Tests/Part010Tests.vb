@@ -113,6 +113,28 @@ Public Class Part010Tests
         Assert.Equal("'1700' is not a valid year.", ex.Message)
     End Sub
 
+    Public Class DateValuesHolder
+        Public Born As FuzzyDate
+        Public A As String
+        Public Birthday As MonthDay
+        Public B As String
+        Public Opens As HourMinute
+        Public C As String
+        Public Year As YearValue
+        Public D As String
+    End Class
+
+    <Fact>
+    Public Sub DateValuesXmlRoundTripKeepsTheMembersThatFollow()
+        Dim holder As New DateValuesHolder() With {.Born = New FuzzyDate(1971, 4), .A = "a", .Birthday = New MonthDay(3, 14), .B = "b", .Opens = New HourMinute(13, 5), .C = "c", .Year = YearValue.Parse("1984"), .D = "d"}
+        Dim serializer As New Serialization.XmlSerializer(GetType(DateValuesHolder))
+        Dim sw As New StringWriter()
+        serializer.Serialize(sw, holder)
+
+        Dim back As DateValuesHolder = CType(serializer.Deserialize(New StringReader(sw.ToString())), DateValuesHolder)
+        Assert.Equal({"19710400", "a", "0314", "b", "1305", "c", "1984", "d"}, {back.Born.ToStorageString(), back.A, back.Birthday.ToStorageString(), back.B, back.Opens.ToStorageString(), back.C, back.Year.ToString(), back.D})
+    End Sub
+
     <Fact>
     Public Sub PhoneFormatHelperAppliesMaskAndKeepsExtension()
         Assert.Equal("(555) 123-4567 x12", PhoneFormatHelper.FormatPhoneNumber("555.123.4567 x12", PhoneFormatCode.Format1))

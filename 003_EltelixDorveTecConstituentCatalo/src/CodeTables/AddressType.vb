@@ -13,7 +13,7 @@ Public NotInheritable Class AddressType
     ''' GetDescription, GetId and GetList. Both must name the same table, or reads will not reflect
     ''' the writes made here.
     ''' </summary>
-    Private Shared _codeTableId As Guid
+    Private Shared _codeTableId As Guid = New Guid("246D5072-B479-11DE-9ECF-052C5DE7001E")
     Public Shared ReadOnly Property CodeTableId() As Guid
         Get
             Return _codeTableId

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("64e834f8-a281-11de-9ecf-17942e682001")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("4BF7C0A2-C26E-445D-AC8D-5E85B6005B4D")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

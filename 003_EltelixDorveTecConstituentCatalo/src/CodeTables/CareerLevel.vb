@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("319A0B7A-D18F-4d4c-B479-D1FE21911379")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

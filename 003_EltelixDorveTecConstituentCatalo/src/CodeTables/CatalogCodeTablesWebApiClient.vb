@@ -22,7 +22,7 @@ Namespace CodeTables
       ''' Backing value for CodeTableId. Being Shared, one value serves every caller of this type in
       ''' the process.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("7cfa63a3-cd52-432c-ac6d-32c164a51513")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -200,7 +200,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Shared backing value for CodeTableId, read by Add, Delete and Update.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("0C5E0D7A-C441-479f-84CD-CAFFA8914299")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -375,7 +375,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Read through CodeTableId by every write method of this type.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("7BD9055C-FD98-11DD-9517-148156D89593")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -547,7 +547,7 @@ Namespace CodeTables
       ''' <summary>
       ''' One Shared value for all callers; CodeTableId returns it to the write methods.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("0A7C3B31-6BF9-46EC-9A0A-AC63B05A7D7D")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -719,7 +719,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Shared backing value behind CodeTableId, used by Add, Delete and Update.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("c39f55a6-fc99-4a17-a2fe-63865a1271ab")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -892,7 +892,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Single Shared value per process, read through CodeTableId by the write methods.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("806810B1-91EF-40cf-9D7B-6BC9C2099609")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -1064,7 +1064,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Shared backing value for CodeTableId, the key for Add, Delete and Update.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("E7A0EFF2-12B7-4BBE-9524-9F05403AD08C")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -1235,7 +1235,7 @@ Namespace CodeTables
       ''' <summary>
       ''' Shared value behind CodeTableId, read by every write method here.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("0BE4C3A9-2C0F-461e-BCAB-A767D5B252F8")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>
@@ -1406,7 +1406,7 @@ Namespace CodeTables
       ''' <summary>
       ''' One Shared value for all callers, read through CodeTableId.
       ''' </summary>
-      Private Shared _codeTableId As Guid
+      Private Shared _codeTableId As Guid = New Guid("D6A28A9D-4BAE-4dde-B326-AFEE0B72649C")
       ''' <summary>
       ''' Gets the Catalog Code Table Xml identifier.
       ''' </summary>

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("FB77B4EE-0AC1-45f3-AB36-CC715FDF80B1")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("C2DAB04C-7240-4000-B92F-BF632940D2E1")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("DC44C8CE-68AE-46ff-B512-CEA78130852C")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

@@ -23,7 +23,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("CA6AA5E5-01CD-4623-AF02-B01765A7C104")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

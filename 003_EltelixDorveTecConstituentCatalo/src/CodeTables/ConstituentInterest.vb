@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the list by this Guid, while GetDescription, GetId and
         ''' GetList name it by DBTableName. Both must refer to the same list.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("DD47EE17-796E-4be8-8A23-6E8111AA17DA")
 
 
         Public Shared ReadOnly Property CodeTableId() As System.Guid

@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete all name the table by this value, read through CodeTableId. The
         ''' lookups use DBTableName instead.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("d7fadac8-f67d-48a1-b6f3-37236dae5b7b")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

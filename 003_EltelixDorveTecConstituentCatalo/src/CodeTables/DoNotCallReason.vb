@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete identify the table by this value through CodeTableId, while the
         ''' lookups use DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("3DE6020C-98E7-4da0-8BC1-A83724E41060")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

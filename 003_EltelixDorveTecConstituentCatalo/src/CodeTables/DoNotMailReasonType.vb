@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the table by this value via CodeTableId. GetDescription,
         ''' GetId and GetList use DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("3b3086b0-0a1a-4f07-bf15-8d878d6c9315")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

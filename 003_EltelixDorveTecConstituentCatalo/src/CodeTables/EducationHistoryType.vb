@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the table by this value, read through CodeTableId.
         ''' GetDescription, GetId and GetList use DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("53C8EBFE-BC40-4081-8108-4CEBE4944FF1")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

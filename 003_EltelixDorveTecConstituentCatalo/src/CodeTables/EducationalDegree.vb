@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the table by this value, read through CodeTableId. Lookups
         ''' go by DBTableName instead.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("8CA1EFE2-0AAD-400C-95EE-38DFEA9EC8D1")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

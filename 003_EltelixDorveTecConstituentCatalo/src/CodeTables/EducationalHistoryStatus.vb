@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete identify the table by this value through CodeTableId, while the
         ''' lookups use DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("9B0C86DF-C33C-4E30-9E18-F0210E5C16B4")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

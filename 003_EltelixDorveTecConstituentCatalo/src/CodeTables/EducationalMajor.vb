@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete name the table by this value via CodeTableId. The lookups go by
         ''' DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("3AEDCE81-008E-45de-B678-A0FC959A5424")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

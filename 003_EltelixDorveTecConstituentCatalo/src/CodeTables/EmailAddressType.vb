@@ -22,7 +22,7 @@ Namespace CodeTables
         ''' Add, Update and Delete identify the table by this value through CodeTableId, while the
         ''' lookups use DBTableName.
         ''' </summary>
-        Private Shared _codeTableId As Guid
+        Private Shared _codeTableId As Guid = New Guid("9EA36691-DB88-411d-A645-8F184126BD4F")
 
         ''' <summary>
         ''' Do not allow this class to be instantiated, all members should be shared.

@@ -14,7 +14,7 @@ Public NotInheritable Class Ethnicity
 #Region " Types "
 #End Region
 
-    Private Shared _codeTableId As System.Guid
+    Private Shared _codeTableId As System.Guid = New Guid("C62EE051-E7BD-4aa7-AA44-1085FC864776")
 
     ''' <summary>
     ''' Private so the class is never instantiated; every member is Shared.

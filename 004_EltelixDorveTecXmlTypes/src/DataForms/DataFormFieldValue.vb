@@ -727,7 +727,7 @@ Namespace DataForms
 					Return
 				Case TypeCode.SByte
 					writer.WriteRaw("<Value xsi:type=""xsd:byte"">")
-					writer.WriteRaw(XmlConvert.ToString(DirectCast(currentValue, Byte)))
+					writer.WriteRaw(XmlConvert.ToString(DirectCast(currentValue, SByte)))
 					writer.WriteRaw("</Value>")
 					If Not String.IsNullOrEmpty(currentValueTranslation) Then
 						writer.WriteRaw("<ValueTranslation>")

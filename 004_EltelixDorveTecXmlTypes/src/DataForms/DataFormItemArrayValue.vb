@@ -124,9 +124,9 @@ Namespace DataForms
 		Private Shared Function DeserializeValuesByAttribute(ByVal node As XmlNode, ByVal collectionField As FormField, ByVal nestedFields() As FormField) As Object
 			Dim sAttribute As System.Xml.XmlAttribute
 			Dim value As Object = Nothing
-			sAttribute = node.Attributes.Item(collectionField.FieldID)
+			sAttribute = node.Attributes.ItemOf(collectionField.FieldID)
 			If sAttribute IsNot Nothing Then
-				value = TypedValue(node.Attributes.Item(collectionField.FieldID).Value, collectionField.DataType)
+				value = TypedValue(node.Attributes.ItemOf(collectionField.FieldID).Value, collectionField.DataType)
 			Else
 				value = DeserializeValuesByChildNode(node, collectionField, nestedFields)
 			End If
@@ -155,9 +155,9 @@ Namespace DataForms
 			Dim oFirstNode As XmlNode
 			' The root element name is taken as the collection field ID, and its children are the
 			' items.
-			oFirstNode = xmlDocument.FirstChild
-			If Not xmlDocument.FirstChild Is Nothing Then
-				sFieldName = xmlDocument.FirstChild.Name
+			oFirstNode = xmlDocument.DocumentElement
+			If Not xmlDocument.DocumentElement Is Nothing Then
+				sFieldName = xmlDocument.DocumentElement.Name
 			Else
 				Return False
 			End If
