@@ -3,6 +3,9 @@ Imports Eltelix.DorveTec.WebAPI
 Imports Eltelix.DorveTec.WebService.StandIn
 Imports Eltelix.DorveTec.XmlTypes.DataForms
 
+' The test classes run one after another: loaded side by side, the parts' assemblies now and then fail to load under Mono.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Test helper: one in-process stand-in web service (stubs/DorveTecWebService) per test run, started
 ''' on a free loopback port at first use and seeded from StandInData.xml. Tests share it, so each test
