@@ -374,11 +374,10 @@ Public NotInheritable Class BatchWorkflowStateAddFormData
 					itemValue = dataFormFieldValue.Value
 					If (Not (itemValue Is Nothing) AndAlso Not (itemValue Is System.DBNull.Value)) Then
 						If (TypeOf itemValue Is String) Then
-							' The value passes through Integer before the enum cast. Under Option
-							' Strict Off a numeric string such as "1" becomes 1. The enum cast
-							' does not check membership, so an unlisted number like 5 is stored as
-							' is.
-							Me.GRANTORDENY = CType(CType(itemValue, Integer), BatchWorkflowStateAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
+							' The text is parsed as an enum name. A numeric string such as "1"
+							' also parses to 1. Parsing does not check membership, so an unlisted
+							' number like 5 is stored as is.
+							Me.GRANTORDENY = CType(System.Enum.Parse(GetType(BatchWorkflowStateAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES), CType(itemValue, String)), BatchWorkflowStateAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 						Else
 							Me.GRANTORDENY = CType(CType(itemValue, Integer), BatchWorkflowStateAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 						End If
