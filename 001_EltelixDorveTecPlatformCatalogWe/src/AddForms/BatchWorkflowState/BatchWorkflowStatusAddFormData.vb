@@ -511,8 +511,8 @@ Namespace AddForms.BatchWorkflowState
 		
 			                                lvalue = Nothing
 											dffv = Nothing
-		                                    ' GRANTORDENY is read raw and cast to
-		                                    ' GRANTORDENYVALUES; a numeric 1 becomes Granted.
+		                                    ' GRANTORDENY is read raw; text is parsed by name or number and
+		                                    ' anything else cast to GRANTORDENYVALUES, so 1 becomes Granted.
 		                                    If dfi.TryGetValue("GRANTORDENY", dffv) Then
 		                                        If dffv IsNot Nothing Then
 		                                            lvalue = dffv.Value
@@ -522,7 +522,7 @@ Namespace AddForms.BatchWorkflowState
 												If (lvalue IsNot Nothing) AndAlso (lvalue IsNot DBNull.Value) Then
 
 												If TypeOf lvalue Is String Then
-			                                        Me.GRANTORDENY = CType(lvalue, Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchWorkflowState.BatchWorkflowStatusAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
+			                                        Me.GRANTORDENY = CType(System.Enum.Parse(GetType(Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchWorkflowState.BatchWorkflowStatusAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(lvalue)), Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchWorkflowState.BatchWorkflowStatusAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 			                                    Else
 			                                        Me.GRANTORDENY = CType(lvalue, Eltelix.DorveTec.Platform.Catalog.WebApiClient.AddForms.BatchWorkflowState.BatchWorkflowStatusAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 												End If
