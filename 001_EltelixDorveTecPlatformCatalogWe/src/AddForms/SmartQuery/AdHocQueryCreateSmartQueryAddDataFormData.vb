@@ -369,6 +369,9 @@ Namespace AddForms.SmartQuery
       Friend Function BuildDataFormItemForSave() As DataFormItem
         Dim dataFormItem As New DataFormItem()
         Dim objValue As Object = Nothing
+        objValue = Me.CAPTION
+        dataFormItem.SetValueIfNotNull("CAPTION", CType(objValue, Object))
+
         objValue = Me.TYPE
         ' A boxed enum is never Nothing, so TYPE is passed with a value on every save.
         dataFormItem.SetValueIfNotNull("TYPE", CType(objValue, Object))
