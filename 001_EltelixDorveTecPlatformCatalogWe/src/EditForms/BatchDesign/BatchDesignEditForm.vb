@@ -171,9 +171,8 @@ Public NotInheritable Class BatchDesignEditFormData
           If rhsObj IsNot Nothing AndAlso rhsObj IsNot System.DBNull.Value Then
 
             If TypeOf rhsObj Is String Then
-              ' CType from a String to this enum converts numerically, so a string must hold a
-              ' number such as "1", not a member name.
-              Me.GRANTORDENY = CType(rhsObj, GRANTORDENYVALUES)
+              ' A string may hold a member name such as "Granted" or a number such as "1".
+              Me.GRANTORDENY = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(rhsObj)), GRANTORDENYVALUES)
             Else
               Me.GRANTORDENY = CType(rhsObj, GRANTORDENYVALUES)
             End If
