@@ -206,12 +206,12 @@ Namespace EditForms.BatchWorkflowState
                     If f IsNot Nothing Then
                         v = f.Value
                         If v IsNot Nothing AndAlso v IsNot System.DBNull.Value Then
-                            ' CInt accepts a numeric string, so "1" becomes Granted; a non-numeric
-                            ' string throws InvalidCastException.
+                            ' A string is parsed as either a member name or a number, so both
+                            ' "Granted" and "1" become Granted.
                             If TypeOf v Is String Then
-                                ' Casting an integer to the enum does not check it, so a value
-                                ' such as 5 is kept as an undefined member.
-                                Me.GRANTORDENY = CType(CInt(v), GRANTORDENYVALUES)
+                                ' Parsing does not check that a number is defined, so a value
+                                ' such as "5" is kept as an undefined member.
+                                Me.GRANTORDENY = DirectCast([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(v)), GRANTORDENYVALUES)
                             Else
                                 Me.GRANTORDENY = CType(CInt(v), GRANTORDENYVALUES)
                             End If
