@@ -446,7 +446,7 @@ Namespace EditForms.BatchWorkflowState
 						value = dfv.Value
 						If Not (value Is Nothing) AndAlso Not (value Is DBNull.Value) Then
 							If TypeOf value Is String Then
-								Me.GRANTORDENY = CType(value, BatchWorkflowStatusEditFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
+								Me.GRANTORDENY = CType([Enum].Parse(GetType(BatchWorkflowStatusEditFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(value)), BatchWorkflowStatusEditFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 							Else
 								Me.GRANTORDENY = CType(value, BatchWorkflowStatusEditFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 							End If
