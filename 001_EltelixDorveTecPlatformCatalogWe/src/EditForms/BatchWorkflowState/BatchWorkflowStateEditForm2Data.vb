@@ -346,15 +346,15 @@ Public NotInheritable Class BatchWorkflowStateEditForm2Data
       If dfi.TryGetValueForPropertyAssignment(NameOf(NAME), sValue) Then NAME = sValue
       oValue = Nothing
       dffv = Nothing
-      ' Both branches convert through Integer, so the string "1" parses to Granted. A string that
-      ' is not a number throws InvalidCastException. An Integer outside 0 to 2 is still stored,
-      ' because enum casts do not check range.
+      ' A string is parsed as a member name or a number, so "Granted" and "1" both give Granted;
+      ' any other value converts through Integer. A number outside 0 to 2 is still stored,
+      ' because neither checks the range.
       If dfi.TryGetValue(NameOf(GRANTORDENY), dffv) Then
         If dffv IsNot Nothing Then
           oValue = dffv.Value
           If oValue IsNot Nothing AndAlso Not oValue Is DBNull.Value Then
             If TypeOf oValue Is String Then
-              GRANTORDENY = CType(CType(oValue, Integer), GRANTORDENYVALUES)
+              GRANTORDENY = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(oValue)), GRANTORDENYVALUES)
             Else
               GRANTORDENY = CType(CType(oValue, Integer), GRANTORDENYVALUES)
             End If
