@@ -361,14 +361,14 @@ Public NotInheritable Class BatchWorkflowStateEditForm3Data
       If dfi.TryGetValueForPropertyAssignment(NameOf(NAME), sValue) Then NAME = sValue
       oValue = Nothing
       dffv = Nothing
-      ' Both branches convert through Integer, so "0" parses to Denied. A non-numeric string
-      ' throws InvalidCastException. An out-of-range Integer is stored unchecked.
+      ' A string is parsed as a member name or a number, so "Denied" and "0" both give Denied;
+      ' any other value converts through Integer. An out-of-range number is stored unchecked.
       If dfi.TryGetValue(NameOf(GRANTORDENY), dffv) Then
         If dffv IsNot Nothing Then
           oValue = dffv.Value
           If oValue IsNot Nothing AndAlso Not oValue Is DBNull.Value Then
             If TypeOf oValue Is String Then
-              GRANTORDENY = CType(CType(oValue, Integer), GRANTORDENYVALUES)
+              GRANTORDENY = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(oValue)), GRANTORDENYVALUES)
             Else
               GRANTORDENY = CType(CType(oValue, Integer), GRANTORDENYVALUES)
             End If
