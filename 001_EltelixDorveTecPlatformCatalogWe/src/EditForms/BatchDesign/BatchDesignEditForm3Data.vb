@@ -369,11 +369,11 @@ Public NotInheritable Class BatchDesignEditForm3Data
                 If fieldValue IsNot Nothing Then
                     value = fieldValue.Value
                     If value IsNot Nothing AndAlso value IsNot DBNull.Value Then
-                        ' A text value such as "1" is parsed, giving Granted. Non-numeric text
-                        ' throws. The number is not checked against the enum, so "5" is stored as
-                        ' an undefined value.
+                        ' A text value such as "Granted" or "1" is parsed, giving Granted. The
+                        ' number is not checked against the enum, so "5" is stored as an
+                        ' undefined value.
                         If TypeOf value Is String Then
-                            GRANTORDENY = CType(CInt(value), GRANTORDENYVALUES)
+                            GRANTORDENY = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(value)), GRANTORDENYVALUES)
                         Else
                             ' Non-text values are converted directly, and their range is not
                             ' checked either.
@@ -490,9 +490,9 @@ Public NotInheritable Class BatchDesignEditForm3Data
                     value = fieldValue.Value
                     If value IsNot Nothing AndAlso value IsNot DBNull.Value Then
                         If TypeOf value Is String Then
-                            ' Same parsing as the template rows: text is parsed with CInt and the
-                            ' range is not checked.
-                            GRANTORDENY = CType(CInt(value), GRANTORDENYVALUES)
+                            ' Same parsing as the template rows: text is parsed as a member name
+                            ' or a number and the range is not checked.
+                            GRANTORDENY = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(value)), GRANTORDENYVALUES)
                         Else
                             GRANTORDENY = CType(value, GRANTORDENYVALUES)
                         End If
