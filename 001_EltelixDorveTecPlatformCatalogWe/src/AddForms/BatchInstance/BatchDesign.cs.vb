@@ -437,11 +437,10 @@ Public NotInheritable Class BatchDesignAddFormData
                 If (fieldValue IsNot Nothing) Then
                     propertyValue = fieldValue.Value
                     If (propertyValue IsNot Nothing AndAlso propertyValue IsNot DBNull.Value) Then
-                        ' A string is converted with CInt, so "1" gives Granted. A non-numeric
-                        ' string such as "x" throws InvalidCastException. Other values are cast
-                        ' straight to the enum.
+                        ' A string is parsed as a member name or a number, so "Granted" and "1"
+                        ' give Granted. Other values are cast straight to the enum.
                         If (TypeOf propertyValue Is String) Then
-                            Me.GRANTORDENY = CInt(propertyValue)
+                            Me.GRANTORDENY = [Enum].Parse(GetType(TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(propertyValue))
                         Else
                             Me.GRANTORDENY = CType(propertyValue, TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
                         End If
@@ -564,10 +563,9 @@ Public NotInheritable Class BatchDesignAddFormData
                 If (fieldValue IsNot Nothing) Then
                     propertyValue = fieldValue.Value
                     If (propertyValue IsNot Nothing AndAlso propertyValue IsNot DBNull.Value) Then
-                        ' A string such as "2" goes through CInt and gives Value2. A non-numeric
-                        ' string throws InvalidCastException.
+                        ' A string such as "Value2" or "2" is parsed and gives Value2.
                         If (TypeOf propertyValue Is String) Then
-                            Me.GRANTORDENY = CInt(propertyValue)
+                            Me.GRANTORDENY = [Enum].Parse(GetType(CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(propertyValue))
                         Else
                             Me.GRANTORDENY = CType(propertyValue, CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
                         End If
