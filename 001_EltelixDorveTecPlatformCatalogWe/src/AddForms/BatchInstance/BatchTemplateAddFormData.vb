@@ -95,11 +95,11 @@ Public Enum GRANTORDENYVALUES
 			If FieldValueObj IsNot Nothing Then 
 				FieldValue = FieldValueObj.Value
 				' A missing or DBNull grant leaves GRANTORDENY unchanged, which on a new item
-				' means Denied (0). Both branches convert with CInt, so a string value such as "1"
-				' is parsed to Granted.
+				' means Denied (0). A string value such as "Granted" or "1" is parsed to Granted;
+				' any other value is converted with CInt.
 				If (FieldValue IsNot Nothing) AndAlso(FieldValue IsNot DBNull.Value) Then
 					If TypeOf (FieldValue) Is String Then 
-						Me.GRANTORDENY = CType(CInt(FieldValue), TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
+						Me.GRANTORDENY = CType([Enum].Parse(GetType(TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(FieldValue)), TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 					Else 
 						Me.GRANTORDENY = CType(CInt(FieldValue), TEMPLATEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 					End If
@@ -190,10 +190,10 @@ Public Enum GRANTORDENYVALUES
 			If FieldValueObj IsNot Nothing Then 
 				FieldValue = FieldValueObj.Value
 				' A missing or DBNull grant leaves GRANTORDENY unchanged, which on a new item
-				' means Denied (0). A string such as "1" is parsed by CInt.
+				' means Denied (0). A string such as "Granted" or "1" is parsed by name or number.
 				If (FieldValue IsNot Nothing) AndAlso(FieldValue IsNot DBNull.Value) Then
 					If TypeOf (FieldValue) Is String Then 
-						Me.GRANTORDENY = CType(CInt(FieldValue), CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
+						Me.GRANTORDENY = CType([Enum].Parse(GetType(CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES), CStr(FieldValue)), CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 					Else 
 						Me.GRANTORDENY = CType(CInt(FieldValue), CUSTOMIZEPERMISSIONS_DATAITEM.GRANTORDENYVALUES)
 					End If
