@@ -165,10 +165,9 @@ Namespace EditForms.BatchInstance
                         If (fieldValueObj IsNot Nothing AndAlso fieldValueObj IsNot DBNull.Value) Then
                         
                             If (TypeOf (fieldValueObj) Is String) Then
-                                ' CInt accepts numeric text such as "1" (Granted) as well as
-                                ' numeric values; non-numeric text throws InvalidCastException.
-                                ' The enum cast does not check the 0 to 2 range.
-                                Me.[GRANTORDENY] = CType(CInt(fieldValueObj), GRANTORDENYVALUES)
+                                ' Text is parsed as a member name or a number, so "Granted" and
+                                ' "1" both give Granted. The 0 to 2 range is not checked.
+                                Me.[GRANTORDENY] = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(fieldValueObj)), GRANTORDENYVALUES)
                             Else
                                 Me.[GRANTORDENY] = CType(CInt(fieldValueObj), GRANTORDENYVALUES)
                             End If
@@ -287,10 +286,9 @@ Namespace EditForms.BatchInstance
                         If (fieldValueObj IsNot Nothing AndAlso fieldValueObj IsNot DBNull.Value) Then
                         
                             If (TypeOf (fieldValueObj) Is String) Then
-                                ' CInt accepts numeric text as well as numeric values; non-numeric
-                                ' text throws InvalidCastException. The enum cast does not check
-                                ' the range.
-                                Me.[GRANTORDENY] = CType(CInt(fieldValueObj), GRANTORDENYVALUES)
+                                ' Text is parsed as a member name or a number. The range is not
+                                ' checked.
+                                Me.[GRANTORDENY] = CType([Enum].Parse(GetType(GRANTORDENYVALUES), CStr(fieldValueObj)), GRANTORDENYVALUES)
                             Else
                                 Me.[GRANTORDENY] = CType(CInt(fieldValueObj), GRANTORDENYVALUES)
                             End If
