@@ -119,4 +119,32 @@ Public Class Part001Tests
         Assert.Equal(DataLists.TopLevel.QueryList.SpecId, ex.DataListSpecId)
     End Sub
 
+    <Fact>
+    Public Sub PermissionGrantOrDenyGivenByNameLoads()
+        Dim row As New DataFormItem()
+        row.SetValue("SYSTEMROLEID", Guid.NewGuid())
+        row.SetValue("GRANTORDENY", "Granted")
+        Dim id As String = StandInService.SeedRecord(AddForms.BatchWorkflowState.BatchWorkflowStateAddForm.SpecId, "NAME", "Review", "PERMISSIONS", New DataFormItem() {row})
+        Dim provider = StandInService.CreateProvider()
+        Dim request = AddForms.BatchWorkflowState.BatchWorkflowStateAddForm.CreateLoadRequest(provider)
+        request.RecordID = id
+
+        Dim state = AddForms.BatchWorkflowState.BatchWorkflowStateAddForm.LoadData(provider, request)
+        Assert.Equal(AddForms.BatchWorkflowState.BatchWorkflowStateAddFormData.PERMISSIONS_DATAITEM.GRANTORDENYVALUES.Granted, Assert.Single(state.PERMISSIONS).GRANTORDENY)
+    End Sub
+
+    <Fact>
+    Public Sub AddFormSavesTheCaptionOfItsOutputFields()
+        Dim provider = StandInService.CreateProvider()
+        Dim query = AddForms.SmartQuery.AdHocQueryCreateSmartQueryAddDataForm.LoadData(provider, Guid.NewGuid().ToString())
+        query.NAME = "Donors by city"
+        query.OUTPUTFIELDS = {New AddForms.SmartQuery.AdHocQueryCreateSmartQueryAddDataFormData.OUTPUTFIELDS_DATAITEM With {.CAPTION = "City", .COLUMNNAME = "CITY"}}
+        Dim id As String = query.Save(provider)
+
+        Dim field = DataFormItemArrayValue.GetDataFormItemsFromFieldValue(StandInService.Store.GetRecord(id).Values("OUTPUTFIELDS").Value)(0)
+        Dim caption As String = Nothing
+        Assert.True(field.TryGetValue("CAPTION", caption))
+        Assert.Equal("City", caption)
+    End Sub
+
 End Class
