@@ -209,4 +209,8 @@ Public NotInheritable Class DateTimeOffsetValue
 		End If
 	End Function
 
+	Public Overrides Function GetHashCode() As Integer
+		Return Me.DateTime.GetHashCode() Xor Me.OffsetMinutes.GetHashCode()
+	End Function
+
 End Class
