@@ -194,7 +194,7 @@ Public NotInheritable Class FormMetaData
             For Each ff As FormField In md.UIFields
                 Dim id As String = ff.FieldID
                 For Each f As FormField In md.FormFields
-                    If (f.FieldID = id) Then
+                    If String.Equals(f.FieldID, id, StringComparison.OrdinalIgnoreCase) Then
                         Throw New Exception(String.Format("The field {0} cannot be specified in both the FormFields and UIFields elements", id))
                     End If
                 Next
