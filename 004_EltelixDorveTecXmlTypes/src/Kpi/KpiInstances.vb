@@ -338,6 +338,11 @@ Namespace Kpi
             Return Me = TryCast(obj, KpiInstance)
         End Function
 
+        Public Overrides Function GetHashCode() As Integer
+            ' Equal instances always share their ID.
+            Return _id.GetHashCode()
+        End Function
+
         ''' <summary>Duplicates this object.</summary>
         ''' <returns>A copy of this object</returns>
         Public Function Clone() As KpiInstance
@@ -349,14 +354,24 @@ Namespace Kpi
             ki._dateChanged = _dateChanged
             ki._description = _description
             ki._goal = _goal.Clone()
-            ' A missing HistoryOptions stays Nothing in the copy. Goal, parameters and milestones
-            ' are copied rather than shared.
+            ' A missing HistoryOptions or Parameters stays Nothing in the copy. Goal, parameters,
+            ' selected sites and milestones are copied rather than shared.
             If _historyOptions IsNot Nothing Then ki._historyOptions = _historyOptions.Clone
             ki._id = _id
             ki._kpiCatalogID = _kpiCatalogID
             ki._name = _name
-            ki._parameters = _parameters.Clone()
+            If _parameters IsNot Nothing Then ki._parameters = _parameters.Clone()
             ki._statusChangedAlertId = _statusChangedAlertId
+            ki._contextRecordID = _contextRecordID
+            ki._useTimePrecision = _useTimePrecision
+            ki._siteFilterEnabledForInstance = _siteFilterEnabledForInstance
+            If _sitesSelected IsNot Nothing Then
+                Dim sites As New List(Of DataForms.DataFormItem)
+                For Each site As DataForms.DataFormItem In _sitesSelected.Items
+                    sites.Add(site.Clone())
+                Next
+                ki._sitesSelected = New DataForms.DataFormItemArrayValue(sites.ToArray())
+            End If
             Dim m As KpiInstanceMilestone
             For Each m In _milestones
                 ki._milestones.Add(m.Clone())
@@ -896,6 +911,10 @@ Namespace Kpi
             ' from this path.
             If Not (TypeOf obj Is KpiInstanceMilestone) Then Return False
             Return Me = DirectCast(obj, KpiInstanceMilestone)
+        End Function
+
+        Public Overrides Function GetHashCode() As Integer
+            Return _asOfDate.GetHashCode() Xor _value.GetHashCode()
         End Function
 
         ''' <summary>Duplicates the date and value of this object.</summary>
