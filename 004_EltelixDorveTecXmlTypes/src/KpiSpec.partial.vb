@@ -103,7 +103,7 @@ Public Class KpiSpec
     <Xml.Serialization.XmlIgnore()> _
     Public Overrides ReadOnly Property HasCLRImplementation() As Boolean
         Get
-            Return Me.ImplementationType = KpiSpecImplementationType.Sp
+            Return Me.ImplementationType = KpiSpecImplementationType.Clr
         End Get
     End Property
 
