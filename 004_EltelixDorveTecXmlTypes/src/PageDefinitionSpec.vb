@@ -396,7 +396,7 @@ Partial Public NotInheritable Class PageDefinitionSpec
                                         Else
                                             validParamSectIDs = (paramSection.ParameterSection Is Nothing)
                                         End If
-                                        validParamSectIDs = dtlSection.ItemType = SectionType.PageSectionItemType.UIWidget
+                                        validParamSectIDs = validParamSectIDs AndAlso dtlSection.ItemType = SectionType.PageSectionItemType.UIWidget
                                         foundParamSection = True
                                         Exit For
                                     End If
@@ -413,7 +413,7 @@ Partial Public NotInheritable Class PageDefinitionSpec
                                 Else
                                     validParamSectIDs = (paramSection.ParameterSection Is Nothing)
                                 End If
-                                validParamSectIDs = dtlSection.ItemType = SectionType.PageSectionItemType.UIWidget
+                                validParamSectIDs = validParamSectIDs AndAlso dtlSection.ItemType = SectionType.PageSectionItemType.UIWidget
                                 Exit For
                             End If
                         Next
@@ -541,8 +541,8 @@ Partial Public NotInheritable Class PageDefinitionSpec
             Else
                 ' Two separate section rules apply here. Any section that is not a
                 ' CustomComponent may not use ExecuteCustomSectionMethod, as an action or as a
-                ' post action event. The ElseIf branch is reached only for CustomComponent
-                ' sections, and there it forbids the section model action and event.
+                ' post action event. Any section that is not CustomUIModel or DataForm may
+                ' not use the section model action or event.
                 If section.ItemType <> SectionType.PageSectionItemType.CustomComponent Then
                     If itemType = ActionItemType.ExecuteCustomSectionMethod Then
                         Throw New Exception("The '" + action.Caption + "' action is defined as an ExecuteCustomSectionMethod action, but this action type is only valid for custom sections.")
@@ -551,7 +551,8 @@ Partial Public NotInheritable Class PageDefinitionSpec
                     End If
 
 
-                ElseIf section.ItemType <> SectionType.PageSectionItemType.CustomUIModel AndAlso section.ItemType <> SectionType.PageSectionItemType.DataForm Then
+                End If
+                If section.ItemType <> SectionType.PageSectionItemType.CustomUIModel AndAlso section.ItemType <> SectionType.PageSectionItemType.DataForm Then
                     If itemType = ActionItemType.InvokeSectionModelAction Then
                         Throw New Exception("The '" + action.Caption + "' action is defined as an InvokeSectionModelAction action, but this action type is only valid for custom UI model sections and data form sections.")
                     ElseIf action.PostActionEventType = PostActionEvent.PostActionEventType.SectionModelAction Then
