@@ -239,7 +239,7 @@ Imports System.Xml.Schema
                                                                FormFieldDataType.Guid, _
                                                                spec.Output.OutputFields)
                        End If
-                       If spec.ResourceFile Is Nothing AndAlso outputField.DisplayDateAsDateTime AndAlso _
+                       If outputField.DisplayDateAsDateTime AndAlso _
                           Not outputField.DataType = FormFieldDataType.Date Then
                            Throw New Exception(String.Format("OutputField '{0}' has DisplayDateAsDateTime set to true, but the datatype for the field, '{1}', does not support this option.", _
                                                              outputField.FieldID, _
