@@ -121,21 +121,27 @@ Public NotInheritable Class TableSpecExtension
         ' Every field, check constraint and trigger must carry the same USR_ prefix as the
         ' table. The first name without it stops validation, and the message shows the
         ' expected form: a field 'Notes' is reported as 'USR_Notes'.
-        For Each oField As FieldBaseType In oTableSpecExtension.Fields
-            If Not oField.GetName.StartsWith("USR_") Then
-                Throw New Exception("Invalid field name - '" & oField.GetName & "' should be named 'USR_" & oField.GetName & "' to avoid name collisions with future Eltelix updates.")
-            End If
-        Next
-        For Each oCheckConstraint As CheckConstraintType In oTableSpecExtension.CheckConstraints
-            If Not oCheckConstraint.Name.StartsWith("USR_") Then
-                Throw New Exception("Invalid check constraint name - '" & oCheckConstraint.Name & "' should be named 'USR_" & oCheckConstraint.Name & "' to avoid name collisions with future Eltelix updates.")
-            End If
-        Next
-        For Each oTrigger As Trigger In oTableSpecExtension.Triggers
-            If Not oTrigger.Name.StartsWith("USR_") Then
-                Throw New Exception("Invalid trigger name - '" & oTrigger.Name & "' should be named 'USR_" & oTrigger.Name & "' to avoid name collisions with future Eltelix updates.")
-            End If
-        Next
+        If oTableSpecExtension.Fields IsNot Nothing Then
+            For Each oField As FieldBaseType In oTableSpecExtension.Fields
+                If Not oField.GetName.StartsWith("USR_") Then
+                    Throw New Exception("Invalid field name - '" & oField.GetName & "' should be named 'USR_" & oField.GetName & "' to avoid name collisions with future Eltelix updates.")
+                End If
+            Next
+        End If
+        If oTableSpecExtension.CheckConstraints IsNot Nothing Then
+            For Each oCheckConstraint As CheckConstraintType In oTableSpecExtension.CheckConstraints
+                If Not oCheckConstraint.Name.StartsWith("USR_") Then
+                    Throw New Exception("Invalid check constraint name - '" & oCheckConstraint.Name & "' should be named 'USR_" & oCheckConstraint.Name & "' to avoid name collisions with future Eltelix updates.")
+                End If
+            Next
+        End If
+        If oTableSpecExtension.Triggers IsNot Nothing Then
+            For Each oTrigger As Trigger In oTableSpecExtension.Triggers
+                If Not oTrigger.Name.StartsWith("USR_") Then
+                    Throw New Exception("Invalid trigger name - '" & oTrigger.Name & "' should be named 'USR_" & oTrigger.Name & "' to avoid name collisions with future Eltelix updates.")
+                End If
+            Next
+        End If
     End Sub
 
 #End Region
