@@ -304,6 +304,9 @@ Public NotInheritable Class TaskSpec
         ' Has an effect only when PervasiveSearchOptions is set.
         ValidatePervasiveSearchOptions(spec, actionContext)
 
+        ' Has an effect only when GlobalAddMenuOptions is set.
+        ValidateGlobalAddMenuOptions(spec, actionContext)
+
         ' The TaskWizardInfo check must come first, because TaskStatusInfoImplementationType
         ' reads TaskWizardInfo.TaskStatusInfo without checking it for Nothing.
         If spec.TaskWizardInfo IsNot Nothing AndAlso _
