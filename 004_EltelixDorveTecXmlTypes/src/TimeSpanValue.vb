@@ -307,6 +307,13 @@ Public NotInheritable Class TimeSpanValue
     Return False
   End Function
 
+  ''' <summary>
+  ''' Hash code based on the tick count, consistent with Equals.
+  ''' </summary>
+  Public Overrides Function GetHashCode() As Integer
+    Return _ticks.GetHashCode()
+  End Function
+
   Public Function ToFormattedString() As String
     Return ToFormattedString(MAX_PRECISION)
   End Function
