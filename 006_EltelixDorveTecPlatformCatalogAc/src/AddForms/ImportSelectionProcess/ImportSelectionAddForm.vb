@@ -11,7 +11,7 @@ Namespace AddForms.ImportSelectionProcess
 ''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0"),  _
  DesignerAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.AddFormDesigner)),  _
- ActivityToolboxInfoAttributeAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ImportSelectionAddForm")>  _
+ ActivityToolboxInfoAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "ImportSelectionAddForm")>  _
 Public NotInheritable Class ImportSelectionAddForm
     Inherits Global.Eltelix.DorveTec.Workflow.CatalogActivities.AddForm(Of ImportSelectionAddFormData)
 
