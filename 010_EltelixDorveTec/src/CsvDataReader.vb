@@ -805,14 +805,13 @@ Public NotInheritable Class CsvDataReader
             'end of field. All is forgiven!
             While Not done
 
-               numChars += 1
-               If numChars = ReadCharMax Then
-                  Throw New ApplicationException("CSV file could not be read.  " & "The file may be corrupt or in an invalid format.")
-               End If
-
                ' Inside quotes, delimiters, CR and LF are field data. This lets a quoted field
                ' span lines. Only the matching quote or end of stream stops the scan.
                While ch <> Microsoft.VisualBasic.ChrW(0) AndAlso ch <> quote
+                  numChars += 1
+                  If numChars = ReadCharMax Then
+                     Throw New ApplicationException("CSV file could not be read.  " & "The file may be corrupt or in an invalid format.")
+                  End If
                   sb.Append(ch)
                   ch = Me.ReadChar()
                End While
@@ -825,6 +824,10 @@ Public NotInheritable Class CsvDataReader
                   ' scanning continues. For example, "a""b" yields a"b.
                   If ch = quote Then
                      done = False
+                     numChars += 1
+                     If numChars = ReadCharMax Then
+                        Throw New ApplicationException("CSV file could not be read.  " & "The file may be corrupt or in an invalid format.")
+                     End If
                      sb.Append(ch)
                      ch = Me.ReadChar()
                   ElseIf ch <> ChrW(0) AndAlso Me.IsFieldDelimiter(ch) = False AndAlso ch <> ChrW(10) AndAlso ch <> ChrW(13) Then
@@ -1193,11 +1196,11 @@ Public NotInheritable Class CsvDataReader
    Public Function GetValues(ByVal values As Object()) As Integer Implements IDataReader.GetValues
       If values Is Nothing Then Throw New ArgumentNullException("values")
       ' This copies only as many values as both the array and the current row allow. The return
-      ' value is always FieldCount, whatever the array length.
+      ' value is the number of values copied.
       For i As Integer = 0 To UBound(values)
          If i <= Me.FieldCount - 1 Then values(i) = Me.Item(i)
       Next i
-      Return Me.FieldCount
+      Return Math.Min(values.Length, Me.FieldCount)
    End Function
 
    ''' <summary>
@@ -1248,6 +1251,7 @@ Public NotInheritable Class CsvDataReader
          ' comes from the template column at the same ordinal, so a row with more fields than
          ' the template has no column to look up there.
          If Me._values(i) IsNot Nothing AndAlso TypeOf Me._values(i) Is StringBuilder Then
+            If Me._ignoreColumnMismatch AndAlso i > _protoTable.Columns.Count - 1 Then Return Me._values(i).ToString()
             Dim fieldType As Type = Me.GetFieldType(i)
             Dim fieldValue As String = Me._values(i).ToString()
             If fieldType Is GetType(String) Then
@@ -1351,6 +1355,8 @@ Public NotInheritable Class CsvDataReader
       ' is reused across records to avoid reallocation.
       If Me._numFields = Me._values.Count Then
          Me._values.Add(New StringBuilder())
+      ElseIf Not TypeOf Me._values(Me._numFields) Is StringBuilder Then
+         Me._values(Me._numFields) = New StringBuilder()
       End If
 
       Me._numFields += 1
@@ -1367,6 +1373,7 @@ Public NotInheritable Class CsvDataReader
       Me._numFields += 1
       Dim prevObject As Object = Me._values(Me._numFields - 1)
       prevObject = value
+      Me._values(Me._numFields - 1) = prevObject
       Return prevObject
    End Function
 
@@ -1442,7 +1449,8 @@ Public NotInheritable Class CsvDataReader
    Public ReadOnly Property ExtraColumns() As System.Collections.ObjectModel.ReadOnlyCollection(Of DataColumn)
       Get
          ' The backing list exists only after the first AddExtraColumn call. Before that it is
-         ' Nothing, and the ReadOnlyCollection constructor throws ArgumentNullException.
+         ' Nothing, and an empty collection is returned.
+         If _extraColumns Is Nothing Then Return New System.Collections.ObjectModel.ReadOnlyCollection(Of DataColumn)(New List(Of DataColumn)())
          Return New System.Collections.ObjectModel.ReadOnlyCollection(Of DataColumn)(_extraColumns)
       End Get
    End Property
