@@ -22,8 +22,7 @@ Public Class CsvDataWriter
     Private _currencyFormat As Globalization.NumberFormatInfo
     ''' <summary>
     ''' Taken from the culture that is current when the instance is created. CreateCurrencyFormat
-    ''' overwrites it only for setting codes other than SystemSetting, so a value set by an earlier
-    ''' WriteFile call stays for later calls.
+    ''' sets it from the setting code, using the current culture's value for SystemSetting.
     ''' </summary>
     Private _currencyGroupSeparator As String = CultureInfo.CurrentCulture.NumberFormat.CurrencyGroupSeparator
     Private _currencyDecimalSeparator As String = CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator
@@ -326,6 +325,7 @@ Public Class CsvDataWriter
 
         'Write the result set one row at a time
         'See if there are more rows of data
+        Try
         While rdr.Read
             'Get each column's value for the current row.
             'Write it to the output as some type of quoting, when necessary.
@@ -374,8 +374,9 @@ Public Class CsvDataWriter
             tw.WriteLine()
         End While
 
-        ' Reached only after every row is written. An exception above leaves both the reader and
-        ' the writer open.
+        Finally
+        ' Runs after the rows are written or when a row fails, so the reader and the writer are
+        ' closed in both cases.
         rdr.Close()
 
         If _closeWriterAfterWriting Then
@@ -383,6 +384,7 @@ Public Class CsvDataWriter
             ' back a StringWriter.
             tw.Close()
         End If
+        End Try
     End Sub
 
     ''' <summary>
@@ -597,7 +599,8 @@ Public Class CsvDataWriter
             With CurrencyFormatOptions
                 Select Case .CurrencyGroupSeparatorDisplaySettingCode
                     Case CurrencyGroupSeparatorDisplaySettingCode.SystemSetting
-                        ' nothing to do, we have the value from the culture
+                        ' take the value from the culture
+                        _currencyGroupSeparator = CultureInfo.CurrentCulture.NumberFormat.CurrencyGroupSeparator
                     Case CurrencyGroupSeparatorDisplaySettingCode.Space
                         _currencyGroupSeparator = " "
                     Case CurrencyGroupSeparatorDisplaySettingCode.Custom
@@ -610,7 +613,8 @@ Public Class CsvDataWriter
 
                 Select Case .CurrencyDecimalSeparatorDisplaySettingCode
                     Case CurrencyDecimalSeparatorDisplaySettingCode.SystemSetting
-                        ' nothing to do, we have the value from the culture
+                        ' take the value from the culture
+                        _currencyDecimalSeparator = CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator
                     Case CurrencyDecimalSeparatorDisplaySettingCode.Space
                         _currencyDecimalSeparator = " "
                     Case CurrencyDecimalSeparatorDisplaySettingCode.Custom
