@@ -38,7 +38,7 @@ Friend NotInheritable Class FuzzyDateHelper
         _currentDateFieldOrder = Me.GetCurrentDateFieldOrder()
 
         ' Get the max number of months in the year (could be 13 in some calendars)
-        _maxMonthsInYear = DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(Now.Year)
+        _maxMonthsInYear = DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(DateTimeFormatInfo.CurrentInfo.Calendar.GetYear(Now))
 
         'get the max and min year for date calcuation
         _maxYear = System.Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.MaxSupportedDateTime.Year
@@ -185,9 +185,11 @@ Friend NotInheritable Class FuzzyDateHelper
             ' A zero year is shown only when allowMonthDay is set.
             toContinue = newDate > 0 OrElse (newDate = 0 AndAlso allowMonthDay)
 
-            ' When a valid month is present, the day must also be present and valid. It is checked
-            ' for that year, or for a fixed non-leap year when the year is zero; otherwise the
-            ' stored text is returned unchanged. "20060000" has no month and is shown as "2006".
+            ' When a valid month is present, a zero day is left out if the year is known, and any
+            ' other day must be valid. It is checked for that year, or for a fixed non-leap year when
+            ' the year is zero; otherwise the stored text is returned unchanged. A month alone, as in
+            ' "00000300", would read back as a day, so it too is returned unchanged. "20060000" has
+            ' no month and is shown as "2006".
             If toContinue AndAlso month > 0 AndAlso month <= _maxMonthsInYear Then
                 If day > 0 Then
                     If newDate = 0 Then
@@ -196,7 +198,7 @@ Friend NotInheritable Class FuzzyDateHelper
                         toContinue = ValidDayForMonth(day, month, newDate)
                     End If
                 Else
-                    toContinue = False
+                    toContinue = (day = 0 AndAlso newDate > 0)
                 End If
             End If
 
@@ -217,7 +219,7 @@ Friend NotInheritable Class FuzzyDateHelper
         ' Retrieve current settings
         Dim culture As DateTimeFormatInfo = DateTimeFormatInfo.CurrentInfo
         Dim menu As String = _currentDateFormatInfo.shortDateFormat.ToLower
-        dateArray = menu.Split(CChar(CurrentDateSeparator().ToLower))
+        dateArray = menu.Split(New String() {CurrentDateSeparator().ToLower}, System.StringSplitOptions.None)
 
         Dim orderstring As String = String.Empty
 
@@ -257,7 +259,7 @@ Friend NotInheritable Class FuzzyDateHelper
     End Function
 
     ''' <summary>
-    ''' Splits ShortDatePattern on the first character of the date separator and recognises only
+    ''' Splits ShortDatePattern on the whole date separator and recognises only
     ''' plain "d", "M" and "y" runs, with the first of each kind winning. Positions are 1-based
     ''' while maskElements is 0-based: "yyyy-MM-dd" gives yearPosition 1, monthPosition 2 and
     ''' dayPosition 3.
@@ -267,7 +269,7 @@ Friend NotInheritable Class FuzzyDateHelper
 
         ' Determine the current short date format.
         Dim shortPattern As String = DateTimeFormatInfo.CurrentInfo.ShortDatePattern
-        Dim maskArr() As String = shortPattern.Split(CChar(CurrentDateSeparator))
+        Dim maskArr() As String = shortPattern.Split(New String() {CurrentDateSeparator}, System.StringSplitOptions.None)
 
         Dim i As Int32 = 0
         Dim pFound As New Dictionary(Of String, String)
