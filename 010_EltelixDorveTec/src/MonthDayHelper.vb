@@ -16,7 +16,7 @@ Friend NotInheritable Class MonthDayHelper
         _currentDateFieldOrder = GetCurrentDateFieldOrder()
         ' Month count of the current year in the application culture's calendar. It is the upper
         ' bound for every month value.
-        _maxMonthsInYear = My.Application.Culture.Calendar.GetMonthsInYear(Now().Year)
+        _maxMonthsInYear = My.Application.Culture.Calendar.GetMonthsInYear(My.Application.Culture.Calendar.GetYear(Now()))
 
     End Sub
 
@@ -77,7 +77,7 @@ Friend NotInheritable Class MonthDayHelper
 
     Private Function GetCurrentDateFieldOrder() As DateFieldOrder
         Dim _currentDateFieldOrder As String
-        Dim shortDatePattern As String() = _currentDateFormatInfo.shortDateFormat.ToLower.Split(CurrentDateSeparator.ToLower)
+        Dim shortDatePattern As String() = _currentDateFormatInfo.shortDateFormat.ToLower.Split(New String() {CurrentDateSeparator.ToLower}, System.StringSplitOptions.None)
         _currentDateFieldOrder = String.Empty
         For Each formatElement As String In shortDatePattern
             Select Case formatElement
@@ -106,7 +106,7 @@ Friend NotInheritable Class MonthDayHelper
         Dim dateFormatInfo As New DateFormatInfo
         Dim shortDatePattern As String = My.Application.Culture.DateTimeFormat.ShortDatePattern
 
-        Dim datePatternParts As String() = shortDatePattern.Split(CurrentDateSeparator())
+        Dim datePatternParts As String() = shortDatePattern.Split(New String() {CurrentDateSeparator()}, System.StringSplitOptions.None)
         Dim elementIndex As Integer = 0
         Dim hash As Dictionary(Of String, String) = New Dictionary(Of String, String)
         For Each formatElement As String In datePatternParts
