@@ -54,7 +54,7 @@ Public NotInheritable Class PhoneFormatHelper
         ' The first character that is not a digit, whitespace, parenthesis, dash or dot starts
         ' the extension. For "555-1234 x12" it matches the 'x', so ext is " x12" and the
         ' digits are "5551234".
-        Dim match As Match = Regex.Match(tempValue, "[^0-9\s\(\)-\.]")
+        Dim match As Match = Regex.Match(tempValue, "[^0-9\s\(\)\-\.]")
         Dim ext As String = String.Empty
 
         'Ensures that any letters will be extracted as an extension
@@ -65,7 +65,7 @@ Public NotInheritable Class PhoneFormatHelper
 
         ' The remaining string must parse as Int64. That fails on empty input or more than 19
         ' digits, and such input is returned as given.
-        tempValue = Regex.Replace(tempValue, "[\s\(\)-\.]", String.Empty)
+        tempValue = Regex.Replace(tempValue, "[\s\(\)\-\.]", String.Empty)
 
         'Any invalid phone number will just be returned.
         If formatCode = PhoneFormatCode.Unformatted OrElse Not Int64.TryParse(tempValue, numberLong) Then
