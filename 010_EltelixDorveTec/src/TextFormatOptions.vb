@@ -18,7 +18,7 @@ Public NotInheritable Class TextFormatOptions
     ''' Starts out equal to DateFormat, but the two are set independently afterwards.
     ''' </summary>
     Private _fuzzyDateFormat As String = DateTimeFormatInfo.CurrentInfo.ShortDatePattern
-    Private _hourMinuteFormat As String = "HH:mm tt"
+    Private _hourMinuteFormat As String = "h:mm tt"
     ''' <summary>
     ''' FFFFFFF drops trailing zeros of the fraction, so half a second shows as ".5", not
     ''' ".5000000".
