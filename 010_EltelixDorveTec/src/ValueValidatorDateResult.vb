@@ -108,7 +108,7 @@ Public NotInheritable Class ValueValidatorDateResult
     End Function
 
     Public Overrides Function GetHashCode() As Integer
-        Return MyBase.GetHashCode()
+        Return _valueForStorage.GetHashCode() Xor (If(_isValidForType, 1, 0) Or If(_isValidForMaxValue, 2, 0) Or If(_isValidForMinValue, 4, 0))
     End Function
 
     Public Overrides Function ToString() As String
