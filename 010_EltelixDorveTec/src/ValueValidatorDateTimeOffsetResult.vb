@@ -108,7 +108,7 @@ Public Class ValueValidatorDateTimeOffsetResult
     End Function
 
     Public Overrides Function GetHashCode() As Integer
-        Return MyBase.GetHashCode()
+        Return _isValidForType.GetHashCode() Xor (_isValidForMaxValue.GetHashCode() << 1) Xor (_isValidForMinValue.GetHashCode() << 2) Xor _valueForStorage.GetHashCode()
     End Function
 
     Public Overrides Function ToString() As String
