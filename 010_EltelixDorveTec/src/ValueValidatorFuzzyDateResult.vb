@@ -179,7 +179,15 @@ Public NotInheritable Class ValueValidatorFuzzyDateResult
     End Function
 
     Public Overrides Function GetHashCode() As Integer
-        Return MyBase.GetHashCode()
+        ' Built from the flags only, so results that Equals calls equal always share a hash,
+        ' whatever string comparison rules the project uses.
+        Dim hash As Integer = 0
+        If _isValidLength Then hash = hash Or 1
+        If _isValidFormat Then hash = hash Or 2
+        If _isValidMonth Then hash = hash Or 4
+        If _isValidDay Then hash = hash Or 8
+        If _isValidYear Then hash = hash Or 16
+        Return hash
     End Function
 
     Public Overrides Function ToString() As String
