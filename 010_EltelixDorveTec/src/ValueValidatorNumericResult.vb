@@ -127,7 +127,7 @@ Public NotInheritable Class ValueValidatorNumericResult
     End Function
 
     Public Overrides Function GetHashCode() As Integer
-        Return MyBase.GetHashCode()
+        Return _decimalValue.GetHashCode() Xor _specifiedMinValue.GetHashCode() Xor _specifiedMaxValue.GetHashCode()
     End Function
 
     Public Overrides Function ToString() As String
