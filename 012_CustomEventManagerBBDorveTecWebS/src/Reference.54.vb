@@ -697,6 +697,15 @@ Partial Public Class AdHocQuerySaveReply
     
     Private iDSetRegisterIDField As System.Guid
     
+    ''' <summary>
+    ''' OthersCanModify starts as True to match its DefaultValue attribute, so an omitted
+    ''' attribute reads back as True.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New
+        Me.othersCanModifyField = true
+    End Sub
+    
     <System.Xml.Serialization.XmlAttributeAttribute()>  _
     Public Property AdHocQueryID() As System.Guid
         Get
@@ -709,9 +718,9 @@ Partial Public Class AdHocQuerySaveReply
     End Property
     
     ''' <summary>
-    ''' The DefaultValue "" only keeps an empty Owner out of the XML. With no constructor the
-    ''' field starts as Nothing, so a missing attribute reads back as Nothing. Callers should
-    ''' treat Nothing and "" alike.
+    ''' The DefaultValue "" only keeps an empty Owner out of the XML. The constructor does not
+    ''' set the field, so it starts as Nothing and a missing attribute reads back as Nothing.
+    ''' Callers should treat Nothing and "" alike.
     ''' </summary>
     <System.Xml.Serialization.XmlAttributeAttribute(),  _
      System.ComponentModel.DefaultValueAttribute("")>  _
