@@ -177,7 +177,7 @@ Public Class AdHocQuery
     
     Private ownerIDField As System.Guid
     
-    Private othersCanModifyField As Boolean
+    Private othersCanModifyField As Boolean = True
     
     Private runSecurityLevelField As AdHocQuerySecurityLevel
     
