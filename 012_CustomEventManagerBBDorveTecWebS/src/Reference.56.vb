@@ -197,7 +197,7 @@ Public Class SmartQueryInstanceSaveReply
     
     Private ownerIDField As System.Guid
     
-    Private othersCanModifyField As Boolean
+    Private othersCanModifyField As Boolean = true
     
     Private iDSetRegisterIDField As System.Guid
     
@@ -321,8 +321,8 @@ Public Class SmartQueryInstanceSaveReply
     
     ''' <summary>
     ''' XmlSerializer writes OthersCanModify only when it is False. True matches the declared
-    ''' default, so it is left out of the XML. The backing field has no initializer, so a new
-    ''' instance starts at False.
+    ''' default, so it is left out of the XML. The backing field starts at True, so an absent
+    ''' attribute reads back as True.
     ''' </summary>
     <System.Xml.Serialization.XmlAttributeAttribute(),  _
      System.ComponentModel.DefaultValueAttribute(true)>  _
@@ -553,7 +553,7 @@ Public Class SmartQueryInstance
     
     Private ownerIDField As System.Guid
     
-    Private othersCanModifyField As Boolean
+    Private othersCanModifyField As Boolean = true
     
     Private securityLevelField As SmartQueryInstanceSecurityLevel
     
@@ -829,8 +829,7 @@ Public Class SmartQueryInstance
     
     ''' <summary>
     ''' OthersCanModify is written only when False, because True is the declared default and is
-    ''' omitted. The field has no initializer, so a newly built instance holds False until it is
-    ''' set.
+    ''' omitted. The field starts at True, so an absent attribute reads back as True.
     ''' </summary>
     <System.Xml.Serialization.XmlAttributeAttribute(),  _
      System.ComponentModel.DefaultValueAttribute(true)>  _
