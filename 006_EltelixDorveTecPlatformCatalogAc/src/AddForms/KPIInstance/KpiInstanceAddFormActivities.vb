@@ -9,7 +9,7 @@ Namespace AddForms.KPIInstance
 ''' Declares only the catalog identity. It adds no arguments and assigns nothing, so field values
 ''' must be set by an earlier step such as KpiInstanceAddFormAssignValues.
 ''' </summary>
-<ActivityToolboxInfoAttributeAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "KpiInstanceAddForm (Save)")> _
+<ActivityToolboxInfoAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.save_and_newToolbox.png", "KpiInstanceAddForm (Save)")> _
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 <Global.System.ComponentModel.Designer(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.AddFormSaveDesigner))> _
 Public NotInheritable Class KpiInstanceAddFormSave
@@ -66,7 +66,7 @@ End Class
 ''' Catalog" context record type.
 ''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.4.02.0"), _
-ActivityToolboxInfoAttributeAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.adddataformtemplatespecToolbox.png", "KpiInstanceAddForm (Load)"), _
+ActivityToolboxInfoAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.adddataformtemplatespecToolbox.png", "KpiInstanceAddForm (Load)"), _
 Global.System.ComponentModel.Designer(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoadDesigner))> _
 Public NotInheritable Class KpiInstanceAddFormLoad
     Inherits Global.Eltelix.DorveTec.Workflow.CatalogActivities.AddFormLoad(Of KpiInstanceAddFormData)
@@ -123,7 +123,7 @@ End Class
 ''' Fills form data only and has no catalog spec properties. It is meant to sit between
 ''' KpiInstanceAddFormLoad and KpiInstanceAddFormSave.
 ''' </summary>
-<ActivityToolboxInfoAttributeAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "KpiInstanceAddForm (Assign Values)")> _
+<ActivityToolboxInfoAttribute(GetType(Global.Eltelix.DorveTec.Workflow.CatalogActivities.ActivityToolboxInfoAttribute), "Eltelix.DorveTec.Workflow.CatalogActivities.assignToolbox.png", "KpiInstanceAddForm (Assign Values)")> _
 <System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 Public NotInheritable Class KpiInstanceAddFormAssignValues
     Inherits Global.Eltelix.DorveTec.Workflow.CatalogActivities.FormDataAssignValues(Of KpiInstanceAddFormData)
