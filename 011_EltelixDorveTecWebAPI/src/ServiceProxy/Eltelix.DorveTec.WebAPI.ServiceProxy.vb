@@ -86,7 +86,7 @@ Namespace ServiceProxy
     ''' </summary>
     <System.Xml.Serialization.XmlAttributeAttribute(), _
      System.ComponentModel.DefaultValueAttribute(True)> _
-    Public OthersCanModify As Boolean
+    Public OthersCanModify As Boolean = True
 
     <System.Xml.Serialization.XmlAttributeAttribute()> _
     Public AddedByID As Guid
@@ -233,12 +233,11 @@ Namespace ServiceProxy
     Public OwnerID As Guid
 
     ''' <summary>
-    ''' Written only when False. DefaultValue does not assign the field, so a new instance starts
-    ''' False until it is set.
+    ''' Written only when False. The field starts True, so an omitted attribute reads back True.
     ''' </summary>
     <System.Xml.Serialization.XmlAttributeAttribute(), _
      System.ComponentModel.DefaultValueAttribute(True)> _
-    Public OthersCanModify As Boolean
+    Public OthersCanModify As Boolean = True
 
     ''' <summary>
     ''' AllRoles is member 0, so the omitted default and an unassigned field agree.
