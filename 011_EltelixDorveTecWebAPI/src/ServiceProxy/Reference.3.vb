@@ -107,7 +107,7 @@ Namespace ServiceProxy
         '''<remarks/>
         <System.Xml.Serialization.XmlAttributeAttribute(),  _
          System.ComponentModel.DefaultValueAttribute(true)>  _
-        Public OthersCanModify As Boolean
+        Public OthersCanModify As Boolean = true
         
         '''<remarks/>
         <System.Xml.Serialization.XmlAttributeAttribute(),  _
@@ -167,7 +167,7 @@ Namespace ServiceProxy
         '''<remarks/>
         <System.Xml.Serialization.XmlAttributeAttribute(),  _
          System.ComponentModel.DefaultValueAttribute(true)>  _
-        Public OthersCanModify As Boolean
+        Public OthersCanModify As Boolean = true
         
         '''<remarks/>
         <System.Xml.Serialization.XmlAttributeAttribute()>  _
