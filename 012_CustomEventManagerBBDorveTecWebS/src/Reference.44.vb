@@ -330,7 +330,7 @@ Public Class KpiInstance
     
     ''' <summary>
     ''' The value type lives in the bb_dorvetec_dataforms namespace, not bb_dorvetec_kpi. The element
-    ''' is matched under that namespace.
+    ''' itself is matched under the parent's bb_dorvetec_kpi namespace.
     ''' </summary>
     Private sitesSelectedField As [DataFormItemArrayValue]
     
