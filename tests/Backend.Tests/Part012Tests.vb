@@ -55,4 +55,27 @@ Public Class Part012Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Writes a value with XmlSerializer, as the client does on the wire, and reads it back.
+    ''' </summary>
+    Private Shared Function RoundTrip(Of T)(ByVal value As T) As T
+        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(T))
+        Dim writer As New System.IO.StringWriter()
+        serializer.Serialize(writer, value)
+        Return CType(serializer.Deserialize(New System.IO.StringReader(writer.ToString())), T)
+    End Function
+
+    <Fact>
+    Public Sub OthersCanModifyTrueSurvivesARoundTrip()
+        Assert.True(RoundTrip(New AdHocQuery() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New AdHocQuerySaveReply() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New SmartQueryInstance() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New SmartQueryInstanceSaveReply() With {.OthersCanModify = True}).OthersCanModify)
+        ' Part 011's own copies of these types
+        Assert.True(RoundTrip(New Eltelix.DorveTec.WebAPI.ServiceProxy.AdHocQuery() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New Eltelix.DorveTec.WebAPI.ServiceProxy.AdHocQuerySaveReply() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New Eltelix.DorveTec.WebAPI.ServiceProxy.SmartQueryInstance() With {.OthersCanModify = True}).OthersCanModify)
+        Assert.True(RoundTrip(New Eltelix.DorveTec.WebAPI.ServiceProxy.SmartQueryInstanceSaveReply() With {.OthersCanModify = True}).OthersCanModify)
+    End Sub
+
 End Class
