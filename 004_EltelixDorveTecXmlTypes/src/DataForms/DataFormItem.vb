@@ -257,6 +257,15 @@ Namespace DataForms
             ' Any object that is not a DataFormItem casts to Nothing and compares as not equal.
             Return (Me = TryCast(obj, DataFormItem))
         End Function
+
+        Public Overrides Function GetHashCode() As Integer
+            ' Field order is not compared and IDs ignore case, as in the equality operator.
+            Dim hash As Integer = Values.Count
+            For Each field As DataFormFieldValue In Values
+                If field.ID IsNot Nothing Then hash = hash Xor StringComparer.OrdinalIgnoreCase.GetHashCode(field.ID)
+            Next
+            Return hash
+        End Function
 #End Region
 
 #Region " ToSqlParameterSet "
