@@ -1,5 +1,6 @@
 Imports Eltelix.DorveTec.XmlTypes
 Imports Eltelix.DorveTec.XmlTypes.DataForms
+Imports Eltelix.DorveTec.XmlTypes.Kpi
 Imports Xunit
 
 ''' <summary>
@@ -91,5 +92,38 @@ Public Class Part004Tests
         Dim ex = Assert.ThrowsAny(Of Exception)(Function() CodeTableSpec.CreateFromXML(xml, True))
         Assert.Contains("did not conform to the schema", ex.Message)
         Assert.Equal("PHONETYPECODE", CodeTableSpec.CreateFromXML(xml, False).DBTablename)
+    End Sub
+
+    <Fact>
+    Public Sub TableSpecExtensionWithoutOptionalListsIsLoaded()
+        Dim head = "<TableSpecExtension xmlns=""bb_dorvetec_table"" ID=""5d2c7a10-8e4b-4f3a-9c21-6b7e0f1a2d3c"" Name=""Notes"" Tablename=""USR_NOTES"">"
+        Dim fieldsOnly = TableSpecExtension.CreateFromXML(head & "<Fields><TextField Name=""USR_NOTE"" Length=""100"" /></Fields></TableSpecExtension>", True)
+        Dim triggerOnly = TableSpecExtension.CreateFromXML(head & "<Triggers><Trigger Name=""USR_NOTES_T""><CreateTriggerSQL>create trigger USR_NOTES_T</CreateTriggerSQL></Trigger></Triggers></TableSpecExtension>", True)
+
+        Assert.Single(fieldsOnly.Fields)
+        Assert.Equal("USR_NOTES_T", triggerOnly.Triggers(0).Name)
+    End Sub
+
+    <Fact>
+    Public Sub KpiInstanceCloneWithoutParametersCopiesContextAndSites()
+        Dim site As New DataFormItem()
+        site.SetValue("SITEID", "North")
+        Dim kpi As New KpiInstance With {.ContextRecordID = "42", .UseTimePrecision = True, .SiteFilterEnabledForInstance = True}
+        kpi.SitesSelected = New DataFormItemArrayValue({site})
+
+        Dim copy = kpi.Clone()
+        site.SetValue("SITEID", "South")
+
+        Assert.Equal("42", copy.ContextRecordID)
+        Assert.True(copy.UseTimePrecision)
+        Assert.Equal("North", copy.SitesSelected.Items(0).Values("SITEID").Value)
+    End Sub
+
+    <Fact>
+    Public Sub EqualTimeAndOffsetValuesAreFoundInAHashSet()
+        Dim values As New HashSet(Of Object) From {New TimeSpanValue(36000000000L), New DateTimeOffsetValue(New Date(2020, 5, 1, 10, 0, 0), 120)}
+
+        Assert.True(values.Contains(New TimeSpanValue(36000000000L)))
+        Assert.True(values.Contains(New DateTimeOffsetValue(New Date(2020, 5, 1, 10, 0, 0), 120)))
     End Sub
 End Class
