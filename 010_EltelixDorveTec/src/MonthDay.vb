@@ -106,7 +106,7 @@ Partial Public Structure MonthDay
   Private Shared Function IsValidMonth(ByVal month As Integer) As Boolean
     ' The upper bound comes from the current culture's calendar for the current year. It is 12
     ' under the Gregorian calendar but follows the culture in general.
-    If month <= 0 OrElse month > DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(System.DateTime.Now.Year) Then
+    If month <= 0 OrElse month > DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(DateTimeFormatInfo.CurrentInfo.Calendar.GetYear(System.DateTime.Now)) Then
       Return False
     End If
 
