@@ -45,7 +45,7 @@ Public NotInheritable Class ValueValidator
             Return False
         End If
 
-        If month > Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(If(year = 0, DateTime.Now.Year, year)) Then
+        If month > Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.GetMonthsInYear(If(year = 0, Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.GetYear(DateTime.Now), year)) Then
             Return False
         End If
 
