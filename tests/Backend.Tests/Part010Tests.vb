@@ -49,6 +49,45 @@ Public Class Part010Tests
     End Sub
 
     <Fact>
+    Public Sub CsvDataReaderLimitsQuotedFieldsLikePlainOnes()
+        Dim longest As New String("a"c, 99999)
+        Using reader As New CsvDataReader(New MemoryStream(Encoding.UTF8.GetBytes("A" & vbCrLf & """" & longest & """")))
+            Assert.True(reader.Read())
+            Assert.Equal(longest, reader.GetString(0))
+        End Using
+        Assert.Throws(Of ApplicationException)(Function() New CsvDataReader(New MemoryStream(Encoding.UTF8.GetBytes("A" & vbCrLf & """" & longest & "a"""))))
+    End Sub
+
+    <Fact>
+    Public Sub CsvDataReaderReadsRowsOfOtherWidthsBesideAnExtraColumn()
+        Using reader As New CsvDataReader(New MemoryStream(Encoding.UTF8.GetBytes("A,B" & vbCrLf & "1,2" & vbCrLf & "3" & vbCrLf & "4,5,6,7")), True, True)
+            reader.AddExtraColumn(New DataColumn("Src") With {.DefaultValue = "x"})
+            Assert.True(reader.Read())
+            Assert.True(reader.Read())
+            Assert.Equal("x", reader.GetValue(1))
+
+            Dim values(2) As Object
+            Assert.True(reader.Read())
+            Assert.Equal(3, reader.GetValues(values))
+            Assert.Equal(New Object() {"4", "5", "6"}, values)
+            Assert.Equal("7", reader.GetValue(3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CsvDataWriterClosesReaderAndWriterWhenARowFails()
+        Dim table As New DataTable()
+        table.Columns.Add("Name", GetType(String))
+        table.Rows.Add("a")
+        Dim rdr As DataTableReader = table.CreateDataReader()
+        Dim sw As New StringWriter()
+        Dim writer As New CsvDataWriter()
+        Assert.Throws(Of ArgumentOutOfRangeException)(Sub() writer.WriteFile(sw, rdr, {New CsvDataWriterFieldInfo("Name"), New CsvDataWriterFieldInfo("Missing")}))
+        Assert.True(rdr.IsClosed)
+        Assert.Throws(Of ObjectDisposedException)(Sub() sw.Write("b"))
+    End Sub
+
+    <Fact>
     Public Sub XmlDataWriterWritesRowsAndLeavesNullsOut()
         Dim table As New DataTable()
         table.Columns.Add("Id", GetType(Integer))
@@ -76,6 +115,32 @@ Public Class Part010Tests
 
         Dim ex As FormatException = Assert.Throws(Of FormatException)(Function() FuzzyDate.Parse("13/45/1984"))
         Assert.Equal("'13/45/1984' is not a valid fuzzy date.", ex.Message)
+    End Sub
+
+    <Fact>
+    Public Sub FuzzyDateReadsStoredMonthsWithoutDayUnderTheThaiCalendar()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+        Assert.Equal(New FuzzyDate(1984, 3), FuzzyDate.Parse("19840300", FuzzyDateStyle.StorageFormat))
+        Assert.Equal(New FuzzyDate(0, 3, 0), FuzzyDate.Parse("00000300", FuzzyDateStyle.StorageFormat, True))
+    End Sub
+
+    <Fact>
+    Public Sub DateHelpersStartUnderACalendarWithOtherYears()
+        ' Read before the switch: MonthDay keeps a helper made under the culture of its first use.
+        Dim noMonthDay As MonthDay = MonthDay.Empty
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("ar-SA")
+        Assert.Equal(FuzzyDate.Empty, FuzzyDate.Parse(""))
+        Assert.Equal(noMonthDay, MonthDay.Parse(""))
+        Assert.True(ValueValidator.IsValidFuzzyDate("00000300", True))
+    End Sub
+
+    <Fact>
+    Public Sub DateValuesWorkWhereTheDateSeparatorHasTwoCharacters()
+        ' Read before the switch: MonthDay keeps a helper made under the culture of its first use.
+        Dim noMonthDay As MonthDay = MonthDay.Empty
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("hu-HU")
+        Assert.Equal("1984. 03. 14", New FuzzyDate(1984, 3, 14).ToString())
+        Assert.Equal(noMonthDay, MonthDay.Parse(""))
     End Sub
 
     <Fact>
