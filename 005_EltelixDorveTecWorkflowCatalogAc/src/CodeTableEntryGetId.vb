@@ -128,9 +128,7 @@ Public MustInherit Class CodeTableEntryGetId : Inherits CodeActivity(Of Guid)
     ''' means not found, which is what Execute tests for.
     ''' </summary>
     Private Function ExecuteGetCodeTableEntryId(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal entryDescription As String) As Guid
-        Dim dbTableName As String = Me.CodeTableDbTableName
-        Dim id As Guid = CodeTableServices.GetID(provider, Me.CodeTableDbTableName, entryDescription)
-        Return id
+        Return CodeTableServices.GetID(provider, Me.CodeTableDbTableName, entryDescription)
     End Function
 
     ''' <summary>
@@ -138,9 +136,7 @@ Public MustInherit Class CodeTableEntryGetId : Inherits CodeActivity(Of Guid)
     ''' should name the same code table or a later lookup will not find the added entry.
     ''' </summary>
     Private Function ExecuteAddCodeTableEntry(ByVal context As CodeActivityContext, ByVal provider As DorveTecWebServiceProvider, ByVal entryDescription As String) As Guid
-        Dim tableId As Guid = Me.CodeTableId
-        Dim addEntryId As Guid = CodeTableServices.Add(provider, tableId, entryDescription)
-        Return addEntryId
+        Return CodeTableServices.Add(provider, Me.CodeTableId, entryDescription)
     End Function
 
     ''' <summary>

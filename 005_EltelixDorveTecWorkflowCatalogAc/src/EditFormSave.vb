@@ -61,8 +61,7 @@ Partial Public MustInherit Class EditFormSave(Of T As EditFormData) : Inherits C
         Dim provider As DorveTecWebServiceProvider = WebApiUtility.GetDorveTecWebApiProvider(context)
 
         ' The save returns the record id as a string, and that becomes the activity's Result.
-        Dim recordId As String = ExecuteDataFormSave(context, provider, data)
-        Return recordId
+        Return ExecuteDataFormSave(context, provider, data)
     End Function
 
 #Region "ICatalogActivity Member"

@@ -17,15 +17,13 @@ Public NotInheritable Class PingSimple
 
     Protected Overrides Function BeginWebServiceCall(context As AsyncCodeActivityContext, provider As DorveTecWebServiceProvider, svc As DorveTecWebService, callback As AsyncCallback, state As Object) As IAsyncResult
         Dim msg As String = Me.MessageToEcho.Get(context)
-        Dim result As IAsyncResult = svc.BeginPingSimple(msg, callback, state)
-        Return result
+        Return svc.BeginPingSimple(msg, callback, state)
     End Function
 
     ''' <summary>
     ''' The activity's result is the string that EndPingSimple returns.
     ''' </summary>
     Protected Overrides Function EndWebServiceCall(svc As DorveTecWebService, result As IAsyncResult) As String
-        Dim reply As String = svc.EndPingSimple(result)
-        Return reply
+        Return svc.EndPingSimple(result)
     End Function
 End Class

@@ -16,12 +16,10 @@ Public NotInheritable Class ServiceInfoGetVersionNumber
     ''' BeginServiceInfoGetVersionNumber takes no request object, only the callback and state.
     ''' </summary>
     Protected Overrides Function BeginWebServiceCall(context As AsyncCodeActivityContext, provider As DorveTecWebServiceProvider, svc As DorveTecWebService, callback As AsyncCallback, state As Object) As IAsyncResult
-        Dim result As IAsyncResult = svc.BeginServiceInfoGetVersionNumber(callback, state)
-        Return result
+        Return svc.BeginServiceInfoGetVersionNumber(callback, state)
     End Function
 
     Protected Overrides Function EndWebServiceCall(svc As DorveTecWebService, result As IAsyncResult) As Integer
-        Dim reply As Integer = svc.EndServiceInfoGetVersionNumber(result)
-        Return reply
+        Return svc.EndServiceInfoGetVersionNumber(result)
     End Function
 End Class

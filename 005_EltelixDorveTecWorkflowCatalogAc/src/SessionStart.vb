@@ -45,9 +45,7 @@ Public NotInheritable Class SessionStart
   ''' </summary>
   Protected Overrides Function BeginWebServiceRequest(svc As DorveTecWebService, request As SessionStartRequest, callback As System.AsyncCallback, state As Object) As System.IAsyncResult
 
-    Dim result As IAsyncResult = svc.BeginSessionStart(request, callback, state)
-
-    Return result
+    Return svc.BeginSessionStart(request, callback, state)
 
   End Function
 
@@ -57,8 +55,7 @@ Public NotInheritable Class SessionStart
   ''' </summary>
   Protected Overrides Function EndWebServiceRequest(svc As DorveTecWebService, result As System.IAsyncResult) As SessionStartReply
 
-    Dim reply As SessionStartReply = svc.EndSessionStart(result)
-    Return reply
+    Return svc.EndSessionStart(result)
 
   End Function
 

@@ -36,16 +36,12 @@ Public NotInheritable Class SimpleDataListLoad
   ''' </summary>
   Protected Overrides Function BeginWebServiceRequest(svc As ServiceProxy.DorveTecWebService, request As SimpleDataListLoadRequest, callback As System.AsyncCallback, state As Object) As System.IAsyncResult
 
-    Dim result As IAsyncResult = svc.BeginSimpleDataListLoad(request, callback, state)
-
-    Return result
+    Return svc.BeginSimpleDataListLoad(request, callback, state)
   End Function
 
   Protected Overrides Function EndWebServiceRequest(svc As ServiceProxy.DorveTecWebService, result As System.IAsyncResult) As SimpleDataListLoadReply
 
-    Dim reply As SimpleDataListLoadReply = svc.EndSimpleDataListLoad(result)
-
-    Return reply
+    Return svc.EndSimpleDataListLoad(result)
 
   End Function
 
