@@ -126,7 +126,6 @@ Public NotInheritable Class WebServiceScope
 
     context.Properties.Add(PARENT_WEBSERVICESCOPE_PROPERTYKEY, myProperty)
 
-    Dim current As WebServiceScopeDescriptor = WebServiceScopeDescriptor.Current
     Dim handler As CompletionCallback
 
     handler = New CompletionCallback(AddressOf trackEnterActivityCompletedCallback)
