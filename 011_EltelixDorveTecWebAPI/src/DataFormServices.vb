@@ -132,8 +132,7 @@ Public NotInheritable Class DataFormServices
                 Return Nothing
             End If
 
-            Dim data As T = dataFactoryFunction.Invoke(reply)
-            Return data
+            Return dataFactoryFunction.Invoke(reply)
 
         Catch ex As System.Web.Services.Protocols.SoapException
             Throw New DorveTecWebServiceException(service.ResponseErrorHeaderValue, ex)
@@ -198,9 +197,8 @@ Public NotInheritable Class DataFormServices
     ''' </summary>
     Public Shared Function LoadResults(Of T)(ByVal provider As DorveTecWebServiceProvider, ByVal dataFactory As DataFormDataFactoryDelegate(Of T), ByVal request As DataFormLoadRequest) As T
 
-        Dim result As T = LoadResults(Of T)(provider, request, _
+        Return LoadResults(Of T)(provider, request, _
             Function(reply As DataFormLoadReply, req As DataFormLoadRequest) dataFactory.Invoke(reply, req))
-        Return result
 
     End Function
 
@@ -210,9 +208,8 @@ Public NotInheritable Class DataFormServices
     ''' </summary>
     Public Shared Function LoadResults(Of T)(ByVal provider As DorveTecWebServiceProvider, ByVal dataFactory As DataFormDataFactoryFromReplyDelegate(Of T), ByVal request As DataFormLoadRequest) As T
 
-        Dim result As T = LoadResults(Of T)(provider, request, _
+        Return LoadResults(Of T)(provider, request, _
             Function(reply As DataFormLoadReply) dataFactory.Invoke(reply))
-        Return result
 
     End Function
 

@@ -70,8 +70,7 @@ Public NotInheritable Class DataListServices
         service = provider.Service
 
         Try
-            Dim reply As DataListLoadReply = service.DataListLoad(request)
-            Return reply
+            Return service.DataListLoad(request)
 
         Catch ex As System.Web.Services.Protocols.SoapException
             Throw New DorveTecWebServiceException(service.ResponseErrorHeaderValue, ex)
@@ -81,8 +80,7 @@ Public NotInheritable Class DataListServices
     End Function
 
     Public Shared Function LoadResults(Of T)(ByVal provider As DorveTecWebServiceProvider, ByVal rowFactory As DataListRowFactoryDelegate(Of T), ByVal request As DataListLoadRequest) As T()
-        Dim result As T() = LoadResults(Of T)(provider, request, Function(rowValues As String()) rowFactory.Invoke(rowValues))
-        Return result
+        Return LoadResults(Of T)(provider, request, Function(rowValues As String()) rowFactory.Invoke(rowValues))
     End Function
 
     ''' <summary>
@@ -91,8 +89,7 @@ Public NotInheritable Class DataListServices
     Public Shared Function GetListRows(Of T)(ByVal provider As DorveTecWebServiceProvider, ByVal rowFactory As DataListRowFactoryDelegate(Of T), ByVal request As DataListLoadRequest) As T()
 
         'for backwards compatibility
-        Dim listRows() As T = LoadResults(Of T)(provider, rowFactory, request)
-        Return listRows
+        Return LoadResults(Of T)(provider, rowFactory, request)
 
     End Function
 

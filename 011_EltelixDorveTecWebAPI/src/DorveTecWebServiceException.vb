@@ -68,8 +68,7 @@ Public Class DorveTecWebServiceException
     If (ex Is Nothing) Then
       Throw New System.ArgumentNullException("ex")
     End If
-    Dim ve As New DorveTecWebServiceException(serviceProxy.ResponseErrorHeaderValue, ex)
-    Throw ve
+    Throw New DorveTecWebServiceException(serviceProxy.ResponseErrorHeaderValue, ex)
   End Sub
 
   Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)

@@ -60,10 +60,7 @@ Public NotInheritable Class SearchListServices
                     ' Duplicate IDs are dropped, so the result can be shorter than the row count.
                     ' For example, 4 rows covering 3 records yield 3 IDs.
                     Dim idsEnum = (From idVal As String In vals Select idVal).Distinct()
-                    Dim ids() As String
-                    ids = idsEnum.ToArray
-
-                    Return ids
+                    Return idsEnum.ToArray
                 Else
                     Return New String() {}
                 End If
