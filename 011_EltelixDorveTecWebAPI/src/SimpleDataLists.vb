@@ -30,13 +30,13 @@ Public NotInheritable Class SimpleDataLists
         ' A reply with Nothing or empty rows yields an empty array rather than Nothing.
         If Not reply.Rows Is Nothing AndAlso reply.Rows.Length > 0 Then
             Dim dataList As SimpleDataListsData
-            For Each btt As ServiceProxy.SimpleDataListResultRow In reply.Rows
+            For Each row As ServiceProxy.SimpleDataListResultRow In reply.Rows
                 ' The values are passed in the constructor's order: value, label, description,
                 ' image key.
-                dataList = New SimpleDataListsData(btt.Value,
-                                 btt.Label,
-                                 btt.Description,
-                                 btt.ImageKey)
+                dataList = New SimpleDataListsData(row.Value,
+                                 row.Label,
+                                 row.Description,
+                                 row.ImageKey)
                 dataLists.Add(dataList)
             Next
         End If
