@@ -1039,7 +1039,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("BIRTHDATE", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-          'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+          ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1168,7 +1168,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("DECEASEDDATE", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-          'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+          ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1328,7 +1328,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("ORG_NUMEMPLOYEES", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-         'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+         ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1346,7 +1346,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("ORG_NUMSUBSIDIARIES", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-         'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+         ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1405,7 +1405,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("SPOUSE_BIRTHDATE", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-          'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+          ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1502,7 +1502,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("BUSINESS_NUMEMPLOYEES", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-         'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+         ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1520,7 +1520,7 @@ Namespace AddForms.BatchConstituentUpdate
       If dfi.TryGetValue("BUSINESS_NUMSUBSIDIARIES", dfv) Then
         If dfv IsNot Nothing Then
           oValue = dfv.Value
-         'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+         ' If the field has no value, we end up in here, as the value is DBNull.Value
           'Special case: the value of the property in an add form data model is always pre-initialized
           If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
             If TypeOf (oValue) Is String Then
@@ -1768,7 +1768,7 @@ Namespace AddForms.BatchConstituentUpdate
       dfi.SetValueIfNotNull("SEQUENCE", oValue)
       oValue = PRIMARYRECORDID
       dfi.SetValueIfNotNull("PRIMARYRECORDID", oValue)
-      'BBB #65705: submit needs constituenttypecode
+      ' Submit needs constituenttypecode
       oValue = CONSTITUENTTYPECODE
       ' CONSTITUENTTYPECODE is a non-nullable enum, so it is always handed on with a value. Its
       ' boxed enum type is passed as is, not as the Byte that SetValues reads.
@@ -2631,7 +2631,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("STARTDATE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -2649,7 +2649,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("ENDDATE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -2708,7 +2708,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("CERTIFICATIONDATA", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -2738,7 +2738,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("SEQUENCE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -2999,7 +2999,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("SEASONALSTARTDATE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -3017,7 +3017,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("SEASONALENDDATE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -3044,7 +3044,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("SEQUENCE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -3063,7 +3063,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("STARTTIME", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -3081,7 +3081,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("ENDTIME", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
@@ -3259,7 +3259,7 @@ Namespace AddForms.BatchConstituentUpdate
         If dfi.TryGetValue("SEQUENCE", dfv) Then
           If dfv IsNot Nothing Then
             oValue = dfv.Value
-           'BBB #65360': if the field has no value, we end up in here, as the value is DBNull.Value
+           ' If the field has no value, we end up in here, as the value is DBNull.Value
             'Special case: the value of the property in an add form data model is always pre-initialized
             If (oValue IsNot Nothing) AndAlso (oValue IsNot DBNull.Value) Then
               If TypeOf (oValue) Is String Then
