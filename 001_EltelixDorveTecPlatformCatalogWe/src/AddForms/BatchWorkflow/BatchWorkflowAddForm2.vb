@@ -132,7 +132,7 @@ Public NotInheritable Class BatchWorkflowAddForm2Data
 		' begin property group for NAME
 		sValue = Nothing
 		If dfi.TryGetValueForPropertyAssignment("NAME", sValue) Then
-			Me.NAME = CType(sValue, String)
+			Me.NAME = sValue
 		End If
 	End Sub
 

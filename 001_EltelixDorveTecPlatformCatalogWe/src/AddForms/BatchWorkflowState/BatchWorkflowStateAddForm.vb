@@ -190,29 +190,29 @@ Public NotInheritable Class BatchWorkflowStateAddFormData
 		' begin property group for NAME
 		sValue = Nothing
 		If dfi.TryGetValueForPropertyAssignment("NAME", sValue) Then
-			Me.NAME = CType(sValue, String)
+			Me.NAME = sValue
 		End If
 		' Each flag is reset before its lookup and assigned only on success. Fields missing from
 		' the item keep their constructor defaults, so ALLOWEDIT stays True.
 		blValue = False
 		If dfi.TryGetValueForPropertyAssignment("ALLOWCOMMIT", blValue) Then
-			Me.ALLOWCOMMIT = CType(blValue, Boolean)
+			Me.ALLOWCOMMIT = blValue
 		End If
 		blValue = False
 		If dfi.TryGetValueForPropertyAssignment("ENFORCETOTALMATCHING", blValue) Then
-			Me.ENFORCETOTALMATCHING = CType(blValue, Boolean)
+			Me.ENFORCETOTALMATCHING = blValue
 		End If
 		blValue = False
 		If dfi.TryGetValueForPropertyAssignment("ISINITIALSTATE", blValue) Then
-			Me.ISINITIALSTATE = CType(blValue, Boolean)
+			Me.ISINITIALSTATE = blValue
 		End If
 		blValue = False
 		If dfi.TryGetValueForPropertyAssignment("ALLOWEDIT", blValue) Then
-			Me.ALLOWEDIT = CType(blValue, Boolean)
+			Me.ALLOWEDIT = blValue
 		End If
 		byValue = 0
 		If dfi.TryGetValueForPropertyAssignment("OVERDUEIN", byValue) Then
-			Me.OVERDUEIN = CType(byValue, Byte)
+			Me.OVERDUEIN = byValue
 		End If
 		itemValue = Nothing
 		dataFormFieldValue = Nothing
@@ -355,17 +355,17 @@ Public NotInheritable Class BatchWorkflowStateAddFormData
 			' The Guid is assigned only on success, so ID and SYSTEMROLEID stay Nothing when
 			' absent from the item.
 			If dfi.TryGetValueForPropertyAssignment("ID", gValue) Then
-				Me.ID = CType(gValue, System.Guid)
+				Me.ID = gValue
 			End If
 			' begin property group for SYSTEMROLEID
 			gValue = Guid.Empty
 			If dfi.TryGetValueForPropertyAssignment("SYSTEMROLEID", gValue) Then
-				Me.SYSTEMROLEID = CType(gValue, System.Guid)
+				Me.SYSTEMROLEID = gValue
 			End If
 			' begin property group for NAME
 			sValue = Nothing
 			If dfi.TryGetValueForPropertyAssignment("NAME", sValue) Then
-				Me.NAME = CType(sValue, String)
+				Me.NAME = sValue
 			End If
 			itemValue = Nothing
 			dataFormFieldValue = Nothing

@@ -677,92 +677,92 @@ Namespace AddForms.BusinessProcessJob
 			Dim hlp As Object = Nothing
 
 			hlp = BUSINESSPROCESSTYPE
-			result.SetValueIfNotNull("BUSINESSPROCESSTYPE", CType(hlp, Object))
+			result.SetValueIfNotNull("BUSINESSPROCESSTYPE", hlp)
 
 			hlp = JOBNAME
-			result.SetValueIfNotNull("JOBNAME", CType(hlp, Object))
+			result.SetValueIfNotNull("JOBNAME", hlp)
 
 			hlp = DESCRIPTION
-			result.SetValueIfNotNull("DESCRIPTION", CType(hlp, Object))
+			result.SetValueIfNotNull("DESCRIPTION", hlp)
 
 			' Enum fields box to a non-null value, so they are always written, including the 0 of
 			' a field that was never set.
 			hlp = SCHEDULEFREQUENCYTYPE
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYTYPE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYTYPE", hlp)
 
 			' ENABLESCHEDULE is True unless changed, so it is written even when the caller never
 			' touches it.
 			hlp = ENABLESCHEDULE
-			result.SetValueIfNotNull("ENABLESCHEDULE", CType(hlp, Object))
+			result.SetValueIfNotNull("ENABLESCHEDULE", hlp)
 
 			hlp = SCHEDULEONCEDATE
-			result.SetValueIfNotNull("SCHEDULEONCEDATE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEONCEDATE", hlp)
 
 			hlp = SCHEDULEONCETIME
-			result.SetValueIfNotNull("SCHEDULEONCETIME", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEONCETIME", hlp)
 
 			hlp = SCHEDULEFREQUENCYEVERY
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYEVERY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYEVERY", hlp)
 
 			hlp = SCHEDULEFREQUENCYINTERVAL
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYINTERVAL", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYINTERVAL", hlp)
 
 			hlp = SCHEDULEWEEKLYMONDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYMONDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYMONDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYTUESDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYTUESDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYTUESDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYWEDNESDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYWEDNESDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYWEDNESDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYTHURSDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYTHURSDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYTHURSDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYFRIDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYFRIDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYFRIDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYSATURDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYSATURDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYSATURDAY", hlp)
 
 			hlp = SCHEDULEWEEKLYSUNDAY
-			result.SetValueIfNotNull("SCHEDULEWEEKLYSUNDAY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEWEEKLYSUNDAY", hlp)
 
 			hlp = SCHEDULEFREQUENCYMONTHLYISRELATIVE
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYISRELATIVE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYISRELATIVE", hlp)
 
 			hlp = SCHEDULEFREQUENCYMONTHLYINTERVAL
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYINTERVAL", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYINTERVAL", hlp)
 
 			hlp = SCHEDULEFREQUENCYMONTHLYRELATIVEINTERVAL
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYRELATIVEINTERVAL", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYRELATIVEINTERVAL", hlp)
 
 			hlp = SCHEDULEFREQUENCYMONTHLYRELATIVEFREQUENCY
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYRELATIVEFREQUENCY", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYMONTHLYRELATIVEFREQUENCY", hlp)
 
 			hlp = SCHEDULEFREQUENCYSUBDAYTYPE
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYTYPE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYTYPE", hlp)
 
 			hlp = SCHEDULEFREQUENCYSUBDAYISRELATIVE
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYISRELATIVE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYISRELATIVE", hlp)
 
 			hlp = SCHEDULEFREQUENCYSUBDAYINTERVAL
-			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYINTERVAL", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEFREQUENCYSUBDAYINTERVAL", hlp)
 
 			hlp = SCHEDULEACTIVESTARTTIME
-			result.SetValueIfNotNull("SCHEDULEACTIVESTARTTIME", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEACTIVESTARTTIME", hlp)
 
 			hlp = SCHEDULEACTIVEENDTIME
-			result.SetValueIfNotNull("SCHEDULEACTIVEENDTIME", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEACTIVEENDTIME", hlp)
 
 			hlp = SCHEDULEACTIVESTARTDATE
-			result.SetValueIfNotNull("SCHEDULEACTIVESTARTDATE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEACTIVESTARTDATE", hlp)
 
 			hlp = SCHEDULEACTIVEENDDATE
-			result.SetValueIfNotNull("SCHEDULEACTIVEENDDATE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULEACTIVEENDDATE", hlp)
 
 			hlp = SCHEDULENOENDDATE
-			result.SetValueIfNotNull("SCHEDULENOENDDATE", CType(hlp, Object))
+			result.SetValueIfNotNull("SCHEDULENOENDDATE", hlp)
 
 			Return result
 		End Function

@@ -220,7 +220,7 @@ Namespace AddForms.SmartQuery
 
       objValue = Me.TYPEID
       ' A TYPEID without a value boxes to Nothing, not to Guid.Empty.
-      dataFormItem.SetValueIfNotNull("TYPEID", CType(objValue, Object))
+      dataFormItem.SetValueIfNotNull("TYPEID", objValue)
 
       objValue = Me.TYPE
       dataFormItem.SetValueIfNotNull("TYPE", objValue)
@@ -370,23 +370,23 @@ Namespace AddForms.SmartQuery
         Dim dataFormItem As New DataFormItem()
         Dim objValue As Object = Nothing
         objValue = Me.CAPTION
-        dataFormItem.SetValueIfNotNull("CAPTION", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("CAPTION", objValue)
 
         objValue = Me.TYPE
         ' A boxed enum is never Nothing, so TYPE is passed with a value on every save.
-        dataFormItem.SetValueIfNotNull("TYPE", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("TYPE", objValue)
 
         objValue = Me.ISFILTER
-        dataFormItem.SetValueIfNotNull("ISFILTER", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("ISFILTER", objValue)
 
         objValue = Me.FILTEROPERATOR
-        dataFormItem.SetValueIfNotNull("FILTEROPERATOR", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("FILTEROPERATOR", objValue)
 
         objValue = Me.COLUMNNAME
-        dataFormItem.SetValueIfNotNull("COLUMNNAME", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("COLUMNNAME", objValue)
 
         objValue = Me.PARENTPATH
-        dataFormItem.SetValueIfNotNull("PARENTPATH", CType(objValue, Object))
+        dataFormItem.SetValueIfNotNull("PARENTPATH", objValue)
 
         Return dataFormItem
 

@@ -361,7 +361,7 @@ Namespace EditForms.BatchNumberingScheme
                     obj = fTemp.Value
 
                     ' Nothing or DBNull leaves STARTSEQUENCE as it was; neither clears it.
-                    If Not obj Is Nothing AndAlso DirectCast(obj, Object) IsNot DBNull.Value Then
+                    If Not obj Is Nothing AndAlso obj IsNot DBNull.Value Then
                         '//In this case, the value in the dfi is a string, so we need to convert it.
                         If TypeOf obj Is [String] Then
                             STARTSEQUENCE = DataListUtility.DataListStringValueToInt(CStr(obj))
