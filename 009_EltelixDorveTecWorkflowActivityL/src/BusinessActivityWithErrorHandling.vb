@@ -156,10 +156,10 @@ Public NotInheritable Class BusinessActivityWithErrorHandling
         ' variables must be created before this call.
         flowStepTryCatch.Action = BuildTryCatchActivityStep()
 
-        Dim flowDecisionInvoiceCheck = New FlowDecision()
+        Dim flowDecisionActivityFailed = New FlowDecision()
         ' Only the True branch is linked. When the wrapped activity succeeds, the flag stays
         ' False and the flowchart ends.
-        flowDecisionInvoiceCheck.Condition = _variableActivityFailure
+        flowDecisionActivityFailed.Condition = _variableActivityFailure
 
         'if the activity fails then we need to wait for the completion of the task
         Dim flowStepWaitForTaskCompletion = New FlowStep() With {
@@ -198,8 +198,8 @@ Public NotInheritable Class BusinessActivityWithErrorHandling
 
         'link up the nodes
         flowchartActivity.StartNode = flowStepTryCatch
-        flowStepTryCatch.Next = flowDecisionInvoiceCheck
-        flowDecisionInvoiceCheck.True = flowStepWaitForTaskCompletion
+        flowStepTryCatch.Next = flowDecisionActivityFailed
+        flowDecisionActivityFailed.True = flowStepWaitForTaskCompletion
 
         flowStepWaitForTaskCompletion.Next = flowDecisionTaskCancelled
         flowDecisionTaskCancelled.True = flowStepTaskCancelledTrue
@@ -259,11 +259,11 @@ Public NotInheritable Class BusinessActivityWithErrorHandling
         ' log "Post batch: ", a line break, then "Timeout expired".
         exceptionSequence.Activities.Add(logMessageActivity)
 
-        Dim assign1 = New Assign(Of Boolean)() With {
+        Dim setActivityFailure = New Assign(Of Boolean)() With {
             .To = _variableActivityFailure,
             .Value = True
         }
-        exceptionSequence.Activities.Add(assign1)
+        exceptionSequence.Activities.Add(setActivityFailure)
 
         ' The task gets the same text as the log entry and the fixed category "Exception". Due
         ' date, page and Hidden are not set here.
