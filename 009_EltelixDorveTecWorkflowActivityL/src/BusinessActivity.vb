@@ -183,7 +183,7 @@ Public NotInheritable Class BusinessActivity
                     con,
                     newRecordIdValue,
                     workflowInstanceInfoId,
-                    CType(dorveTecWorkflowExt.ChangeAgentId, Guid?),
+                    dorveTecWorkflowExt.ChangeAgentId,
                     activityNameString,
                     descriptionString,
                     startedAt,
@@ -254,9 +254,9 @@ Public NotInheritable Class BusinessActivity
                 con.Open()
                 Call SPWrap.USP_BBWORKFLOW_BUSINESSACTIVITY_END.WrapperRoutines.ExecuteNonQuery(
                         con,
-                        CType(currentActivityRecordIdValue, Guid?),
-                        CType(changeAgentId, Guid?),
-                        CType(endedAt, DateTimeOffset?),
+                        currentActivityRecordIdValue,
+                        changeAgentId,
+                        endedAt,
                         endMessageString,
                         0,
                         0
