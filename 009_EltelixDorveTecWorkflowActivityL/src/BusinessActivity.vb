@@ -155,8 +155,7 @@ Public NotInheritable Class BusinessActivity
                     context.WorkflowInstanceId.ToString()))
         End If
 
-        Dim traceMessage As String = (String.Format("Starting business activity '{0}'", DisplayName))
-        WebHealthEvents.WorkflowTraceEvent.RaiseInfoEvent(traceMessage, 2010061640, Me)
+        WebHealthEvents.WorkflowTraceEvent.RaiseInfoEvent(String.Format("Starting business activity '{0}'", DisplayName), 2010061640, Me)
 
         Dim startedAt As DateTimeOffset
         ' Local wall-clock time, carrying the server's local offset.
@@ -218,8 +217,7 @@ Public NotInheritable Class BusinessActivity
                 executionContext.WorkflowInstanceId.ToString()))
         End If
 
-        Dim traceMessage As String = (String.Format("Ending business activity '{0}'", DisplayName))
-        WebHealthEvents.WorkflowTraceEvent.RaiseInfoEvent(traceMessage, 2010061655, Me)
+        WebHealthEvents.WorkflowTraceEvent.RaiseInfoEvent(String.Format("Ending business activity '{0}'", DisplayName), 2010061655, Me)
 
         ' get the current activity's persistent Id - we need this
         Dim currentActivityRecordIdValue As Guid = Me.BusinessActivityRecordId.Get(executionContext)

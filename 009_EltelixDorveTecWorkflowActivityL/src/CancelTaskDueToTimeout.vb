@@ -11,11 +11,9 @@ Public Class CancelTaskDueToTimeout
 
     Protected Overrides Sub Execute(ByVal context As CodeActivityContext)
 
-        Dim taskIdValue = Me.TaskId.Get(context)
-
         ' The id is passed on exactly as read. This activity makes no check of its own, not
         ' even for Guid.Empty.
-        ServiceUtility.CancelTaskDueToTimeout(taskIdValue, context)
+        ServiceUtility.CancelTaskDueToTimeout(Me.TaskId.Get(context), context)
 
     End Sub
 

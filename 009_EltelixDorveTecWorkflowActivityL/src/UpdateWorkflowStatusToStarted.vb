@@ -25,8 +25,7 @@ Public NotInheritable Class UpdateWorkflowStatusToStarted
         ' extension must be present in the context.
         Dim workflowExtension = ServiceUtility.GetDorveTecWorkflowExtension(context)
         Dim changeAgentId = workflowExtension.ChangeAgentId
-        Dim traceMessage = "updating status to started..."
-        WorkflowTraceEvent.RaiseInfoEvent(traceMessage, 2010061656, Me)
+        WorkflowTraceEvent.RaiseInfoEvent("updating status to started...", 2010061656, Me)
 
         ' A new connection is opened on each execution. The Using block disposes of it even when
         ' the stored procedure throws.
