@@ -29,7 +29,7 @@ Namespace DataLists.TopLevel
     Protected Overrides Function GetDataListRows(provider As DorveTecWebServiceProvider, activityContext As CodeActivityContext) As NewTasksListRow()
         ' The filter is read in this execution's context, so each run can pass different filter
         ' data. The value goes to GetRows as is.
-        Dim filterDataValue As NewTasksListFilterData = Me.FilterData.Get(CType(activityContext, ActivityContext))
+        Dim filterDataValue As NewTasksListFilterData = Me.FilterData.Get(activityContext)
         
         Return NewTasksList.GetRows(provider, filterDataValue)
         

@@ -27,7 +27,7 @@ Namespace DataLists.TopLevel
     Public Property FilterData() As InArgument(Of OptInFeaturesListFilterData)
     
     Protected Overrides Function GetDataListRows(provider As DorveTecWebServiceProvider, activityContext As CodeActivityContext) As OptInFeaturesListRow()
-        Dim filterDataValue As OptInFeaturesListFilterData = Me.FilterData.Get(CType(activityContext, ActivityContext))
+        Dim filterDataValue As OptInFeaturesListFilterData = Me.FilterData.Get(activityContext)
         
         Return OptInFeaturesList.GetRows(provider, filterDataValue)
         

@@ -27,7 +27,7 @@ Namespace DataLists.TopLevel
     
     Protected Overrides Function GetDataListRows(provider As DorveTecWebServiceProvider, activityContext As CodeActivityContext) As PagesListRow()
         ' The filter is read in the current context and handed to GetRows as is.
-        Dim filterDataValue As PagesListFilterData = Me.FilterData.Get(CType(activityContext, ActivityContext))
+        Dim filterDataValue As PagesListFilterData = Me.FilterData.Get(activityContext)
         
         Return PagesList.GetRows(provider, filterDataValue)
         

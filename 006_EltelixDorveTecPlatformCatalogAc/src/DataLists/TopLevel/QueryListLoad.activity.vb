@@ -26,7 +26,7 @@ Namespace DataLists.TopLevel
     Public Property FilterData() As InArgument(Of QueryListFilterData)
     
     Protected Overrides Function GetDataListRows(provider As DorveTecWebServiceProvider, activityContext As CodeActivityContext) As QueryListRow()
-        Dim filterDataValue As QueryListFilterData = Me.FilterData.Get(CType(activityContext, ActivityContext))
+        Dim filterDataValue As QueryListFilterData = Me.FilterData.Get(activityContext)
         
         Return QueryList.GetRows(provider, filterDataValue)
         
