@@ -393,9 +393,7 @@ Namespace DataForms
 			' The writer must be closed before sb is read, or buffered output is missing.
 			xmlWriter.Close()
 
-			Dim ret As String = sb.ToString()
-
-			Return ret
+			Return sb.ToString()
 		End Function
 
 		''' <summary>
@@ -843,8 +841,7 @@ Namespace DataForms
 
 			' For an XmlSchemaSet, we need to add our default namespace here.
 			Const ns = "bb_dorvetec_dataforms"
-			Dim qn = New XmlQualifiedName("DataFormFieldValue", ns)
-			Return qn
+			Return New XmlQualifiedName("DataFormFieldValue", ns)
 		End Function
 
 		''' <summary>
@@ -920,16 +917,14 @@ Namespace DataForms
 			' A created serializer is not stored, so each call builds a new one unless the
 			' XmlSerializer property has been set.
 			If (_fieldValueSerializer Is Nothing) Then
-				Dim fvs = CreateDataFormFieldValueXmlSerializer()
-				Return fvs
+				Return CreateDataFormFieldValueXmlSerializer()
 			Else
 				Return _fieldValueSerializer
 			End If
 		End Function
 
 		Public Shared Function CreateDataFormFieldValueXmlSerializer() As XmlSerializer
-			Dim serializer As XmlSerializer = New XmlSerializer(GetType(DataFormFieldValueSerializer))
-			Return serializer
+			Return New XmlSerializer(GetType(DataFormFieldValueSerializer))
 		End Function
 
 #End Region
@@ -1161,8 +1156,7 @@ Namespace DataForms
 
 		Public Shared Function GetXmlSchema() As XmlSchema
 			Dim documentStream As Stream = Common.GetResourceStream("DataFormItem.xsd")
-			Dim xs As XmlSchema = XmlSchema.Read(New XmlTextReader(documentStream), Nothing)
-			Return xs
+			Return XmlSchema.Read(New XmlTextReader(documentStream), Nothing)
 		End Function
 
 	End Class

@@ -543,8 +543,7 @@ Namespace DataForms
 
         Private Shared Function FieldStringValueToGuid(ByVal value As String) As Guid
             If String.IsNullOrEmpty(value) Then Return Guid.Empty
-            Dim result As New Guid(value)
-            Return result
+            Return New Guid(value)
         End Function
 
         Private Shared Function FieldStringValueToDecimal(ByVal value As String) As Decimal
@@ -581,8 +580,7 @@ Namespace DataForms
             If String.IsNullOrEmpty(value) Then Return Nothing
             ' The string must be in XML date format, for example 2010-05-01T13:00:00, not a locale
             ' format.
-            Dim result As DateTime = XmlConvert.ToDateTime(value, XmlDateTimeSerializationMode.Unspecified)
-            Return result
+            Return XmlConvert.ToDateTime(value, XmlDateTimeSerializationMode.Unspecified)
         End Function
 
         Private Shared Function FieldStringValueToInteger(ByVal value As String) As Integer
@@ -626,8 +624,7 @@ Namespace DataForms
         ''' </summary>
         Private Function GetDataFormFieldValueSerializer() As XmlSerializer
             If _fieldValueSerializer Is Nothing Then
-                Dim serializer As XmlSerializer = DataFormFieldValue.CreateDataFormFieldValueXmlSerializer()
-                Return serializer
+                Return DataFormFieldValue.CreateDataFormFieldValueXmlSerializer()
             End If
             Return _fieldValueSerializer
         End Function

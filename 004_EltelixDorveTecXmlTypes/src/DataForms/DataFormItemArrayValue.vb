@@ -54,8 +54,7 @@ Namespace DataForms
 			Dim valueArray As DataFormItemArrayValue = TryCast(value, DataFormItemArrayValue)
 			If valueArray IsNot Nothing Then Return valueArray.Items
 
-			Dim dataFormItems() As DataFormItem = TryCast(value, DataFormItem())
-			Return dataFormItems
+			Return TryCast(value, DataFormItem())
 		End Function
 
 		''' <summary>
@@ -64,8 +63,7 @@ Namespace DataForms
 		Public Shared Function GetDataFormItemArrayFromFieldValue(ByVal value As Object) As DataFormItemArrayValue
 			If value Is Nothing Then Return Nothing
 
-			Dim valueArray As DataFormItemArrayValue = TryCast(value, DataFormItemArrayValue)
-			Return valueArray
+			Return TryCast(value, DataFormItemArrayValue)
 		End Function
 
 
@@ -260,8 +258,7 @@ Namespace DataForms
 					Case FormFieldDataType.Money, FormFieldDataType.Decimal
 						Return XmlConvert.ToDecimal(fieldValue)
 					Case FormFieldDataType.Guid
-						Dim guidValue As Guid = New Guid(fieldValue)
-						Return guidValue
+						Return New Guid(fieldValue)
 					Case FormFieldDataType.Integer
 						Return CType(fieldValue, System.Int32)
 					Case FormFieldDataType.Long
