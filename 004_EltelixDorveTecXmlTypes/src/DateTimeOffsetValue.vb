@@ -85,9 +85,7 @@ Public NotInheritable Class DateTimeOffsetValue
 		' dt has Kind Utc with a nonzero offset, or Kind Local with an offset other than the local
 		' zone. Every ToString and conversion depends on this call.
 		Dim ts As New TimeSpan(0, _offsetMinutes, 0)
-		Dim dto As New DateTimeOffset(dt, ts)
-
-		Return dto
+		Return New DateTimeOffset(dt, ts)
 	End Function
 
 	''' <summary>
@@ -145,9 +143,7 @@ Public NotInheritable Class DateTimeOffsetValue
 		If dtoValue Is Nothing Then Return Nothing
 
 		Dim dto As DateTimeOffset = dtoValue.ToDateTimeOffset
-		Dim dtoString As String = dto.ToString("o")
-
-		Return dtoString
+		Return dto.ToString("o")
 	End Operator
 
 	''' <summary>
@@ -159,9 +155,7 @@ Public NotInheritable Class DateTimeOffsetValue
 		' with a zero offset, not an error.
 		If dtoValue Is Nothing Then Return Nothing
 
-		Dim dto As DateTimeOffset = dtoValue.ToDateTimeOffset
-
-		Return dto
+		Return dtoValue.ToDateTimeOffset
 	End Operator
 
 	''' <summary>
@@ -190,8 +184,7 @@ Public NotInheritable Class DateTimeOffsetValue
 		' RoundtripKind keeps the offset as written. The Nothing provider means the current
 		' culture is used.
 		Dim dateTimeOffset As DateTimeOffset = DateTimeOffset.Parse(roundTripDateString, Nothing, DateTimeStyles.RoundtripKind)
-		Dim dateTimeOffsetValue As New DateTimeOffsetValue(dateTimeOffset)
-		Return dateTimeOffsetValue
+		Return New DateTimeOffsetValue(dateTimeOffset)
 	End Function
 
 	''' <summary>

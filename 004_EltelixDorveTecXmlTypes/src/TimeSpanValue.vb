@@ -90,8 +90,7 @@ Public NotInheritable Class TimeSpanValue
 #Region " Public Methods "
 
   Public Function ToTimeSpan() As TimeSpan
-    Dim ts As New TimeSpan(_ticks)
-    Return ts
+    Return New TimeSpan(_ticks)
   End Function
 
   ''' <summary>
