@@ -128,8 +128,7 @@ Imports System.Globalization
                 End If
                 Return decimalValue
             Case FormFieldDataType.Guid
-                Dim g As Guid = New Guid(valueText)
-                Return g
+                Return New Guid(valueText)
             Case FormFieldDataType.Integer
                 ' CInt uses the current culture and rounds half to even, so "2.5" gives 2.
                 ' Text outside the Integer range throws OverflowException.

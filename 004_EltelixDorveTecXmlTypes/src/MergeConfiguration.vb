@@ -34,9 +34,7 @@ Public Class MergeConfiguration
     ''' </summary>
     Public Shared Function CreateFromXml(ByVal xml As String) As MergeConfiguration
 
-        Dim spec As MergeConfiguration = Common.CreateFromXML(Of MergeConfiguration)(xml, _schemaSet)
-
-        Return spec
+        Return Common.CreateFromXML(Of MergeConfiguration)(xml, _schemaSet)
 
     End Function
 End Class

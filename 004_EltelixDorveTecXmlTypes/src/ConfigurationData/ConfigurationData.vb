@@ -39,8 +39,7 @@ Namespace ConfigurationData
             If String.IsNullOrEmpty(xml) = False Then
                 Using textReader As New StringReader(xml)
                     Dim serializer As New XmlSerializer(GetType(ConfigurationDataInstances))
-                    Dim instance As ConfigurationDataInstances = DirectCast(serializer.Deserialize(textReader), ConfigurationDataInstances)
-                    Return instance
+                    Return DirectCast(serializer.Deserialize(textReader), ConfigurationDataInstances)
                 End Using
             Else
                 Throw New Exception("There are no configuration data instances.")
@@ -83,8 +82,7 @@ Namespace ConfigurationData
             If String.IsNullOrEmpty(xml) = False Then
                 Using textReader As New StringReader(xml)
                     Dim serializer As New XmlSerializer(GetType(ConfigurationData))
-                    Dim instance As ConfigurationData = DirectCast(serializer.Deserialize(textReader), ConfigurationData)
-                    Return instance
+                    Return DirectCast(serializer.Deserialize(textReader), ConfigurationData)
                 End Using
             Else
                 Throw New Exception("There is no configuration data.")

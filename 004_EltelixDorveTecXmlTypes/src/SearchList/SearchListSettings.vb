@@ -42,8 +42,7 @@ Namespace SearchList
         ''' No schema check and no business rules are applied to search list settings.
         ''' </summary>
         Public Shared Function CreateFromXml(ByVal xml As String) As SearchListSettings
-            Dim settings As SearchListSettings = XmlTypes.Common.CreateFromXML(Of SearchListSettings)(xml)
-            Return settings
+            Return XmlTypes.Common.CreateFromXML(Of SearchListSettings)(xml)
         End Function
 
         Public Function ToXml() As String
