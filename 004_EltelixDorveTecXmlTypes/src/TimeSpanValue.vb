@@ -326,7 +326,7 @@ Public NotInheritable Class TimeSpanValue
     Dim tempPrecision As Integer = precision
 
     'Handle invalid precision values
-    If tempPrecision < 0 OrElse tempPrecision > 7 Then
+    If tempPrecision < 0 OrElse tempPrecision > MAX_PRECISION Then
       tempPrecision = 0
     End If
 
