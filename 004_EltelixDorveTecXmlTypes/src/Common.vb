@@ -14,13 +14,13 @@ Module Common
 	Friend Function GetResourceStream(ByVal fileName As String) As Stream
 		' The type overload prefixes the name with Common's namespace. A resource only matches
 		' if it was embedded under that namespace plus fileName.
-		Dim stream1 As Stream = Assembly.GetExecutingAssembly.GetManifestResourceStream(GetType(Common), fileName)
+		Dim resourceStream As Stream = Assembly.GetExecutingAssembly.GetManifestResourceStream(GetType(Common), fileName)
 
-		If stream1 Is Nothing Then
+		If resourceStream Is Nothing Then
 			Throw New Exception("Unable to extract '" & fileName & "' file from resources - make sure the file exists and is flagged as an Embedded Resource.")
 		End If
 
-		Return stream1
+		Return resourceStream
 	End Function
 
 #End Region

@@ -96,9 +96,9 @@ Public NotInheritable Class DataListSpec
 		If bValidate = False Then
 			Return Common.CreateFromXML(Of DataListSpec)(xml)
 		Else
-			Dim sin As DataListSpec = Common.CreateFromXML(Of DataListSpec)(xml, _schemaSet)
-			Validate(sin)
-			Return sin
+			Dim spec As DataListSpec = Common.CreateFromXML(Of DataListSpec)(xml, _schemaSet)
+			Validate(spec)
+			Return spec
 		End If
 	End Function
 

@@ -152,16 +152,16 @@ Imports System.Xml.Schema
            End If
 
            If spec.ImplementationType = CatalogImplementationType.SP Then
-               Dim sj As SPCatalogImplementation = CType(spec.Item, SPCatalogImplementation)
-               If Not sj Is Nothing Then
+               Dim imp As SPCatalogImplementation = CType(spec.Item, SPCatalogImplementation)
+               If Not imp Is Nothing Then
                    ' This is a substring test that is case-sensitive. Only SPName is trimmed, so
                    ' " USP_X " passes if the SQL contains "USP_X".
-                   If Not sj.CreateProcedureSQL.Contains(Trim(sj.SPName)) Then
-                       Throw New Exception("The SPName attribute '" & sj.SPName & "' specified is not a part of the CreateProcedureSQL element.")
+                   If Not imp.CreateProcedureSQL.Contains(Trim(imp.SPName)) Then
+                       Throw New Exception("The SPName attribute '" & imp.SPName & "' specified is not a part of the CreateProcedureSQL element.")
                    End If
                End If
 
-               SPCatalogImplementation.Validate(sj, spec.CatalogType)
+               SPCatalogImplementation.Validate(imp, spec.CatalogType)
            End If
 
            ' This block is skipped when there is no form metadata. The optional and persistent

@@ -87,14 +87,14 @@ Public Shared Function CreateFromXML(ByVal xml As String, ByVal bValidate As Boo
     ''' <remarks></remarks>
     Public Shared Sub Validate(ByVal spec As SimpleDataListSpec)
         If spec.ImplementationType = CatalogImplementationType.SP Then
-            Dim sj As SPCatalogImplementation = CType(spec.Item, SPCatalogImplementation)
-            If Not sj Is Nothing Then
+            Dim imp As SPCatalogImplementation = CType(spec.Item, SPCatalogImplementation)
+            If Not imp Is Nothing Then
                 ' This is a case-sensitive substring test, and only SPName is trimmed.
-                If Not sj.CreateProcedureSQL.Contains(Trim(sj.SPName)) Then
-                    Throw New Exception("The SPName attribute '" & sj.SPName & "' specified is not a part of the CreateProcedureSQL element.")
+                If Not imp.CreateProcedureSQL.Contains(Trim(imp.SPName)) Then
+                    Throw New Exception("The SPName attribute '" & imp.SPName & "' specified is not a part of the CreateProcedureSQL element.")
                 End If
             End If
-            SPCatalogImplementation.Validate(sj, spec.CatalogType)
+            SPCatalogImplementation.Validate(imp, spec.CatalogType)
         End If
 
         ' The metadata is serialized back to XML and read again only to raise errors. The
