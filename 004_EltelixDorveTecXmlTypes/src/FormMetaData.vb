@@ -111,13 +111,13 @@ Public NotInheritable Class FormMetaData
     ''' compared ignoring case. An empty IDField is not checked. UIActions are allowed only in
     ''' repeater view mode.
     ''' </summary>
-    Private Shared Sub ValdiateCollectionFieldDescriptor(ByVal [field] As FormField)
+    Private Shared Sub ValidateCollectionFieldDescriptor(ByVal [field] As FormField)
         Dim collectionFieldDescriptor As CollectionFieldDescriptor = CType([field].Item, CollectionFieldDescriptor)
         Dim foundIDField As Boolean = False
 
         For Each _nestedField As FormField In collectionFieldDescriptor.Fields
             If _nestedField.IsCollectionField Then
-                ValdiateCollectionFieldDescriptor(_nestedField)
+                ValidateCollectionFieldDescriptor(_nestedField)
             End If
             If String.Equals(_nestedField.FieldID, collectionFieldDescriptor.IDField, StringComparison.OrdinalIgnoreCase) Then
                 foundIDField = True
@@ -180,7 +180,7 @@ Public NotInheritable Class FormMetaData
                 End If
 
                 If (ff.IsCollectionField) Then
-                    ValdiateCollectionFieldDescriptor(ff)
+                    ValidateCollectionFieldDescriptor(ff)
                 End If
 
                 If (ff.IsHtmlField) Then

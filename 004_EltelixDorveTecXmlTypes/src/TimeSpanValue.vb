@@ -161,14 +161,14 @@ Public NotInheritable Class TimeSpanValue
     s = s.Trim().ToUpper()
 
     'If they give us only one digit, assume they meant the hour.
-    Dim sLenth = s.Length
+    Dim sLength = s.Length
     ' Pads so two-digit hour patterns can match. For example, "9" becomes "09" and "930" becomes
     ' "0930".
-    If sLenth = 1 Then
+    If sLength = 1 Then
       s = "0" & s
 
       'If they give us three digits assume that they meant hour:minute with no AM/PM specifier
-    ElseIf sLenth = 3 AndAlso IsNumeric(s) Then
+    ElseIf sLength = 3 AndAlso IsNumeric(s) Then
       s = "0" & s
     End If
 
