@@ -28,9 +28,8 @@ Namespace EditForms.AlternateLookupID
     ''' field.
     ''' </summary>
     Protected Overrides Sub AssignValuesToFormData(ByVal context As CodeActivityContext, fd As AlternateLookupIDEditFormData)
-      ' This upcast always succeeds, because InArgument.Get takes an ActivityContext.
-      If (Me.ALTERNATELOOKUPIDTYPECODEID.Expression IsNot Nothing) Then fd.ALTERNATELOOKUPIDTYPECODEID = Me.ALTERNATELOOKUPIDTYPECODEID.Get(DirectCast(context, ActivityContext))
-      If (Me.ALTERNATELOOKUPID.Expression IsNot Nothing) Then fd.ALTERNATELOOKUPID = Me.ALTERNATELOOKUPID.Get(DirectCast(context, ActivityContext))
+      If (Me.ALTERNATELOOKUPIDTYPECODEID.Expression IsNot Nothing) Then fd.ALTERNATELOOKUPIDTYPECODEID = Me.ALTERNATELOOKUPIDTYPECODEID.Get(context)
+      If (Me.ALTERNATELOOKUPID.Expression IsNot Nothing) Then fd.ALTERNATELOOKUPID = Me.ALTERNATELOOKUPID.Get(context)
     End Sub
 
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As AlternateLookupIDEditFormData

@@ -101,15 +101,14 @@ Namespace EditForms.BatchConstituentUpdate
     ''' touches only the bound fields, and every other field keeps its loaded value.
     ''' </summary>
     Protected Overrides Sub AssignValuesToFormData(ByVal context As CodeActivityContext, fd As ConstituentUpdateBatchBusinessAddressValidationEditDataFormData)
-      ' This upcast always succeeds, because InArgument.Get takes an ActivityContext.
-      If (Me.BUSINESS_COUNTRYID.Expression IsNot Nothing) Then fd.BUSINESS_COUNTRYID = Me.BUSINESS_COUNTRYID.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_ADDRESSBLOCK.Expression IsNot Nothing) Then fd.BUSINESS_ADDRESSBLOCK = Me.BUSINESS_ADDRESSBLOCK.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_CITY.Expression IsNot Nothing) Then fd.BUSINESS_CITY = Me.BUSINESS_CITY.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_STATEID.Expression IsNot Nothing) Then fd.BUSINESS_STATEID = Me.BUSINESS_STATEID.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_POSTCODE.Expression IsNot Nothing) Then fd.BUSINESS_POSTCODE = Me.BUSINESS_POSTCODE.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_CART.Expression IsNot Nothing) Then fd.BUSINESS_CART = Me.BUSINESS_CART.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_DPC.Expression IsNot Nothing) Then fd.BUSINESS_DPC = Me.BUSINESS_DPC.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_LOT.Expression IsNot Nothing) Then fd.BUSINESS_LOT = Me.BUSINESS_LOT.Get(DirectCast(context, ActivityContext))
+      If (Me.BUSINESS_COUNTRYID.Expression IsNot Nothing) Then fd.BUSINESS_COUNTRYID = Me.BUSINESS_COUNTRYID.Get(context)
+      If (Me.BUSINESS_ADDRESSBLOCK.Expression IsNot Nothing) Then fd.BUSINESS_ADDRESSBLOCK = Me.BUSINESS_ADDRESSBLOCK.Get(context)
+      If (Me.BUSINESS_CITY.Expression IsNot Nothing) Then fd.BUSINESS_CITY = Me.BUSINESS_CITY.Get(context)
+      If (Me.BUSINESS_STATEID.Expression IsNot Nothing) Then fd.BUSINESS_STATEID = Me.BUSINESS_STATEID.Get(context)
+      If (Me.BUSINESS_POSTCODE.Expression IsNot Nothing) Then fd.BUSINESS_POSTCODE = Me.BUSINESS_POSTCODE.Get(context)
+      If (Me.BUSINESS_CART.Expression IsNot Nothing) Then fd.BUSINESS_CART = Me.BUSINESS_CART.Get(context)
+      If (Me.BUSINESS_DPC.Expression IsNot Nothing) Then fd.BUSINESS_DPC = Me.BUSINESS_DPC.Get(context)
+      If (Me.BUSINESS_LOT.Expression IsNot Nothing) Then fd.BUSINESS_LOT = Me.BUSINESS_LOT.Get(context)
     End Sub
 #End Region
 
@@ -137,14 +136,14 @@ Namespace EditForms.BatchConstituentUpdate
     ''' changes the city and leaves the other seven fields as loaded.
     ''' </summary>
     Protected Overrides Sub AssignValuesToFormData(ByVal context As CodeActivityContext, fd As ConstituentUpdateBatchBusinessAddressValidationEditDataFormData)
-      If (Me.BUSINESS_COUNTRYID.Expression IsNot Nothing) Then fd.BUSINESS_COUNTRYID = Me.BUSINESS_COUNTRYID.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_ADDRESSBLOCK.Expression IsNot Nothing) Then fd.BUSINESS_ADDRESSBLOCK = Me.BUSINESS_ADDRESSBLOCK.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_CITY.Expression IsNot Nothing) Then fd.BUSINESS_CITY = Me.BUSINESS_CITY.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_STATEID.Expression IsNot Nothing) Then fd.BUSINESS_STATEID = Me.BUSINESS_STATEID.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_POSTCODE.Expression IsNot Nothing) Then fd.BUSINESS_POSTCODE = Me.BUSINESS_POSTCODE.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_CART.Expression IsNot Nothing) Then fd.BUSINESS_CART = Me.BUSINESS_CART.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_DPC.Expression IsNot Nothing) Then fd.BUSINESS_DPC = Me.BUSINESS_DPC.Get(DirectCast(context, ActivityContext))
-      If (Me.BUSINESS_LOT.Expression IsNot Nothing) Then fd.BUSINESS_LOT = Me.BUSINESS_LOT.Get(DirectCast(context, ActivityContext))
+      If (Me.BUSINESS_COUNTRYID.Expression IsNot Nothing) Then fd.BUSINESS_COUNTRYID = Me.BUSINESS_COUNTRYID.Get(context)
+      If (Me.BUSINESS_ADDRESSBLOCK.Expression IsNot Nothing) Then fd.BUSINESS_ADDRESSBLOCK = Me.BUSINESS_ADDRESSBLOCK.Get(context)
+      If (Me.BUSINESS_CITY.Expression IsNot Nothing) Then fd.BUSINESS_CITY = Me.BUSINESS_CITY.Get(context)
+      If (Me.BUSINESS_STATEID.Expression IsNot Nothing) Then fd.BUSINESS_STATEID = Me.BUSINESS_STATEID.Get(context)
+      If (Me.BUSINESS_POSTCODE.Expression IsNot Nothing) Then fd.BUSINESS_POSTCODE = Me.BUSINESS_POSTCODE.Get(context)
+      If (Me.BUSINESS_CART.Expression IsNot Nothing) Then fd.BUSINESS_CART = Me.BUSINESS_CART.Get(context)
+      If (Me.BUSINESS_DPC.Expression IsNot Nothing) Then fd.BUSINESS_DPC = Me.BUSINESS_DPC.Get(context)
+      If (Me.BUSINESS_LOT.Expression IsNot Nothing) Then fd.BUSINESS_LOT = Me.BUSINESS_LOT.Get(context)
     End Sub
 
     Protected Overrides Function ExecuteDataFormLoad(context As CodeActivityContext, provider As DorveTecWebServiceProvider, recordId As String) As ConstituentUpdateBatchBusinessAddressValidationEditDataFormData

@@ -108,44 +108,42 @@ Namespace SearchLists.Constituent
 			' field at the default of a new OrganizationRecordSearchFilterData, so that criterion
 			' stays unspecified rather than being set from an empty value.
 			If KEYNAME.Expression IsNot Nothing Then
-				' CodeActivityContext derives from ActivityContext, so this cast is a widening
-				' conversion to the context type that Get accepts.
-				fd.KEYNAME = KEYNAME.Get(CType(context, System.Activities.ActivityContext))
+				fd.KEYNAME = KEYNAME.Get(context)
 			End If
 			
 			If LOOKUPID.Expression IsNot Nothing Then
-				fd.LOOKUPID = LOOKUPID.Get(CType(context, System.Activities.ActivityContext))
+				fd.LOOKUPID = LOOKUPID.Get(context)
 			End If
 			
 			If INDUSTRYCODEID.Expression IsNot Nothing Then
-				fd.INDUSTRYCODEID = INDUSTRYCODEID.Get(CType(context, System.Activities.ActivityContext))
+				fd.INDUSTRYCODEID = INDUSTRYCODEID.Get(context)
 			End If
 			
 			If ADDRESSBLOCK.Expression IsNot Nothing Then
-				fd.ADDRESSBLOCK = ADDRESSBLOCK.Get(CType(context, System.Activities.ActivityContext))
+				fd.ADDRESSBLOCK = ADDRESSBLOCK.Get(context)
 			End If
 			
 			If CITY.Expression IsNot Nothing Then
-				fd.CITY = CITY.Get(CType(context, System.Activities.ActivityContext))
+				fd.CITY = CITY.Get(context)
 			End If
 			
 			If STATEID.Expression IsNot Nothing Then
-				fd.STATEID = STATEID.Get(CType(context, System.Activities.ActivityContext))
+				fd.STATEID = STATEID.Get(context)
 			End If
 			
 			If POSTCODE.Expression IsNot Nothing Then
-				fd.POSTCODE = POSTCODE.Get(CType(context, System.Activities.ActivityContext))
+				fd.POSTCODE = POSTCODE.Get(context)
 			End If
 			
 			' A bound expression that yields Nothing still assigns Nothing here. This is not the
 			' same as leaving the argument unbound, although the two may be treated alike by the
 			' search.
 			If INCLUDEINACTIVE.Expression IsNot Nothing Then
-				fd.INCLUDEINACTIVE = INCLUDEINACTIVE.Get(CType(context, System.Activities.ActivityContext))
+				fd.INCLUDEINACTIVE = INCLUDEINACTIVE.Get(context)
 			End If
 			
 			If CHECKALTERNATELOOKUPIDS.Expression IsNot Nothing Then
-				fd.CHECKALTERNATELOOKUPIDS = CHECKALTERNATELOOKUPIDS.Get(CType(context, System.Activities.ActivityContext))
+				fd.CHECKALTERNATELOOKUPIDS = CHECKALTERNATELOOKUPIDS.Get(context)
 			End If
 		End Sub
 	End Class
