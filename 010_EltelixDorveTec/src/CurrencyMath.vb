@@ -186,9 +186,7 @@ Public NotInheritable Class CurrencyMath
             End If
         End If
         ' Now return the adjusted value
-        Dim toReturn As Decimal = convertedAmount / maxFromCurrencyDecimalPlaces
-
-        Return toReturn
+        Return convertedAmount / maxFromCurrencyDecimalPlaces
     End Function
 
     ''' <summary>

@@ -242,7 +242,6 @@ Public NotInheritable Class DataListUtility
         ' Empty text gives a zero-length array rather than Nothing. Text that is not valid base64
         ' throws FormatException.
         If String.IsNullOrEmpty(value) Then Return New Byte() {}
-        Dim arr As Byte() = System.Convert.FromBase64String(value)
-        Return arr
+        Return System.Convert.FromBase64String(value)
     End Function
 End Class

@@ -273,8 +273,7 @@ Partial Public Structure FuzzyDate
   End Operator
 
   Public Shared Narrowing Operator CType(ByVal dt As DateTime) As FuzzyDate
-    Dim d As FuzzyDate = New FuzzyDate(dt)
-    Return d
+    Return New FuzzyDate(dt)
   End Operator
 
 #End Region

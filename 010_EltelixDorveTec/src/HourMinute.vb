@@ -393,8 +393,7 @@ Partial Public Structure HourMinute
   ''' <returns>A HourMinute equivalent to dt.</returns>
   Public Shared Narrowing Operator CType(ByVal dt As DateTime) As HourMinute
     ' Seconds and smaller units are dropped, not rounded: 13:05:59 becomes 13:05.
-    Dim hm As HourMinute = New HourMinute(dt.Hour, dt.Minute)
-    Return hm
+    Return New HourMinute(dt.Hour, dt.Minute)
   End Operator
 
   ''' <summary>

@@ -212,9 +212,7 @@ Partial Public Structure MonthDay
   Public Shared Narrowing Operator CType(ByVal dt As DateTime) As MonthDay
     ' Time of day and year are dropped. A DateTime on 29 February throws
     ' ArgumentOutOfRangeException, because days are validated against a non-leap year.
-    Dim md As MonthDay = New MonthDay(dt.Month, dt.Day)
-
-    Return md
+    Return New MonthDay(dt.Month, dt.Day)
   End Operator
 
   ''' <summary>
