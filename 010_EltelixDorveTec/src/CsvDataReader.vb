@@ -358,8 +358,7 @@ Public NotInheritable Class CsvDataReader
       Next
 
       'Initialize the schema table and reset the stream position
-      Dim tempDR As New DataTableReader(_protoTable)
-      _schemaTable = tempDR.GetSchemaTable()
+      _schemaTable = New DataTableReader(_protoTable).GetSchemaTable()
       ' Without a header, the first record is data, so the stream is rewound and the first Read
       ' call returns that row again. FieldCount keeps the first row's count until that Read.
       If Not (treatFirstRowAsHeader) Then Me.ResetStreamPosition(stm)
@@ -603,12 +602,11 @@ Public NotInheritable Class CsvDataReader
       _ignoreColumnMismatch = ignoreColumnMismatch
 
       'Initialize the schema table
-      Dim tempDR As New DataTableReader(_protoTable)
       ' The schema is built from the template before detection runs. Detection then reads up to
       ' five records and rewinds. When the first row is a header, one Read skips it. Header
       ' names are never compared with the template: file fields map to template columns by
       ' position only, so the template's column order must match the file's.
-      _schemaTable = tempDR.GetSchemaTable()
+      _schemaTable = New DataTableReader(_protoTable).GetSchemaTable()
 
       'Attempt to determine the field delimiter
       DetermineFieldDelimiter()
@@ -1371,10 +1369,8 @@ Public NotInheritable Class CsvDataReader
       End If
 
       Me._numFields += 1
-      Dim prevObject As Object = Me._values(Me._numFields - 1)
-      prevObject = value
-      Me._values(Me._numFields - 1) = prevObject
-      Return prevObject
+      Me._values(Me._numFields - 1) = value
+      Return value
    End Function
 
    ''' <summary>
@@ -1438,9 +1434,8 @@ Public NotInheritable Class CsvDataReader
       Me._protoTable.Columns.Add(column)
 
       'Initialize the schema table
-      Dim tempDR As New DataTableReader(Me._protoTable)
       ' The schema table is rebuilt so that GetSchemaTable includes the new column.
-      Me._schemaTable = tempDR.GetSchemaTable()
+      Me._schemaTable = New DataTableReader(Me._protoTable).GetSchemaTable()
    End Sub
 
    ''' <summary>
