@@ -81,7 +81,7 @@ Public NotInheritable Class CurrencyPattern
     ''' </summary>
     Public Shared Function GetCurrencyPositivePatternForEmptySymbol(ByVal originalCurrencyPositivePattern As Integer) As Integer
         If System.Enum.IsDefined(GetType(CurrencyPositivePattern), originalCurrencyPositivePattern) Then
-            Return CType(Eltelix.DorveTec.CurrencyPattern.GetCurrencyPositivePatternForEmptySymbol(CType(originalCurrencyPositivePattern, CurrencyPositivePattern)), Integer)
+            Return Eltelix.DorveTec.CurrencyPattern.GetCurrencyPositivePatternForEmptySymbol(CType(originalCurrencyPositivePattern, CurrencyPositivePattern))
         End If
         Return originalCurrencyPositivePattern
     End Function
@@ -107,7 +107,7 @@ Public NotInheritable Class CurrencyPattern
     ''' </summary>
     Public Shared Function GetCurrencyNegativePatternForEmptySymbol(ByVal originalCurrencyNegativePattern As Integer) As Integer
         If System.Enum.IsDefined(GetType(CurrencyNegativePattern), originalCurrencyNegativePattern) Then
-            Return CType(Eltelix.DorveTec.CurrencyPattern.GetCurrencyNegativePatternForEmptySymbol(CType(originalCurrencyNegativePattern, CurrencyNegativePattern)), Integer)
+            Return Eltelix.DorveTec.CurrencyPattern.GetCurrencyNegativePatternForEmptySymbol(CType(originalCurrencyNegativePattern, CurrencyNegativePattern))
         End If
         Return originalCurrencyNegativePattern
     End Function

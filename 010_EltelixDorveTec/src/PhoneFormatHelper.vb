@@ -91,7 +91,7 @@ Public NotInheritable Class PhoneFormatHelper
                             ' This keeps numberLong in step with tempValue: 15551234567 minus
                             ' 10000000000 is 5551234567. An 11-digit number that does not
                             ' start with 1 gets no mask.
-                            numberLong -= CType(10000000000, Int64)
+                            numberLong -= 10000000000
                             phoneMask = "(###) ###-####"
                         End If
                 End Select
