@@ -165,7 +165,7 @@ Partial Public Structure FuzzyDate
   Private Shared Sub Validate(ByVal year As Int32, ByVal month As Int32, ByVal day As Int32, ByVal allowMonthDay As Boolean)
     ' Zero means an unknown year. It is accepted only with allowMonthDay; any other year must be
     ' within 1753 to 9999.
-    If (year < 1753 AndAlso year <> 0) OrElse (year = 0 AndAlso allowMonthDay = False) OrElse year > 9999 Then
+    If (year < MinYearValue AndAlso year <> 0) OrElse (year = 0 AndAlso allowMonthDay = False) OrElse year > MaxYearValue Then
       Throw New ArgumentOutOfRangeException("year")
     End If
 

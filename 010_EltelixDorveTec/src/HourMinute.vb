@@ -22,12 +22,12 @@ Partial Public Structure HourMinute
   ''' <summary>
   ''' Represents the smallest possible value of a HourMinute. The value of this constant is 00:00, equivalent to midnight.
   ''' </summary>
-  Public Shared ReadOnly MinValue As HourMinute = New HourMinute(0, 0)
+  Public Shared ReadOnly MinValue As HourMinute = New HourMinute(MinHourValue, MinMinuteValue)
 
   ''' <summary>
   ''' Represents the largest possible value of a HourMinute. The value of this constant is 23:59 and  equivalent to one minute before midnight.
   ''' </summary>
-  Public Shared ReadOnly MaxValue As HourMinute = New HourMinute(23, 59)
+  Public Shared ReadOnly MaxValue As HourMinute = New HourMinute(MaxHourValue, MaxMinuteValue)
 
   ''' <summary>
   ''' Represents an empty HourMinute value. The value of this constant is an empty string.
