@@ -166,7 +166,7 @@ Friend NotInheritable Class FuzzyDateHelper
         ' 2006 = 2006
         ' null, 0 or blank values for a segment will not be added
 
-        Dim newDate As Integer
+        Dim year As Integer
         Dim day As Int32
         Dim month As Int32
         Dim toContinue As Boolean
@@ -174,7 +174,7 @@ Friend NotInheritable Class FuzzyDateHelper
 
         If (Len(dateValue) > 0) Then
             ' SafeCInt turns non-digit segments into 0, which counts as unknown.
-            newDate = SafeCInt(Left$(dateValue, 4))
+            year = SafeCInt(Left$(dateValue, 4))
             If Len(dateValue) > 4 Then
                 month = SafeCInt(Mid$(dateValue, 5, 2))
                 If Len(dateValue) > 6 Then
@@ -183,7 +183,7 @@ Friend NotInheritable Class FuzzyDateHelper
             End If
 
             ' A zero year is shown only when allowMonthDay is set.
-            toContinue = newDate > 0 OrElse (newDate = 0 AndAlso allowMonthDay)
+            toContinue = year > 0 OrElse (year = 0 AndAlso allowMonthDay)
 
             ' When a valid month is present, a zero day is left out if the year is known, and any
             ' other day must be valid. It is checked for that year, or for a fixed non-leap year when
@@ -192,18 +192,18 @@ Friend NotInheritable Class FuzzyDateHelper
             ' no month and is shown as "2006".
             If toContinue AndAlso month > 0 AndAlso month <= _maxMonthsInYear Then
                 If day > 0 Then
-                    If newDate = 0 Then
+                    If year = 0 Then
                         toContinue = ValidDayForMonth(day, month)
                     Else
-                        toContinue = ValidDayForMonth(day, month, newDate)
+                        toContinue = ValidDayForMonth(day, month, year)
                     End If
                 Else
-                    toContinue = (day = 0 AndAlso newDate > 0)
+                    toContinue = (day = 0 AndAlso year > 0)
                 End If
             End If
 
             If toContinue Then
-                result = FormatFuzzyDate(day, month, newDate)
+                result = FormatFuzzyDate(day, month, year)
             Else
                 ' unrecognized format: return the value as it is
                 result = dateValue
@@ -218,8 +218,8 @@ Friend NotInheritable Class FuzzyDateHelper
 
         ' Retrieve current settings
         Dim culture As DateTimeFormatInfo = DateTimeFormatInfo.CurrentInfo
-        Dim menu As String = _currentDateFormatInfo.shortDateFormat.ToLower
-        dateArray = menu.Split(New String() {CurrentDateSeparator().ToLower}, System.StringSplitOptions.None)
+        Dim shortDateFormat As String = _currentDateFormatInfo.shortDateFormat.ToLower
+        dateArray = shortDateFormat.Split(New String() {CurrentDateSeparator().ToLower}, System.StringSplitOptions.None)
 
         Dim orderstring As String = String.Empty
 
@@ -391,7 +391,7 @@ Friend NotInheritable Class FuzzyDateHelper
         ' YYYY-MM
         ' If none of these formats is recognized just return the value as a year
 
-        Dim iDate(1) As Integer
+        Dim separatorPositions(1) As Integer
         Dim dateParts(2) As String
         ' This is filled with a copy of maskElements further down. The two-part branches overwrite
         ' entries 0 and 1, and editing maskElements itself would change the order for every later
@@ -444,32 +444,32 @@ Friend NotInheritable Class FuzzyDateHelper
         ' date components.
         ' Make sure to search for date separator first - a date can contain a space
         ' and use the date separator (ex. 2/5/2005 3:21:10 PM)
-        iDate(0) = InStr(1, fuzzyDateValue, CurrentDateSeparator, CompareMethod.Text)
-        iDate(1) = InStrRev(fuzzyDateValue, CurrentDateSeparator, , CompareMethod.Text)
+        separatorPositions(0) = InStr(1, fuzzyDateValue, CurrentDateSeparator, CompareMethod.Text)
+        separatorPositions(1) = InStrRev(fuzzyDateValue, CurrentDateSeparator, , CompareMethod.Text)
 
-        If iDate(0) = 0 AndAlso iDate(1) = 0 AndAlso CurrentDateSeparator <> " " Then
-            iDate(0) = InStr(1, fuzzyDateValue, " ", CompareMethod.Binary)
-            iDate(1) = InStrRev(fuzzyDateValue, " ")
+        If separatorPositions(0) = 0 AndAlso separatorPositions(1) = 0 AndAlso CurrentDateSeparator <> " " Then
+            separatorPositions(0) = InStr(1, fuzzyDateValue, " ", CompareMethod.Binary)
+            separatorPositions(1) = InStrRev(fuzzyDateValue, " ")
         End If
 
         ' If the date contains separators, check to see if the user really wants us
         ' to process the value as a full date or there is enough information to allow
         ' for MonthDay or YearMonth input values.
-        If iDate(0) > 0 Then
+        If separatorPositions(0) > 0 Then
             ' Parts are split at the first and last separator. With more separators the middle
             ' part keeps them: "1/2/3/4" gives "1", "2/3" and "4", and SafeCInt turns "2/3" into
             ' 0.
-            dateParts(0) = Left$(fuzzyDateValue, iDate(0) - 1)
+            dateParts(0) = Left$(fuzzyDateValue, separatorPositions(0) - 1)
 
             ' Check for the second date delimiter
-            If iDate(1) > 0 AndAlso iDate(1) > iDate(0) Then
-                dateParts(1) = Mid$(fuzzyDateValue, iDate(0) + 1, iDate(1) - iDate(0) - 1)
-                dateParts(2) = Mid$(fuzzyDateValue, iDate(1) + 1)
+            If separatorPositions(1) > 0 AndAlso separatorPositions(1) > separatorPositions(0) Then
+                dateParts(1) = Mid$(fuzzyDateValue, separatorPositions(0) + 1, separatorPositions(1) - separatorPositions(0) - 1)
+                dateParts(2) = Mid$(fuzzyDateValue, separatorPositions(1) + 1)
             Else
                 ' Two parts of at most two characters, such as "10/25", are read as month and day
                 ' in culture order when either flag allows it. Anything else, such as "6/1996", is
                 ' read as month and year in culture order.
-                dateParts(1) = Mid$(fuzzyDateValue, iDate(0) + 1)
+                dateParts(1) = Mid$(fuzzyDateValue, separatorPositions(0) + 1)
 
                 ' Check settings to see if they want us to process a fuzzy date value
                 ' like "10-25" to mean Oct 25 of this year (month/day) or save (year/month)
