@@ -76,20 +76,20 @@ Friend NotInheritable Class MonthDayHelper
     End Function
 
     Private Function GetCurrentDateFieldOrder() As DateFieldOrder
-        Dim _currentDateFieldOrder As String
+        Dim orderstring As String
         Dim shortDatePattern As String() = _currentDateFormatInfo.shortDateFormat.ToLower.Split(New String() {CurrentDateSeparator.ToLower}, System.StringSplitOptions.None)
-        _currentDateFieldOrder = String.Empty
+        orderstring = String.Empty
         For Each formatElement As String In shortDatePattern
             Select Case formatElement
                 Case "m", "mm", "mmm", "mmmm"
-                    If Not _currentDateFieldOrder.Contains("Month") Then _currentDateFieldOrder += "Month"
+                    If Not orderstring.Contains("Month") Then orderstring += "Month"
                 Case "d", "dd"
-                    If Not _currentDateFieldOrder.Contains("Day") Then _currentDateFieldOrder += "Day"
+                    If Not orderstring.Contains("Day") Then orderstring += "Day"
             End Select
         Next
         ' The strings appended above must match the DateFieldOrder member names, or Enum.Parse
         ' throws.
-        Return CType([Enum].Parse(GetType(DateFieldOrder), _currentDateFieldOrder), DateFieldOrder)
+        Return CType([Enum].Parse(GetType(DateFieldOrder), orderstring), DateFieldOrder)
     End Function
 
     Public Function CurrentDateSeparator() As String
