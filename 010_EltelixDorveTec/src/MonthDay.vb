@@ -300,93 +300,93 @@ Partial Public Structure MonthDay
 
     If format.Contains("MMM") Then
       If Me._month = 0 Then
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("MMM", String.Empty)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       Else
         abbreviatedMonthName = dtfi.GetAbbreviatedMonthName(Me._month)
 
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("MMM", abbreviatedMonthName)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       End If
     End If
 
     If format.Contains("MM") Then
-      _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
       result.Replace("MM", Me._month.ToString("00"))
 
-      _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
     End If
 
     ' Without the placeholders a name would be altered here: with "MMMM d" for 03/05, "March"
     ' would become "3arch".
     If format.Contains("M") Then
-      _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
       result.Replace("M", Me._month.ToString())
 
-      _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
     End If
 
     If format.Contains("dddd") Then
       If Me._day = 0 Then
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("dddd", String.Empty)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       Else
         ' The weekday is the one the date falls on in 2001, not in the current year. For
         ' example, 01/01 gives Monday in English cultures.
         dayName = dtfi.GetDayName(dtfi.Calendar.GetDayOfWeek(New DateTime(NonLeapYear, Me._month, Me._day)))
 
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("dddd", dayName)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       End If
     End If
 
     If format.Contains("ddd") Then
       If Me._day = 0 Then
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("ddd", String.Empty)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       Else
         abbreviatedDayName = dtfi.GetAbbreviatedDayName(dtfi.Calendar.GetDayOfWeek(New DateTime(NonLeapYear, Me._month, Me._day)))
 
-        _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
         result.Replace("ddd", abbreviatedDayName)
 
-        _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+        RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
       End If
     End If
 
     If format.Contains("dd") Then
-      _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
       result.Replace("dd", Me._day.ToString("00"))
 
-      _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
     End If
 
     If format.Contains("d") Then
-      _Rig(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RigFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
 
       ' A single "d" would otherwise hit letters inside names, such as the "d" in "Monday".
       result.Replace("d", Me._day.ToString())
 
-      _Restore(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
+      RestoreFormat(result, dayName, abbreviatedDayName, monthName, abbreviatedMonthName)
     End If
 
     Return result.ToString()
@@ -397,7 +397,7 @@ Partial Public Structure MonthDay
   ''' so an abbreviation that is a prefix of the full name, such as "Jan" in "January", cannot
   ''' split it.
   ''' </summary>
-  Private Shared Sub _Rig(ByVal sb As StringBuilder, ByVal dayName As String, ByVal abbreviatedDayName As String, ByVal monthName As String, ByVal abbreviatedMonthName As String)
+  Private Shared Sub RigFormat(ByVal sb As StringBuilder, ByVal dayName As String, ByVal abbreviatedDayName As String, ByVal monthName As String, ByVal abbreviatedMonthName As String)
     ' Names already written into the result are swapped for placeholders so that shorter
     ' format specifiers replaced later do not alter them; they are put back afterwards.
     If Not String.IsNullOrEmpty(dayName) Then
@@ -414,7 +414,7 @@ Partial Public Structure MonthDay
     End If
   End Sub
 
-  Private Shared Sub _Restore(ByVal sb As StringBuilder, ByVal dayName As String, ByVal abbreviatedDayName As String, ByVal monthName As String, ByVal abbreviatedMonthName As String)
+  Private Shared Sub RestoreFormat(ByVal sb As StringBuilder, ByVal dayName As String, ByVal abbreviatedDayName As String, ByVal monthName As String, ByVal abbreviatedMonthName As String)
     ' If the appropriate elements are empty, the placeholders are simply replaced with an empty value.
     sb.Replace(MonthDay.DayNamePlaceholder, dayName)
     ' Restore order does not matter because the markers are distinct from each other.
