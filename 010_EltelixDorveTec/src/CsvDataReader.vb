@@ -75,7 +75,7 @@ Public NotInheritable Class CsvDataReader
    ''' <summary>
    ''' Stream to the data to be parsed
    ''' </summary>
-   Private _r As StreamReader
+   Private _reader As StreamReader
 
    ''' <summary>
    ''' Size of the buffer used to read the CSV file
@@ -307,7 +307,7 @@ Public NotInheritable Class CsvDataReader
    Public Sub New(ByVal stm As Stream, ByVal bufferSize As Integer, ByVal treatFirstRowAsHeader As Boolean, ByVal ignoreColumnMismatch As Boolean)
 
       'Initialize member variables
-      _r = New StreamReader(stm, True)
+      _reader = New StreamReader(stm, True)
       ' The constructor reads the stream from the start several times. Detection reads up to
       ' five records and rewinds, the first record is then read for column names, and without a
       ' header the stream is rewound again. Each rewind sets Stream.Position, so the stream
@@ -594,7 +594,7 @@ Public NotInheritable Class CsvDataReader
    Public Sub New(ByVal stm As Stream, ByVal protoTypeTable As DataTable, ByVal bufferSize As Integer, ByVal treatFirstRowAsHeader As Boolean, ByVal ignoreColumnMismatch As Boolean)
 
       'Initialize member variables
-      _r = New StreamReader(stm, True)
+      _reader = New StreamReader(stm, True)
       _bufferSize = bufferSize
       _buffer = New Char(_bufferSize) {}
       _values = New List(Of Object)()
@@ -660,7 +660,7 @@ Public NotInheritable Class CsvDataReader
    Private Sub ResetStreamPosition(ByVal stm As Stream)
 
       'Set it back to position zero
-      _r.DiscardBufferedData()
+      _reader.DiscardBufferedData()
       ' Setting Position throws NotSupportedException on a stream that cannot seek. The old
       ' StreamReader is deliberately not closed, because closing a StreamReader closes its base
       ' stream. The new reader is created with byte order mark detection, so a BOM at position
@@ -668,7 +668,7 @@ Public NotInheritable Class CsvDataReader
       stm.Position = 0
 
       'Since the InputStream is now in position 0, we reset
-      _r = New StreamReader(stm, True)
+      _reader = New StreamReader(stm, True)
       _buffer = New [Char](_bufferSize) {}
       _values = New List(Of Object)()
       _pos = 0
@@ -689,12 +689,12 @@ Public NotInheritable Class CsvDataReader
       If Not _closed Then
 
          'Dispose of the reader
-         If _r IsNot Nothing Then
+         If _reader IsNot Nothing Then
             ' Closing the StreamReader also closes the stream passed to the constructor. The
             ' caller's stream is owned by this reader from construction on.
-            _r.Close()
-            _r.Dispose()
-            _r = Nothing
+            _reader.Close()
+            _reader.Dispose()
+            _reader = Nothing
          End If
 
          'Set the closed flag to true
@@ -733,7 +733,7 @@ Public NotInheritable Class CsvDataReader
    Public ReadOnly Property IsClosed() As Boolean Implements IDataReader.IsClosed
       Get
          ' This reports closed once Close has released the StreamReader.
-         Return _r Is Nothing
+         Return _reader Is Nothing
       End Get
    End Property
 
@@ -1330,7 +1330,7 @@ Public NotInheritable Class CsvDataReader
       ' returning 0 leaves _used at 0, which the next check treats as end of stream.
       If Me._pos = Me._used Then
          Me._pos = 0
-         Me._used = Me._r.Read(Me._buffer, 0, Me._buffer.Length)
+         Me._used = Me._reader.Read(Me._buffer, 0, Me._buffer.Length)
       End If
 
       Dim ch As Char
@@ -1541,7 +1541,7 @@ Public NotInheritable Class CsvDataReader
          End If
 
          'Rewind to the beginning
-         ResetStreamPosition(Me._r.BaseStream)
+         ResetStreamPosition(Me._reader.BaseStream)
 
       End Try
 
