@@ -348,11 +348,11 @@ Public Class CsvDataWriter
                             ' An index of -1, or a null currency id in this row, falls back to the
                             ' default currency format.
                             If fieldInfoList(i).CurrencyIdFieldIndex >= 0 AndAlso Not rdr.IsDBNull(fieldInfoList(i).CurrencyIdFieldIndex) Then
-                                Dim cuString As Object = rdr.GetValue(fieldInfoList(i).CurrencyIdFieldIndex)
+                                Dim currencyIdValue As Object = rdr.GetValue(fieldInfoList(i).CurrencyIdFieldIndex)
                                 ' The id column may hold any type whose string form parses as a
                                 ' Guid. Anything else uses the default format.
-                                If cuString IsNot Nothing AndAlso ValueValidator.IsValidGuid(cuString.ToString()) Then
-                                    valString = FormatValueForOutput(fi, val, New Guid(cuString.ToString()))
+                                If currencyIdValue IsNot Nothing AndAlso ValueValidator.IsValidGuid(currencyIdValue.ToString()) Then
+                                    valString = FormatValueForOutput(fi, val, New Guid(currencyIdValue.ToString()))
                                 Else
                                     valString = FormatValueForOutput(fi, val, Guid.Empty)
                                 End If

@@ -131,20 +131,20 @@ Public NotInheritable Class FuzzyStringMatcher
   ''' </summary>
   Public Shared Function FindSortedMatches(ByVal needle As String, ByVal haystack As IEnumerable(Of String), ByVal matchingThreshold As Integer) As String()
 
-    Dim t As New SortedList(Of Integer, List(Of String))
+    Dim matchesByDistance As New SortedList(Of Integer, List(Of String))
     For Each s As String In haystack
       If Not String.IsNullOrEmpty(s) Then
         Dim distance As Integer = CalculateDLDistance(s.ToUpper(), needle.ToUpper())
         If distance <= matchingThreshold Then
           ' A list is created the first time a distance occurs.
-          If Not t.Keys.Contains(distance) Then t.Add(distance, New List(Of String))
-          t.Item(distance).Add(s)
+          If Not matchesByDistance.Keys.Contains(distance) Then matchesByDistance.Add(distance, New List(Of String))
+          matchesByDistance.Item(distance).Add(s)
         End If
       End If
     Next
     Dim result As New List(Of String)
     ' SortedList yields values in ascending key order, so the nearest matches come first.
-    For Each l As List(Of String) In t.Values
+    For Each l As List(Of String) In matchesByDistance.Values
       result.AddRange(l)
     Next
     Return result.ToArray()
