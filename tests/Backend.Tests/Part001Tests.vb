@@ -134,6 +134,21 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub EditFormDataReadsItsGuidFields()
+        Dim category = Guid.NewGuid()
+        Dim role As New DataFormItem()
+        role.SetValue("SYSTEMROLEID", category)
+        Dim item As New DataFormItem()
+        item.SetValue("QUERYCATEGORYCODEID", category)
+        item.SetValue("SYSTEMROLELIST", New DataFormItem() {role})
+
+        Dim query As New EditForms.SmartQueryInstance.SmartQueryInstanceEditDataFormData(item)
+        Assert.Equal(category, query.QUERYCATEGORYCODEID.Value)
+        Assert.Equal(category, Assert.Single(query.SYSTEMROLELIST).SYSTEMROLEID.Value)
+        Assert.Null(query.FOLDERID)
+    End Sub
+
+    <Fact>
     Public Sub AddFormSavesTheCaptionOfItsOutputFields()
         Dim provider = StandInService.CreateProvider()
         Dim query = AddForms.SmartQuery.AdHocQueryCreateSmartQueryAddDataForm.LoadData(provider, Guid.NewGuid().ToString())

@@ -230,7 +230,7 @@ Namespace EditForms.SmartQueryInstance
                 If (dfi.TryGetValueForPropertyAssignment("NAME", retriever_NAME) = True) Then
                     NAME = retriever_NAME
                 End If
-                Dim retriever_SYSTEMROLEID As System.Guid? = Nothing
+                Dim retriever_SYSTEMROLEID As System.Guid = Nothing
                 If (dfi.TryGetValueForPropertyAssignment("SYSTEMROLEID", retriever_SYSTEMROLEID) = True) Then
                     SYSTEMROLEID = retriever_SYSTEMROLEID
                 End If
@@ -342,7 +342,7 @@ Namespace EditForms.SmartQueryInstance
             End If
 
             'This is a guid type
-            Dim retriever_QUERYCATEGORYCODEID As System.Guid? = Nothing
+            Dim retriever_QUERYCATEGORYCODEID As System.Guid = Nothing
             'Assign QUERYCATEGORYCODEID  
             retriever_QUERYCATEGORYCODEID = Nothing
             If (dfi.TryGetValueForPropertyAssignment("QUERYCATEGORYCODEID", retriever_QUERYCATEGORYCODEID) = True) Then
@@ -350,7 +350,7 @@ Namespace EditForms.SmartQueryInstance
             End If
 
             'This is a guid type
-            Dim retriever_FOLDERID As System.Guid? = Nothing
+            Dim retriever_FOLDERID As System.Guid = Nothing
             'Assign FOLDERID  
             retriever_FOLDERID = Nothing
             If (dfi.TryGetValueForPropertyAssignment("FOLDERID", retriever_FOLDERID) = True) Then
@@ -392,11 +392,11 @@ Namespace EditForms.SmartQueryInstance
             If (dfi.TryGetValueForPropertyAssignment("SMARTQUERYDATAFORMITEM", retriever_SMARTQUERYDATAFORMITEM) = True) Then
                 Me.SMARTQUERYDATAFORMITEM = retriever_SMARTQUERYDATAFORMITEM
             End If
-            Dim retriever_SMARTQUERYID As Guid? = Nothing
+            Dim retriever_SMARTQUERYID As Guid = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SMARTQUERYID", retriever_SMARTQUERYID) = True) Then
                 Me.SMARTQUERYID = retriever_SMARTQUERYID
             End If
-            Dim retriever_SELECTIONSETID As Guid? = Nothing
+            Dim retriever_SELECTIONSETID As Guid = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SELECTIONSETID", retriever_SELECTIONSETID) = True) Then
                 Me.SELECTIONSETID = retriever_SELECTIONSETID
             End If
@@ -436,7 +436,7 @@ Namespace EditForms.SmartQueryInstance
                 End If
             End If
             'Assign SITEID  
-            Dim retriever_SITEID As System.Guid? = Nothing
+            Dim retriever_SITEID As System.Guid = Nothing
             If (dfi.TryGetValueForPropertyAssignment("SITEID", retriever_SITEID) = True) Then
                 Me.SITEID = retriever_SITEID
             End If
