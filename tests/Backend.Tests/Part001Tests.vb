@@ -149,6 +149,16 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub ViewFormDataReadsItsGuidField()
+        Dim spec = Guid.NewGuid()
+        Dim item As New DataFormItem()
+        item.SetValue("REPORTSPECID", spec)
+
+        Dim report As New ViewForms.Report.ReportByNameViewDataFormData(item.ToXml())
+        Assert.Equal(spec, report.REPORTSPECID.Value)
+    End Sub
+
+    <Fact>
     Public Sub AddFormSavesTheCaptionOfItsOutputFields()
         Dim provider = StandInService.CreateProvider()
         Dim query = AddForms.SmartQuery.AdHocQueryCreateSmartQueryAddDataForm.LoadData(provider, Guid.NewGuid().ToString())

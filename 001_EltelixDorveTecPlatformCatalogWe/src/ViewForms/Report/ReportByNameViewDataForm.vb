@@ -203,7 +203,7 @@ Namespace ViewForms.Report
             
             Dim tempString As String = Nothing
             
-            Dim tempnGuid As System.Nullable(Of System.Guid)
+            Dim tempnGuid As System.Guid
             
             Dim tempBool As Boolean = Nothing
             
@@ -217,8 +217,6 @@ Namespace ViewForms.Report
             
             'REPORTSPECID
             tempnGuid = Nothing
-            ' Unlike the plain Guid temporaries in the other forms, tempnGuid is Nullable. A
-            ' Nothing result can therefore pass through to REPORTSPECID.
             If (dfi.TryGetValueForPropertyAssignment("REPORTSPECID", tempnGuid)) Then
                 Me.REPORTSPECID = tempnGuid
             End If
