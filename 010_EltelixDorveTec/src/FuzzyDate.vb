@@ -706,9 +706,9 @@ Partial Public Structure FuzzyDate
       Throw New ArgumentNullException("reader")
     End If
 
-    ' Reads the element text in storage form, the same form WriteXml writes. "00000000" or an
-    ' empty element gives Empty.
-    Dim parsedDate As FuzzyDate = Parse(reader.ReadElementContentAsString(), FuzzyDateStyle.StorageFormat)
+    ' Reads the element text in storage form, the same form WriteXml writes, a year-less month
+    ' and day included. "00000000" or an empty element gives Empty.
+    Dim parsedDate As FuzzyDate = Parse(reader.ReadElementContentAsString(), FuzzyDateStyle.StorageFormat, True)
     ' The parts are copied one by one into this instance.
     _year = parsedDate._year
     _month = parsedDate._month

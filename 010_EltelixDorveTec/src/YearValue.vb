@@ -323,10 +323,10 @@ Public Structure YearValue
 
         Dim value As Integer
         If Integer.TryParse(s, value) Then
-            ' Only input exactly two characters long is expanded. "7" is read as year 7 and
-            ' rejected, while "07" is expanded by the calendar. Leading or trailing spaces
-            ' change the length and so skip expansion.
-            If s.Length = 2 Then
+            ' Only input exactly two characters long and not negative is expanded. "7" is read
+            ' as year 7 and rejected, while "07" is expanded by the calendar. Leading or trailing
+            ' spaces change the length and so skip expansion.
+            If s.Length = 2 AndAlso value >= 0 Then
                 ' The result depends on the current culture's calendar and its two-digit year
                 ' window, so the same text can give different years under different cultures.
                 value = Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.ToFourDigitYear(value)

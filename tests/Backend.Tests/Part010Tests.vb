@@ -176,6 +176,8 @@ Public Class Part010Tests
 
         Dim ex As FormatException = Assert.Throws(Of FormatException)(Function() YearValue.Parse("1700"))
         Assert.Equal("'1700' is not a valid year.", ex.Message)
+        Dim year As YearValue
+        Assert.False(YearValue.TryParse("-5", year))
     End Sub
 
     Public Class DateValuesHolder
@@ -198,6 +200,13 @@ Public Class Part010Tests
 
         Dim back As DateValuesHolder = CType(serializer.Deserialize(New StringReader(sw.ToString())), DateValuesHolder)
         Assert.Equal({"19710400", "a", "0314", "b", "1305", "c", "1984", "d"}, {back.Born.ToStorageString(), back.A, back.Birthday.ToStorageString(), back.B, back.Opens.ToStorageString(), back.C, back.Year.ToString(), back.D})
+
+        ' A year-less month and day reads back too.
+        holder.Born = New FuzzyDate(0, 12, 25)
+        sw = New StringWriter()
+        serializer.Serialize(sw, holder)
+        back = CType(serializer.Deserialize(New StringReader(sw.ToString())), DateValuesHolder)
+        Assert.Equal("00001225", back.Born.ToStorageString())
     End Sub
 
     <Fact>
