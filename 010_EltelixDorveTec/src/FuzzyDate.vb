@@ -169,9 +169,9 @@ Partial Public Structure FuzzyDate
       Throw New ArgumentOutOfRangeException("year")
     End If
 
-    ' The month limit comes from the current culture's calendar for that year, which is 12 for
-    ' the Gregorian calendar.
-    If month < 0 OrElse (year <> 0 AndAlso month > Globalization.DateTimeFormatInfo.CurrentInfo().Calendar.GetMonthsInYear(year)) Then
+    ' The year is Gregorian whatever the culture, so the limits come from the invariant
+    ' culture's Gregorian calendar: 12 months.
+    If month < 0 OrElse (year <> 0 AndAlso month > Globalization.DateTimeFormatInfo.InvariantInfo.Calendar.GetMonthsInYear(year)) Then
       Throw New ArgumentOutOfRangeException("month")
     End If
 
@@ -181,7 +181,7 @@ Partial Public Structure FuzzyDate
       If month = 0 Then
         Throw New ArgumentException(String.Format(My.Resources.Errors.FuzzyDate_InvalidDay, day, month), "day")
 
-      ElseIf day < 0 OrElse (year <> 0 AndAlso day > Globalization.DateTimeFormatInfo.CurrentInfo().Calendar.GetDaysInMonth(year, month)) Then
+      ElseIf day < 0 OrElse (year <> 0 AndAlso day > Globalization.DateTimeFormatInfo.InvariantInfo.Calendar.GetDaysInMonth(year, month)) Then
         Throw New ArgumentOutOfRangeException("day")
       End If
     End If
@@ -398,8 +398,8 @@ Partial Public Structure FuzzyDate
 
     If format.Contains("dddd") Then
       ' Full name of the day in the current culture
-      If _day = 0 Then
-        ' Empty format string without the day identifier
+      If _day = 0 OrElse _year = 0 Then
+        ' Without a day or a year there is no weekday: the day identifier is dropped
         RigFormat(sb, fullDayName, abbreviatedDayName, fullMonthName, abbreviatedMonthName)
         sb.Replace("dddd", [String].Empty)
         RestoreFormat(sb, fullDayName, abbreviatedDayName, fullMonthName, abbreviatedMonthName)
@@ -414,7 +414,7 @@ Partial Public Structure FuzzyDate
 
     If format.Contains("ddd") Then
       ' Short name of the day in the current culture
-      If _day = 0 Then
+      If _day = 0 OrElse _year = 0 Then
         ' Empty format string without the day identifier
         RigFormat(sb, fullDayName, abbreviatedDayName, fullMonthName, abbreviatedMonthName)
         sb.Replace("ddd", [String].Empty)

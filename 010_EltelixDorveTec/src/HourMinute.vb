@@ -330,9 +330,11 @@ Partial Public Structure HourMinute
   End Operator
 
   Public Shared Operator >(ByVal hm1 As HourMinute, ByVal hm2 As HourMinute) As Boolean
-    ' A value that holds a time is greater than an empty one, whatever its hour and minute.
+    ' A value that holds a time is greater than an empty one, and never less, whatever its hour and minute.
     If hm1._hasValue AndAlso Not hm2._hasValue Then
       Return True
+    ElseIf hm2._hasValue AndAlso Not hm1._hasValue Then
+      Return False
     End If
 
     If hm1._hour <= hm2._hour Then
@@ -348,6 +350,8 @@ Partial Public Structure HourMinute
     ' Mirror of >: an empty value is less than any value that holds a time.
     If Not hm1._hasValue AndAlso hm2._hasValue Then
       Return True
+    ElseIf hm1._hasValue AndAlso Not hm2._hasValue Then
+      Return False
     End If
 
     If hm1._hour >= hm2._hour Then

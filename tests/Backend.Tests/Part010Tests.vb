@@ -112,14 +112,16 @@ Public Class Part010Tests
         Assert.Equal("19840300", fd.ToStorageString())
         Assert.Equal(fd, FuzzyDate.Parse("19840300", FuzzyDateStyle.StorageFormat))
         Assert.Equal(New FuzzyDate(1984, 3, 14), FuzzyDate.ParseExact("14 March 1984", "d MMMM yyyy"))
+        Assert.Equal("[] March 14", New FuzzyDate(0, 3, 14).ToString("[dddd] MMMM d"))
 
         Dim ex As FormatException = Assert.Throws(Of FormatException)(Function() FuzzyDate.Parse("13/45/1984"))
         Assert.Equal("'13/45/1984' is not a valid fuzzy date.", ex.Message)
     End Sub
 
     <Fact>
-    Public Sub FuzzyDateReadsStoredMonthsWithoutDayUnderTheThaiCalendar()
+    Public Sub FuzzyDateReadsGregorianDatesUnderTheThaiCalendar()
         Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+        Assert.Equal("20000229", New FuzzyDate(2000, 2, 29).ToStorageString())
         Assert.Equal(New FuzzyDate(1984, 3), FuzzyDate.Parse("19840300", FuzzyDateStyle.StorageFormat))
         Assert.Equal(New FuzzyDate(0, 3, 0), FuzzyDate.Parse("00000300", FuzzyDateStyle.StorageFormat, True))
     End Sub
@@ -164,6 +166,9 @@ Public Class Part010Tests
         Assert.Equal("1305", hm.ToStorageString())
         Assert.Equal(New HourMinute(9, 5), HourMinute.Parse("0905"))
         Assert.Equal(HourMinute.Empty, HourMinute.Parse(""))
+        Dim cleared As New HourMinute(10, 0)
+        cleared.HasValue = False
+        Assert.Equal(-1, HourMinute.Compare(cleared, New HourMinute(9, 0)))
 
         Dim ex As FormatException = Assert.Throws(Of FormatException)(Function() HourMinute.Parse("25:00"))
         Assert.Equal("'25:00' is not a valid hour and minute.", ex.Message)

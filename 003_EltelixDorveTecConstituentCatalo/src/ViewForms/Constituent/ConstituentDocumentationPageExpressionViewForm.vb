@@ -12,7 +12,7 @@ Namespace ViewForms.Constituent
 	''' </summary>
 	<System.CodeDom.Compiler.GeneratedCodeAttribute("BBMetalWeb", "2010.7.1.0")> _
 	Public NotInheritable Class ConstituentDocumentationPageExpressionViewForm
-		Private Shared ReadOnly _specId As Guid
+		Private Shared ReadOnly _specId As Guid = New Guid("8c928a0a-4bd4-4c15-aa02-a2c3d5930738")
 
 		Private Sub New()
 		End Sub
